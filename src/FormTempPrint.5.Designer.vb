@@ -1,0 +1,52 @@
+Partial Class FormTempPrint
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Check_VModeli As CheckBox
+    Public WithEvents Check_VListe As CheckBox
+    Public WithEvents Radio_DokumentActiv As RadioButton
+    Public WithEvents Check_VAktivnoiVkladke As CheckBox
+    Public WithEvents Radio_PoiskVPapke As RadioButton
+    Public WithEvents Group_Poisk As GroupBox
+    Public WithEvents Button_MashtabPoShtampu As Button
+    Public WithEvents Text_ActivMashtab As TextBox
+    Public WithEvents Group_Block As GroupBox
+    Public WithEvents Check_TolkoSAtributami As CheckBox
+    Public WithEvents Check_UchetDinamicBloki As CheckBox
+    Public WithEvents Check_UchetVlojeniiBloki As CheckBox
+    Public WithEvents Check_TolkoSNameBlock As CheckBox
+    Public WithEvents Text_NameBlock As TextBox
+    Public WithEvents Button_ViborNameBlock As Button
+    Public WithEvents Check_MashtabPoBlock As CheckBox
+    Public WithEvents Check_BlockPoGabaritu As CheckBox
+    Public WithEvents Group_Poliline As GroupBox
+    Public WithEvents Check_TolkoZamknutai As CheckBox
+    Public WithEvents Check_PoiskPoliLinii As CheckBox
+    Public WithEvents Check_PoiskVIEWPORT As CheckBox
+    Public WithEvents Check_PoiskOtrezkiVramki As CheckBox
+    Public WithEvents Check_UchetBloki As CheckBox
+    Public WithEvents Group_TolkoVSloe As GroupBox
+    Public WithEvents Button_ViborSpisokSloev As Button
+    Public WithEvents Button_ObnovinSpisokSloev As Button
+    Public WithEvents Combo_ImiaSloyRamka As ComboBox
+    Public WithEvents Check_VSloe As CheckBox
+    Public WithEvents Group_VersiaCAD As GroupBox
+    Public WithEvents Combo_VersiaCAD As ComboBox
+    Public WithEvents Combo_NomerAutoCAD As ComboBox
+    Public WithEvents TXT_VersiaCAD As Label
+    Public WithEvents Button_ReversObject As Button
+    Public WithEvents Check_PoiskReversObject As CheckBox
+    Public WithEvents Check_UchetSPDS As CheckBox
+    Public WithEvents Panel_Centr As Panel
+    Public WithEvents Combo_Shabloni As ComboBox
+    Public WithEvents Check_DeystvieStart As CheckBox
+    Public WithEvents Check_AutoFolderPrint As CheckBox
+    Public WithEvents TXT_Shabloni As Label
+    Public WithEvents Panel_Niz As Panel
+    Public WithEvents Button_MiniNastrPublishPDF As Button
+    Public WithEvents Text_PrintCopy As TextBox
+    Public WithEvents Button_Print As Button
+    Public WithEvents Button_PublishPrinter As Button
+    Public WithEvents Check_UshotProzrachnost As CheckBox
+    Public WithEvents Button_PUBLISH As Button
+    Public WithEvents TXT_Text_PrintCopy As Label
+End Class

@@ -1,0 +1,88 @@
+''' <summary>
+''' Defaults for the drawing-export form. Each setting pairs its default value with a key taken from
+''' NameOf, so renaming a property also changes its key string.
+''' </summary>
+Public Class ParFormExportFormatov
+    Public Property Check_CopyPropToFile As New ControlValue(Of Boolean)(False, NameOf(Check_CopyPropToFile))
+    Public Property Check_TextPerPlan As New ControlValue(Of Boolean)(True, NameOf(Check_TextPerPlan))
+    Public Property Check_PeremestitVNoli As New ControlValue(Of Boolean)(False, NameOf(Check_PeremestitVNoli))
+    Public Property Check_PeremestitCentrVNoli As New ControlValue(Of Boolean)(False, NameOf(Check_PeremestitCentrVNoli))
+
+    ''' <summary>
+    ''' Option group: exactly one of the three defaults is True. Keep it that way when changing a
+    ''' default, so the group starts with a single choice.
+    ''' </summary>
+    Public Property Radio_TextPerPlanVersia0 As New ControlValue(Of Boolean)(True, NameOf(Radio_TextPerPlanVersia0))
+    Public Property Radio_TextPerPlanVersia1 As New ControlValue(Of Boolean)(False, NameOf(Radio_TextPerPlanVersia1))
+    Public Property Radio_TextPerPlanVersia2 As New ControlValue(Of Boolean)(False, NameOf(Radio_TextPerPlanVersia2))
+
+    ''' <summary>
+    ''' Save-location option group: only the first of these three defaults is True.
+    ''' </summary>
+    Public Property Radio_SaveFileVozle As New ControlValue(Of Boolean)(True, NameOf(Radio_SaveFileVozle))
+    Public Property Radio_SaveFileToFolder As New ControlValue(Of Boolean)(False, NameOf(Radio_SaveFileToFolder))
+    Public Property Radio_SaveFileToSubFolder As New ControlValue(Of Boolean)(False, NameOf(Radio_SaveFileToSubFolder))
+
+    ''' <summary>
+    ''' Both this default pattern and the separator default below use "-".
+    ''' </summary>
+    Public Property Text_StrokaNameFile As New ControlValue(Of String)("10-11-1-30-20", NameOf(Text_StrokaNameFile))
+    Public Property Text_Razdelitel As New ControlValue(Of String)("-", NameOf(Text_Razdelitel))
+
+    Public Property Text_PutSaveKuda As New ControlValue(Of String)("C:\", NameOf(Text_PutSaveKuda))
+    Public Property Text_NamePapkaSave As New ControlValue(Of String)("DWG", NameOf(Text_NamePapkaSave))
+
+    Public Property Check_UchetPusto As New ControlValue(Of Boolean)(True, NameOf(Check_UchetPusto))
+    Public Property Check_NomerAtributTolkoCifra As New ControlValue(Of Boolean)(False, NameOf(Check_NomerAtributTolkoCifra))
+    Public Property Check_NameFileTolkoCifra As New ControlValue(Of Boolean)(False, NameOf(Check_NameFileTolkoCifra))
+    Public Property Check_NameVkladkaTolkoCifra As New ControlValue(Of Boolean)(False, NameOf(Check_NameVkladkaTolkoCifra))
+    Public Property Check_Prefiks As New ControlValue(Of Boolean)(False, NameOf(Check_Prefiks))
+    Public Property Check_Suffiks As New ControlValue(Of Boolean)(False, NameOf(Check_Suffiks))
+
+    Public Property Check_Translit As New ControlValue(Of Boolean)(False, NameOf(Check_Translit))
+    Public Property Check_TitulEsli40Pusto As New ControlValue(Of Boolean)(False, NameOf(Check_TitulEsli40Pusto))
+
+
+    Public Property Combo_FormatList As New ControlValue(Of String)("#", NameOf(Combo_FormatList))
+    Public Property Combo_FormatNaimenovanie As New ControlValue(Of String)("#", NameOf(Combo_FormatNaimenovanie))
+    Public Property Combo_FormatShifr As New ControlValue(Of String)("#", NameOf(Combo_FormatShifr))
+    Public Property Combo_FormatNomerStranica As New ControlValue(Of String)("#", NameOf(Combo_FormatNomerStranica))
+    Public Property Combo_FormatVsegoListov As New ControlValue(Of String)("#", NameOf(Combo_FormatVsegoListov))
+    Public Property Combo_FormatRevizia As New ControlValue(Of String)("#", NameOf(Combo_FormatRevizia))
+    Public Property Combo_FormatIzm As New ControlValue(Of String)("#", NameOf(Combo_FormatIzm))
+    Public Property Combo_Translit As New ControlValue(Of String)("ГОСТ Р 52535.1-2006", NameOf(Combo_Translit))
+
+    ''' <summary>
+    ''' The only Integer setting here; its default is 1.
+    ''' </summary>
+    Public Property Text_StartNomer As New ControlValue(Of Integer)(1, NameOf(Text_StartNomer))
+    Public Property Text_Polzovatel0 As New ControlValue(Of String)("-", NameOf(Text_Polzovatel0))
+    Public Property Text_Polzovatel1 As New ControlValue(Of String)("-", NameOf(Text_Polzovatel1))
+    Public Property Text_Polzovatel2 As New ControlValue(Of String)("-", NameOf(Text_Polzovatel2))
+    Public Property Text_PrefList As New ControlValue(Of String)("", NameOf(Text_PrefList))
+    Public Property Text_SuffList As New ControlValue(Of String)("", NameOf(Text_SuffList))
+    Public Property Text_PrefNaimenovanie As New ControlValue(Of String)("", NameOf(Text_PrefNaimenovanie))
+    Public Property Text_SuffNaimenovanie As New ControlValue(Of String)("", NameOf(Text_SuffNaimenovanie))
+    Public Property Text_PrefShifr As New ControlValue(Of String)("", NameOf(Text_PrefShifr))
+    Public Property Text_SuffShifr As New ControlValue(Of String)("", NameOf(Text_SuffShifr))
+    Public Property Text_PrefNomerStranica As New ControlValue(Of String)("", NameOf(Text_PrefNomerStranica))
+    Public Property Text_SuffNomerStranica As New ControlValue(Of String)("", NameOf(Text_SuffNomerStranica))
+    Public Property Text_PrefVsegoListov As New ControlValue(Of String)("", NameOf(Text_PrefVsegoListov))
+    Public Property Text_SuffVsegoListov As New ControlValue(Of String)("", NameOf(Text_SuffVsegoListov))
+    Public Property Text_PrefRevizia As New ControlValue(Of String)("", NameOf(Text_PrefRevizia))
+    Public Property Text_SuffRevizia As New ControlValue(Of String)("", NameOf(Text_SuffRevizia))
+    Public Property Text_PrefIzm As New ControlValue(Of String)("", NameOf(Text_PrefIzm))
+    Public Property Text_SuffIzm As New ControlValue(Of String)("", NameOf(Text_SuffIzm))
+
+    ''' <summary>
+    ''' A .NET custom date and time format string. "MM" is the month and "mm" the minutes, so
+    ''' swapping their case changes the result. "HH" is the 24-hour clock.
+    ''' </summary>
+    Public Property Text_DataTime As New ControlValue(Of String)("dd.MM.yyyy HH:mm:ss", NameOf(Text_DataTime))
+
+    Public Property Text_ZamenitShto As New ControlValue(Of String)("-", NameOf(Text_ZamenitShto))
+    Public Property Text_ZamenitNa As New ControlValue(Of String)("-", NameOf(Text_ZamenitNa))
+    Public Property Text_Prefiks As New ControlValue(Of String)("-", NameOf(Text_Prefiks))
+    Public Property Text_Suffiks As New ControlValue(Of String)("-", NameOf(Text_Suffiks))
+
+End Class
