@@ -1,6 +1,6 @@
 Partial Module ModulAPICAD
 
-    Public Function BlockAddTextByParam(ObjBlock, PointX As Double, PointY As Double, DlinaX As Double, Viravnivanie As Double, TextStroka As String, VisotaTeksta As Double, Povorot As Double, Treking As Double, TextStilName As String, Layer As String, NameColor As String)
+    Public Function BlockAddTextByParam(ObjBlock As Object, PointX As Double, PointY As Double, DlinaX As Double, Viravnivanie As Double, TextStroka As String, VisotaTeksta As Double, Povorot As Double, Treking As Double, TextStilName As String, Layer As String, NameColor As String)
         On Error Resume Next
         Dim VstavkaTablTochka(2) As Double
         Dim StrTekTreking$
@@ -48,7 +48,7 @@ Partial Module ModulAPICAD
     End Function
 
     'Добавлением таблицы Таблицы
-    Public Function TableAdd(InsertPoint, Rows As Integer, Cols As Integer, RowHeight As Double, ColumnWidth As Double)
+    Public Function TableAdd(InsertPoint As Object, Rows As Integer, Cols As Integer, RowHeight As Double, ColumnWidth As Double)
         On Error Resume Next
         ' ActiveSpace 1 puts the table in model space; any other value puts it in paper space.
         If ThisDrawing.ActiveSpace = 1 Then
