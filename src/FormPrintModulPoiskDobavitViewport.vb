@@ -24,7 +24,7 @@ Module FormPrintModulPoiskDobavitViewport
         SpisokLWPOLYLINE(NomerLWPOLYLINE).PointY4 = BoundingBoxObject.PointY4
         SpisokLWPOLYLINE(NomerLWPOLYLINE).RamkaDlina = BoundingBoxObject.Width
         SpisokLWPOLYLINE(NomerLWPOLYLINE).RamkaVisota = BoundingBoxObject.Height
-        SpisokLWPOLYLINE(NomerLWPOLYLINE).RamkaObject = TypObjRamka.Vport
+        SpisokLWPOLYLINE(NomerLWPOLYLINE).RamkaObject = TypObjRamka.Viewport
         SpisokLWPOLYLINE(NomerLWPOLYLINE).MashtabRamki = MashtabRamki
         SpisokLWPOLYLINE(NomerLWPOLYLINE).RamkaLayerName = ObiektObrabotki.Layer
 

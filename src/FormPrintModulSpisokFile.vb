@@ -88,10 +88,6 @@ Module FormPrintModulSpisokFile
             .Filter = "Revers (*.revs) |*.revs",
             .Multiselect = False
         }
-        ' Start in the configured list folder when one is available. Otherwise the dialog keeps
-        ' its default folder.
-        Dim FilePut As String = API.GetPapkaOpenFileDialogShortPath(Params.ParamsPath.Pservice.PathPrintSpisok)
-        If FilePut <> Nothing Then OpenFileDialog1.InitialDirectory = FilePut
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
             Dim FileNameOpen As String = OpenFileDialog1.FileNames(0) 'Выбираем первый и по сути единственный, на будующие
             ' A file without a Version key yields 0 and is read as the old HeaderText-keyed

@@ -16,7 +16,7 @@ Friend Module FormShablonModulGetParam
         If ProverkaPervogoZapuskaGetListPrinter() = False Then
             If GetCADPodklusen(True) = False Then Exit Sub
             GetAllParamPrinter(LayoutGetActiveObject())
-            SetTablicaStandart()
+            FormShablonModul.SetTablicaStandart()
             SaveFormShablon()
             ProverkaSpisokPrinterov = True
         Else

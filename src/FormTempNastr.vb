@@ -137,6 +137,11 @@ Public Class FormTempNastr
             Call SetParamNastrToFormControls(ParamFormNastrShtampSPDS, FormNastrShtampSPDS)
             Call SetFormParent(FormNastrShtampSPDS)
         End If
+        If e.ClickedItem Is StripButton_PoiskREVERSFORMAT Then
+            ' This entry opens no page, like the log entry: it highlights the objects marked
+            ' REVERSFORMAT in the drawing.
+            Call SubViewREVERSStringFormat()
+        End If
         If e.ClickedItem Is StripButton_OtrezkiVRamki Then
             If FormNastrOtrezkiVRamki Is Nothing OrElse FormNastrOtrezkiVRamki.IsDisposed = True Then
                 FormNastrOtrezkiVRamki = New FormTempNastrOtrezkiVRamki

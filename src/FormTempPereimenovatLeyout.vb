@@ -20,7 +20,7 @@ Public Class FormTempPereimenovatLeyout
         FormTempPereimenovatLeyoutLang.ApplyLanguage(Me, ActivLang)
 
         ' No reference to this instance is kept.
-        Call New TableGridClass(Tablica, True, 20, 4, True, True)
+        Dim TableGrid As New TableGridClass(Tablica, True, 20, 4, True, True)
         Control_ButtonTableAuto.Table = Tablica
         Control_ButtonTableAuto.MeTextZaprosDeleteRow = Lang_DeleteRowsTabl
 

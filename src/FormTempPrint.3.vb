@@ -308,6 +308,9 @@ Partial Public Class FormTempPrint
                 Dim Frm as new FormTempSozdatText
                 Frm.Show(Me)
                 
+            Case Mnu_LineToFormat.Name
+                SubStartLineToFormat()
+                
             Case Button_RenameTab.Name, mnu_RenameTab.Name
                 Me.Enabled = False
                 Dim Frm as new FormTempPereimenovatLeyout

@@ -38,7 +38,7 @@ Public Class FormTempPropDocs
         ' below is never empty.
         If Not torvolio.Unicode.UnicodeNaitiFail(FileName) Then
             Combo_UserPropShablon.SelectedIndex = 0
-            SetTablicaStandart(Me)
+            FormPropDocsModul.SetTablicaStandart(Me)
             SavePropFileTablShablon(Me)
         End If
 
@@ -481,6 +481,19 @@ Public Class FormTempPropDocs
 
         End If
 
+    End Sub
+#End Region
+
+#Region "Copy Paste Menu_CopyPaste "
+    ' The items of Menu_CopyPaste copy and paste the drawing property table, like its own menu.
+    Private Sub Menu_CopyPasteCopy_Click(sender As Object, e As EventArgs) Handles Menu_CopyPasteCopy.Click
+        On Error Resume Next
+        Menu_ButtonCopy_Click(sender, e)
+    End Sub
+
+    Private Sub Menu_CopyPastePaste_Click(sender As Object, e As EventArgs) Handles Menu_CopyPastePaste.Click
+        On Error Resume Next
+        Menu_ButtonPaste_Click(sender, e)
     End Sub
 #End Region
 

@@ -65,6 +65,6 @@ Public Class FormTempProverkaNomer
     Private Sub Button_Save_Click(sender As Object, e As EventArgs) Handles Button_Save.Click
         On Error Resume Next
         ' The confirmation shows only when saving returns True.
-        If ModulProfilINI.SaveFormProfil(Of ParFormProverkaNomer)(ParamFormProverkaNomer, Me) = True Then MessageSetingsSave()
+        If ModulProfilINI.SaveFormProfil(ParamFormProverkaNomer, Me) = True Then MessageSetingsSave()
     End Sub
 End Class

@@ -226,13 +226,13 @@ Friend Module FormVedomostModul
 
                 ' GetName gets TempTablica and N_Str, so every earlier step must keep TempTablica
                 ' row i matching Tablica row i.
-                Dim TextList As String = FormVedomostControl_NomerNameList.GetName(FormVedomost.TempTablica, RazdeliteliList, N_Str, StartNomerList, RazdelitelList, IsNotShirt, , )
+                Dim TextList As String = FormVedomostControl_NomerNameList.GetName(FormVedomost.TempTablica, RazdeliteliList, N_Str, StartNomerList, RazdelitelList, IsNotShirt, "", "")
                 .Tablica(VedomostColumnList, N_Str).Value = TextList
 
-                Dim TextNaimenovanie As String = FormVedomostControl_NomerNameNaimenovanie.GetName(FormVedomost.TempTablica, RazdeliteliNaimenovanie, N_Str, StartNomerNaimenovanie, RazdelitelNaimenovanie, IsNotShirt, , )
+                Dim TextNaimenovanie As String = FormVedomostControl_NomerNameNaimenovanie.GetName(FormVedomost.TempTablica, RazdeliteliNaimenovanie, N_Str, StartNomerNaimenovanie, RazdelitelNaimenovanie, IsNotShirt, "", "")
                 .Tablica(VedomostColumnName, N_Str).Value = TextNaimenovanie
 
-                Dim TextPrimechanie As String = FormVedomostControl_NomerNamePrimechanie.GetName(FormVedomost.TempTablica, RazdeliteliPrimechanie, N_Str, StartNomerPrimechanie, RazdelitelPrimechanie, IsNotShirt, , )
+                Dim TextPrimechanie As String = FormVedomostControl_NomerNamePrimechanie.GetName(FormVedomost.TempTablica, RazdeliteliPrimechanie, N_Str, StartNomerPrimechanie, RazdelitelPrimechanie, IsNotShirt, "", "")
                 .Tablica(VedomostColumnPrimechanie, N_Str).Value = TextPrimechanie
 
                 ' The start numbers grow by one per row, so row i is numbered from start + i. For

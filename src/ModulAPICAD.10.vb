@@ -79,7 +79,7 @@ Partial Module ModulAPICAD
     'Добавление Стилей Таблицы в Комбо
     Public Sub GetTableStylesToCombo(ByVal Combo As System.Windows.Forms.ComboBox, DefoltName As String)
         On Error Resume Next
-        Dim ListTableStyle, ObDimstyl, StylNam As String
+        Dim ListTableStyle, ObDimstyl As Object, StylNam As String
         Call Combo.Items.Clear()
         ' The default name goes first, so it can appear twice if a style has the same name.
         If DefoltName <> "" Then Call Combo.Items.Add(DefoltName)

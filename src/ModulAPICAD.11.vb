@@ -173,7 +173,7 @@ Partial Module ModulAPICAD
     Public Function ObjectGetObjectID(Obj As Object) As String
         On Error Resume Next
         Select Case AppMarkaCAD
-            Case TypeAppMarkaCAD.nanoCAD
+            Case MarkaCAD.NanoCAD
                 If AppCADVersia >= 2025 Then
                     Return Obj.ObjectID
                 Else
@@ -200,7 +200,7 @@ Partial Module ModulAPICAD
     Public Function GetObjectIdToObject(IDobject As String) As Object
         On Error Resume Next
         Select Case AppMarkaCAD
-            Case TypeAppMarkaCAD.nanoCAD
+            Case MarkaCAD.NanoCAD
                 Dim Object1 As Object
                 ' From 2023 the ID is looked up directly. Earlier versions treat it as a number
                 ' and look it up by its hex handle, so "255" becomes "FF".
@@ -232,7 +232,7 @@ Partial Module ModulAPICAD
         Dim Object1 As Object
         Dim ObjectHWND As String
         Select Case AppMarkaCAD
-            Case TypeAppMarkaCAD.nanoCAD
+            Case MarkaCAD.NanoCAD
                 ' nanoCAD switches to OwnerID from 2023 here, while ObjectGetOwnerID switches at
                 ' 2025.
                 If AppCADVersia >= 2023 Then
@@ -305,7 +305,7 @@ Partial Module ModulAPICAD
         Dim Obj As Object
         Dim LayoutBlock As Object = Nothing
         Select Case AppMarkaCAD
-            Case TypeAppMarkaCAD.ZWCAD
+            Case MarkaCAD.ZWCAD
                 If LayoutBlock Is Nothing Then
                     LayoutBlock = ThisDrawing.Layouts(NameVkladka).Block
                 End If

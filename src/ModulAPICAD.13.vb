@@ -501,7 +501,7 @@ Partial Module ModulAPICAD
     ''' <summary>
     ''' True sends the Regen command text, False calls Regen on ThisDrawing directly.
     ''' </summary>
-    Public Sub RegenActiveViewport(ByVal ComStroka As Boolean)
+    Public Sub RegenActiveViewport(Optional ByVal ComStroka As Boolean = False)
         On Error Resume Next
 
         If ComStroka Then

@@ -15,7 +15,7 @@ Partial Module ModulAPICAD
             Case 2 'zwsoft zwcad 
 
                 'создаем временную Вкладку
-                For Each Layout In ThisDrawing.Layouts
+                For Each Layout As Object In ThisDrawing.Layouts
                     Dim NameLayout As String = Layout.Name
                     If NameLayout = "Model" Then Continue For
                     ' The count includes Model. With only one paper tab left, TempLayout is added
@@ -40,7 +40,7 @@ Partial Module ModulAPICAD
 
             Case Else
 
-                For Each Layout In ThisDrawing.Layouts
+                For Each Layout As Object In ThisDrawing.Layouts
                     If Layout.Name = LayoutName Then
                         Layout.Delete()
                         Return True

@@ -163,8 +163,8 @@ Partial Module ModulAPICAD
                               ByVal Freeze As Boolean,
                               ByVal Color As String,
                               ByVal LineWeight As String,
-                              ByVal Plottable As Boolean,
-                              ByVal Activate As Boolean) As Object
+                              Optional ByVal Plottable As Boolean = False,
+                              Optional ByVal Activate As Boolean = True) As Object
         'Добавление нового слоя в чертеж установка все его параметров
         On Error Resume Next
         If LayerName = "" Then Return Nothing

@@ -1,5 +1,9 @@
 Imports System.Reflection
 
+' Own namespace: its SendCommand, Zoom*, GetPoint, Item, Count, Name stay out of unqualified lookup,
+' where ModulAPICAD's versions apply. Qualified calls (ModulAPICADInvokeMember.X) still reach it.
+Namespace ModulAPICADInvokeMember
+
 ''' <summary>
 ''' Every wrapper reaches the CAD object by late binding through Type.InvokeMember, so the member
 ''' name is resolved only at run time. A misspelled name, or a host without that member, fails only
@@ -468,3 +472,5 @@ Module ModulAPICADInvokeMember
 
 
 End Module
+
+End Namespace

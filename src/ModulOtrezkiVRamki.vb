@@ -34,7 +34,7 @@ Module ModulOtrezkiVRamki
 
         LayerAdd(LayerName, True, False, False, 1, "30", False, True)
 
-        For Each Layout In ThisDrawing.Layouts
+        For Each Layout As Object In ThisDrawing.Layouts
 
             Dim NameYacheiki As String
             NameYacheiki = Layout.Name
@@ -470,6 +470,59 @@ Module ModulOtrezkiVRamki
         ZagruzkaFormShow = False
 
         SubActivateCAD()
+    End Sub
+
+    ''' <summary>
+    ''' "Lines to format" (Mnu_LineToFormat): the step the search runs first when
+    ''' Check_PoiskOtrezkiVramki is ticked, on its own. Lines of the active drawing whose lengths
+    ''' match the templates (settings page "Line segments to frames") at the scales chosen on
+    ''' FormPrint become polylines on the layer RevOtrezkiFormat, which a later search finds.
+    ''' </summary>
+    Public Sub SubStartLineToFormat()
+        On Error Resume Next
+
+        If GetCADPodklusen(True) = False Then Exit Sub
+
+        If FormShablon.Combo_Shabloni.Text <> FormPrint.Combo_Shabloni.Text Then
+            FormShablon.Combo_Shabloni.Text = FormPrint.Combo_Shabloni.Text
+        End If
+
+        ' The same scale list NaitiLinii builds before this step.
+        ListSpisokMashtab.Clear()
+        With FormPrint
+            ListSpisokMashtab.Add(torvolio.API.CDbl_Text(.Text_ActivMashtab.Text))
+            If .Check_Mashtab1.Checked = True Then ListSpisokMashtab.Add(torvolio.API.CDbl_Text(.Text_Mashtab1.Text))
+            If .Check_Mashtab2.Checked = True Then ListSpisokMashtab.Add(torvolio.API.CDbl_Text(.Text_Mashtab2.Text))
+            If .Check_Mashtab3.Checked = True Then ListSpisokMashtab.Add(torvolio.API.CDbl_Text(.Text_Mashtab3.Text))
+            If .Check_Mashtab4.Checked = True Then ListSpisokMashtab.Add(torvolio.API.CDbl_Text(.Text_Mashtab4.Text))
+            If .Check_Mashtab5.Checked = True Then ListSpisokMashtab.Add(torvolio.API.CDbl_Text(.Text_Mashtab5.Text))
+        End With
+        ListSpisokMashtab.Sort()
+
+        Dim ActiveLayot As String = LayoutGetActiveName()
+        UCSSetWorld()
+        VidSetTOP()
+
+        ' As in NaitiLinii: nanoCAD goes through the COM sweep once per scale, the others through
+        ' the LISP version.
+        If AppMarkaCAD = 2 Then
+            If AppCADVersia < 2010 Then
+                torvolio.TopMostMessageBox.Show(MessageLang.MSGPoiskLineOnlyNano10, NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            For NomerMashtab = 0 To ListSpisokMashtab.Count - 1
+                Dim MashtabZnacheniie As Double = ListSpisokMashtab(NomerMashtab)
+                If MashtabZnacheniie = 0 Then Continue For
+                SubStartOtrzkiVramki(MashtabZnacheniie)
+            Next
+        Else
+            SubStartGIBRIDOtrzkiVramki()
+        End If
+
+        LayoutActivateByName(ActiveLayot)
+        ZagruzkaFormShow = False
+
+        torvolio.TopMostMessageBox.ShowOk(NamePrograma)
     End Sub
 
 End Module

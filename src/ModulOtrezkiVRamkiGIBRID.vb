@@ -93,7 +93,7 @@ Module ModulOtrezkiVRamkiGIBRID
         Dim NameLayerVramka As String = "RevOtrezkiFormat"
 
         LayerAdd(NameLayerVramka, True, False, False, 1, "30")
-        For Each Layout In ThisDrawing.Layouts
+        For Each Layout As Object In ThisDrawing.Layouts
             Dim NameLayaut As String = Layout.Name
             ' With both boxes checked or both cleared, every layout is processed.
             If FormPrint.Check_VModeli.Checked = True And FormPrint.Check_VListe.Checked = False Then
@@ -228,6 +228,79 @@ Module ModulOtrezkiVRamkiGIBRID
         SetVariableDRAWORDERCTL(oldDRAWORDERCTL)
         LayerActivate("0")
         ZagruzkaFormShow = False
+
+    End Sub
+
+    ''' <summary>
+    ''' Deletes repeated segments on layer NameLayer of tab NameLayout. TypeObject "LINE" takes
+    ''' lines, "POLYLINE" takes polylines with two vertices. Segments with the same end points
+    ''' (rounded to 3 decimals, drawn in either direction) are duplicates: the first one stays,
+    ''' the others are deleted.
+    ''' </summary>
+    Public Sub SubDeleteDublicatOtrezkiVRamkiGIBRID(ByVal NameLayout As String, ByVal NameLayer As String, ByVal TypeObject As String)
+
+        On Error Resume Next
+
+        Dim Sset As Object = GetSelectionSetsRandomNameAdd(True)
+        Dim Fcode(0) As Short
+        Dim Fdata(0) As Object
+        Fcode(0) = 0
+        Fdata(0) = TypeObject
+        If TypeObject = "POLYLINE" Then
+            Fdata(0) = "*POLYLINE"
+            ReDim Preserve Fcode(UBound(Fcode) + 2), Fdata(UBound(Fdata) + 2)
+            Fcode(UBound(Fcode) - 1) = -4 : Fdata(UBound(Fdata) - 1) = "="
+            Fcode(UBound(Fcode)) = 90 : Fdata(UBound(Fdata)) = 2
+        End If
+        ReDim Preserve Fcode(UBound(Fcode) + 2), Fdata(UBound(Fdata) + 2)
+        Fcode(UBound(Fcode) - 1) = 8 : Fdata(UBound(Fdata) - 1) = NameLayer
+        Fcode(UBound(Fcode)) = 410 : Fdata(UBound(Fdata)) = NameLayout
+        Dim FilterType1 As Integer = 5
+        If AppMarkaCAD = 8 Or AppMarkaCAD = 7 Then FilterType1 = 11
+        Sset.Select(FilterType1, , , Fcode, Fdata)
+        If Sset.Count < 2 Then Exit Sub
+
+        Dim Otrezki(Sset.Count - 1) As Object
+        Dim MassivOtrezkov(Sset.Count - 1) As ModulOtrezkiVRamki.TypeMassivPoiskDublikatov
+        Dim ik As Integer = 0
+        For Each Obj In Sset
+            If Obj Is Nothing Then Continue For
+            Dim sP, eP
+            Dim Otvetchik As String = Obj.ObjectName
+            If Otvetchik = "AcDbPolyline" Or Otvetchik = "AcDb2dPolyline" Or Otvetchik = "mcsPseudoPolyline" Then
+                sP = Obj.Coordinate(0)
+                eP = Obj.Coordinate(1)
+            Else
+                sP = Obj.StartPoint
+                eP = Obj.EndPoint
+            End If
+            Dim sX As Double = Math.Round(sP(0), 3), sY As Double = Math.Round(sP(1), 3)
+            Dim eX As Double = Math.Round(eP(0), 3), eY As Double = Math.Round(eP(1), 3)
+            ' The lower point goes first, so both directions give the same key.
+            If sX > eX Or (sX = eX And sY > eY) Then
+                Dim tX As Double = sX, tY As Double = sY
+                sX = eX : sY = eY
+                eX = tX : eY = tY
+            End If
+            Otrezki(ik) = Obj
+            MassivOtrezkov(ik).sX = sX
+            MassivOtrezkov(ik).sY = sY
+            MassivOtrezkov(ik).eX = eX
+            MassivOtrezkov(ik).eY = eY
+            MassivOtrezkov(ik).EtoDublicat = False
+            MassivOtrezkov(ik).Index = ik
+            ik += 1
+        Next
+
+        For i As Integer = 0 To ik - 1
+            If MassivOtrezkov(i).EtoDublicat = True Then Continue For
+            For j As Integer = i + 1 To ik - 1
+                If MassivOtrezkov(j).EtoDublicat = False And MassivOtrezkov(i).sX = MassivOtrezkov(j).sX And MassivOtrezkov(i).sY = MassivOtrezkov(j).sY And MassivOtrezkov(i).eX = MassivOtrezkov(j).eX And MassivOtrezkov(i).eY = MassivOtrezkov(j).eY Then
+                    MassivOtrezkov(j).EtoDublicat = True
+                    Otrezki(MassivOtrezkov(j).Index).Delete()
+                End If
+            Next
+        Next
 
     End Sub
 

@@ -109,7 +109,7 @@ Module ModulPropLayoutsSetLayouts
             If LayoutName <> LayoutNewName Then
                 ' The suffix is added to the result of CpecSimvolZamenaCAD, not to the raw cell
                 ' text, and that result is what goes back into the grid.
-                Dim LayoutNewNameOld As String = CpecSimvolZamenaCAD(LayoutNewName)
+                Dim LayoutNewNameOld As String = torvolio.API.CpecSimvolZamenaCAD(LayoutNewName)
                 Dim Nomer As Integer = 1
                 Dim LayoutNewNameAdd As String = LayoutNewNameOld
                 ' The plain name is tried first and numbers start at 1. With "A" and "A(1)"

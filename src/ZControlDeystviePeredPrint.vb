@@ -106,7 +106,7 @@ Public Class ZControlDeystviePeredPrint
             Button_PeredPrintScript.Image = My.Resources.PanelExpand17
         End If
     End Sub
-    Private Sub Button_GetFileScript1_Click(sender As Object, e As EventArgs)
+    Private Sub Button_GetFileScript1_Click(sender As Object, e As EventArgs) Handles Button_PeredPrintGetFileScript1.Click
         On Error Resume Next
         Dim put As String = ""
         Dim GetFile As New OpenFileDialog
@@ -125,7 +125,7 @@ Public Class ZControlDeystviePeredPrint
         End If
         Text_PeredPrintPutScriptFile1.Text = put
     End Sub
-    Private Sub Button_GetFileScript2_Click(sender As Object, e As EventArgs)
+    Private Sub Button_GetFileScript2_Click(sender As Object, e As EventArgs) Handles Button_PeredPrintGetFileScript2.Click
         On Error Resume Next
         Dim put As String = ""
         Dim GetFile As New OpenFileDialog

@@ -65,7 +65,7 @@ Public Class ZControlVedomostAddText
     End Sub
     Private Sub Form_Resize(sender As Object, e As EventArgs) Handles Me.Resize
     End Sub
-    Private Sub Menu_Activ_Click(sender As Object, e As EventArgs) Handles Menu_Activ.Click
+    Private Sub Menu_Activ_Click(sender As Object, e As EventArgs) Handles Menu_Activ.Click, Button_Image.Click
         On Error Resume Next
         ' Collapse the other panels only when this one is about to expand, so only one stays open.
         ' Any error in this call is skipped, and this panel still expands.

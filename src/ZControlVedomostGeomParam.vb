@@ -68,7 +68,7 @@ Public Class ZControlVedomostGeomParam
 
     Private Sub Form_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
     End Sub
-    Private Sub Menu_Activ_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_Activ.Click
+    Private Sub Menu_Activ_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_Activ.Click, Button_Image.Click
         On Error Resume Next
         ' CollapseAll runs only when the panel goes from hidden to shown, so clicking the header
         ' of an open panel just keeps it open.

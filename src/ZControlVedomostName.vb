@@ -68,7 +68,7 @@ Public Class ZControlVedomostName
     End Sub
 
     '-----Menu_Activ------ Если нажали на меню кнопку
-    Private Sub Menu_Activ_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_Activ.Click
+    Private Sub Menu_Activ_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_Activ.Click, Button_Image.Click
         On Error Resume Next
         ' This check must run before the panel is shown. Afterwards Visible is always True and the
         ' other panels would never be collapsed.

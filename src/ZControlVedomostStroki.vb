@@ -54,7 +54,7 @@ Public Class ZControlVedomostStroki
     Private Sub Form_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
     End Sub
 
-    Private Sub Menu_Activ_Click(sender As Object, e As EventArgs) Handles Menu_Activ.Click
+    Private Sub Menu_Activ_Click(sender As Object, e As EventArgs) Handles Menu_Activ.Click, Button_Image.Click
         On Error Resume Next
         ' Проверка был ли уже открыт этот Layout то его  схлопываем и отключаем
         If Panel_All.Visible = False Then

@@ -67,7 +67,7 @@ Public Class ZControlVedomostZagolovok
 
     End Sub
 
-    Private Sub Menu_Activ_Click(sender As Object, e As EventArgs) Handles Menu_Activ.Click
+    Private Sub Menu_Activ_Click(sender As Object, e As EventArgs) Handles Menu_Activ.Click, Button_Image.Click
         On Error Resume Next
 
         ' CollapseAll runs only when the panel is opening, not on a click while it is already
