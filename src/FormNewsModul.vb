@@ -14,12 +14,12 @@ Module FormNewsModul
 
         On Error Resume Next
 
-        Dim ThreadNews As New Thread(Sub() SubThreadNews(AutoStart)) With {.Name = "News", .IsBackground = True}
-        ThreadNews.Start()
+        Dim ThreadNews As New Thread(AddressOf SubThreadNews) With {.Name = "News", .IsBackground = True}
+        ThreadNews.Start(AutoStart)
 
     End Sub
 
-    Private Sub SubThreadNews(AutoStart As Boolean)
+    Private Sub SubThreadNews(AutoStart As Object)
 
         Dim News As String = ""
 
