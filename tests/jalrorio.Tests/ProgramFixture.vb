@@ -1,0 +1,53 @@
+Imports System.Reflection
+Imports System.Threading
+Imports Xunit
+
+' The tests share one started program, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the program once per test run as the launcher does, behind the licence gate: the test
+''' sets ProvStartPDF and LoadFileHelp itself, then calls StartDLL.StartMe("EXE"). Modal windows
+''' (message boxes and dialogs) are closed by a watcher, which keeps their texts.
+''' </summary>
+Public Module ProgramFixture
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>Answers for the next modal windows, in order; Cancel when empty.</summary>
+    Public ReadOnly Answers As New Queue(Of DialogResult)
+    Private Started As Boolean
+
+    Public Sub StartProgram()
+        If Started Then Return
+        Started = True
+        Dim Watcher As New Thread(AddressOf CloseModalWindows) With {.IsBackground = True}
+        Watcher.Start()
+        ProvStartPDF = True
+        LoadFileHelp = True
+        Call New StartDLL().StartMe("EXE")
+        Application.DoEvents()
+    End Sub
+
+    Private Sub CloseModalWindows()
+        Do
+            Thread.Sleep(150)
+            Try
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If Not f.Modal Then Continue For
+                    Dim Text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                    SyncLock Messages
+                        Messages.Add(f.Text & ": " & If(Text Is Nothing, f.GetType().Name, CStr(Text.GetValue(f))))
+                    End SyncLock
+                    Dim Answer = DialogResult.Cancel
+                    SyncLock Answers
+                        If Answers.Count > 0 Then Answer = Answers.Dequeue()
+                    End SyncLock
+                    f.BeginInvoke(New MethodInvoker(Sub()
+                                                        f.DialogResult = Answer
+                                                        f.Close()
+                                                    End Sub))
+                Next
+            Catch
+            End Try
+        Loop
+    End Sub
+End Module
