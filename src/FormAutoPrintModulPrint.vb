@@ -38,6 +38,9 @@ Module FormAutoPrintModulPrint
     Public Sub StartAutoPrintByTable(ByRef FormAutoPrint As FormTempAutoPrint, ByVal Mode As Integer)
         On Error Resume Next
 
+        ' An empty list does not connect, which in an automatic run would start a CAD unasked.
+        If FormAutoPrint.Tablica.RowCount = 0 Then Exit Sub
+
         PrervatAutoPrint = False
         StartAutoPrint = True
 

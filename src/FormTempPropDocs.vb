@@ -449,10 +449,11 @@ Public Class FormTempPropDocs
                 c = TablicaDrawing.Columns.Count
                 maxRows = TablicaDrawing.Rows.Count
 
-                ' Rows are split on CRLF and cells on tab, starting at the current cell rather
-                ' than at the selection. Cells past the last column are dropped and no rows are
-                ' added. With 2 columns and column 1 current, "a<tab>b" writes only "a".
-                r = clbddata.Split(New String() {vbCrLf}, StringSplitOptions.None)
+                ' Rows are split on CRLF (or LF, as Mono's grid copies them) and cells on tab,
+                ' starting at the current cell rather than at the selection. Cells past the last
+                ' column are dropped and no rows are added. With 2 columns and column 1 current,
+                ' "a<tab>b" writes only "a".
+                r = clbddata.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.None)
 
                 For i As Integer = 0 To r.Length - 1
                     v = r(i).Split(New Char() {vbTab}, StringSplitOptions.None)
@@ -531,7 +532,7 @@ Public Class FormTempPropDocs
                 c = TablicaShablon.Columns.Count
                 maxRows = TablicaShablon.Rows.Count
 
-                r = clbddata.Split(New String() {vbCrLf}, StringSplitOptions.None)
+                r = clbddata.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.None)
 
                 For i As Integer = 0 To r.Length - 1
                     v = r(i).Split(New Char() {vbTab}, StringSplitOptions.None)

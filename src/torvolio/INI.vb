@@ -20,14 +20,31 @@ Namespace torvolio
 		'====================================INI=====================================
 		'https://docs.microsoft.com/en-us/windows/win32/api/winbase/nf-winbase-writeprivateprofilestringw?redirectedfrom=MSDN
 		<DllImport("kernel32.dll", EntryPoint:="WritePrivateProfileStringW", CharSet:=CharSet.Unicode, SetLastError:=True)>
-		Public Shared Function WritePrivateProfileString(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, _
+		Private Shared Function WritePrivateProfileStringW(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, _
 																													 ByVal lpFileName As String) As Integer
 		End Function
 
 		'http://www.pinvoke.net/default.aspx/kernel32.GetPrivateProfileString
 		<DllImport("kernel32.dll", EntryPoint:="GetPrivateProfileStringW", CharSet:=CharSet.Unicode, SetLastError:=True)>
-		Public Shared Function GetPrivateProfileString(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As StringBuilder, ByVal nSize As Integer, _
+		Private Shared Function GetPrivateProfileStringW(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As StringBuilder, ByVal nSize As Integer, _
 																												 ByVal lpFileName As String) As Integer
+		End Function
+
+		' Where kernel32 is absent (Mono), the profile API's stand-in in stubs/ProfileApi does the work.
+		Public Shared Function WritePrivateProfileString(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+			Try
+				Return WritePrivateProfileStringW(lpAppName, lpKeyName, lpString, lpFileName)
+			Catch ex As Exception When TypeOf ex Is DllNotFoundException OrElse TypeOf ex Is EntryPointNotFoundException
+				Return ProfileApi.PrivateProfile.WritePrivateProfileString(lpAppName, lpKeyName, lpString, lpFileName)
+			End Try
+		End Function
+
+		Public Shared Function GetPrivateProfileString(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
+			Try
+				Return GetPrivateProfileStringW(lpAppName, lpKeyName, lpDefault, lpReturnedString, nSize, lpFileName)
+			Catch ex As Exception When TypeOf ex Is DllNotFoundException OrElse TypeOf ex Is EntryPointNotFoundException
+				Return ProfileApi.PrivateProfile.GetPrivateProfileString(lpAppName, lpKeyName, lpDefault, lpReturnedString, nSize, lpFileName)
+			End Try
 		End Function
 
 		Public Shared Sub IniSetString(ByVal IniFileName As String, ByVal Section As String, ByVal Key As String, ByVal Stroka As String, Optional ByVal ZamenaProbelKonec As Boolean = True)

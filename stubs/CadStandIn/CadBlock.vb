@@ -86,17 +86,17 @@ Namespace CadStandIn
 
         Public Function AddLightWeightPolyline(VerticesList As Object) As Object
             Dim p As New AcadLWPolyline
-            p.SetFlat(D(VerticesList))
+            p.SetFlat(Dbl(VerticesList))
             Return NewEnt(p)
         End Function
         Public Function AddPolyline(VerticesList As Object) As Object
             Dim p As New AcadPolyline
-            p.SetFlat3(D(VerticesList))
+            p.SetFlat3(Dbl(VerticesList))
             Return NewEnt(p)
         End Function
         Public Function Add3DPoly(PointsArray As Object) As Object
             Dim p As New AcadPolyline With {.Is3D = True}
-            p.SetFlat3(D(PointsArray))
+            p.SetFlat3(Dbl(PointsArray))
             Return NewEnt(p)
         End Function
         Public Function AddLine(StartPoint As Object, EndPoint As Object) As Object

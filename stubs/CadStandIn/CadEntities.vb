@@ -289,7 +289,7 @@ Namespace CadStandIn
                 Return r
             End Get
             Set(value As Object)
-                SetFlat(D(value))
+                SetFlat(Dbl(value))
             End Set
         End Property
         Public Property Coordinate(Index As Integer) As Object
@@ -297,7 +297,7 @@ Namespace CadStandIn
                 Return New Double() {Verts(Index)(0), Verts(Index)(1)}
             End Get
             Set(value As Object)
-                Dim p = D(value)
+                Dim p = Dbl(value)
                 Verts(Index) = New Double() {p(0), p(1)}
             End Set
         End Property
@@ -340,7 +340,7 @@ Namespace CadStandIn
             Bulges(Index) = bulge
         End Sub
         Public Sub AddVertex(Index As Integer, Point As Object)
-            Dim p = D(Point)
+            Dim p = Dbl(Point)
             Verts.Insert(Index, New Double() {p(0), p(1)}) : Bulges.Insert(Index, 0)
         End Sub
 
@@ -416,7 +416,7 @@ Namespace CadStandIn
                 Return r
             End Get
             Set(value As Object)
-                SetFlat3(D(value))
+                SetFlat3(Dbl(value))
             End Set
         End Property
         Public Property Coordinate(Index As Integer) As Object
@@ -768,7 +768,7 @@ Namespace CadStandIn
         Public Function GetAttributes() As Object
             Dim r As New List(Of Object)
             For Each a In Attrs
-                If Not a.Constant Then r.Add(a)
+                r.Add(a)
             Next
             Return r.ToArray()
         End Function

@@ -41,7 +41,7 @@ Namespace CadStandIn
 
     Public Module Geo
         ''' <summary>Any late-bound point/array (Double(), Object(), Single()...) as Double().</summary>
-        Public Function D(o As Object) As Double()
+        Public Function Dbl(o As Object) As Double()
             If o Is Nothing OrElse TypeOf o Is System.Reflection.Missing Then Return Nothing
             If TypeOf o Is Double() Then Return CType(CType(o, Double()).Clone(), Double())
             If TypeOf o Is Array Then
@@ -61,7 +61,7 @@ Namespace CadStandIn
         End Function
 
         Public Function Pt3(o As Object) As Double()
-            Dim a = D(o)
+            Dim a = Dbl(o)
             If a Is Nothing Then Return P3(0, 0)
             Return P3(If(a.Length > 0, a(0), 0), If(a.Length > 1, a(1), 0), If(a.Length > 2, a(2), 0))
         End Function

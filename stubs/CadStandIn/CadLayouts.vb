@@ -44,7 +44,7 @@ Namespace CadStandIn
             Dim s = CType(pPlotConfig, PlotSettingsBase)
             If s Is Me Then Return
             ConfigName = s.ConfigName : CanonicalMediaName = s.CanonicalMediaName : PlotType = s.PlotType
-            PaperUnits = s.PaperUnits : PlotRotation = s.PlotRotation : PlotOrigin = D(s.PlotOrigin)
+            PaperUnits = s.PaperUnits : PlotRotation = s.PlotRotation : PlotOrigin = Dbl(s.PlotOrigin)
             PlotWithPlotStyles = s.PlotWithPlotStyles : PlotHidden = s.PlotHidden : CenterPlot = s.CenterPlot
             StyleSheet = s.StyleSheet : PlotViewportsFirst = s.PlotViewportsFirst : ScaleLineweights = s.ScaleLineweights
             PlotViewportBorders = s.PlotViewportBorders : PlotWithLineweights = s.PlotWithLineweights
@@ -109,7 +109,7 @@ Namespace CadStandIn
             LowerLeft = New Double() {mg, mg} : UpperRight = New Double() {mg, mg}
         End Sub
         Public Sub SetWindowToPlot(LowerLeft As Object, UpperRight As Object)
-            Dim a = D(LowerLeft), b = D(UpperRight)
+            Dim a = Dbl(LowerLeft), b = Dbl(UpperRight)
             WinMin = New Double() {a(0), a(1)} : WinMax = New Double() {b(0), b(1)}
         End Sub
         Public Sub GetWindowToPlot(ByRef LowerLeft As Object, ByRef UpperRight As Object)
