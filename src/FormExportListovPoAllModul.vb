@@ -122,7 +122,7 @@ Module FormExportListovPoAllModul
                 NameDraw = Path.GetFileNameWithoutExtension(NameDraw)
                 NewName = $"{NameDraw}_" & FormExportListov.Tablica.Item(ExpListColumnNameVkladka, i).Value
                 'Проверяем копию в таблице
-                NewName = ProverkaCopyItem(FormExportListov.Tablica, i, ExpListColumnNameVkladka, NewName, ".dwg")
+                NewName = ProverkaCopyItem(FormExportListov.Tablica, i, ExpListColumnDrawingNameSave, NewName, ".dwg")
                 'Добавляем расширение
                 NewName = NewName & ".dwg"
             End If

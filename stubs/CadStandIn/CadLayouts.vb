@@ -94,7 +94,7 @@ Namespace CadStandIn
             Return Name
         End Function
         Public Function GetPlotStyleTableNames() As Object
-            Return New Object() {"acad.ctb", "monochrome.ctb", "Grayscale.ctb", "Screening 50%.ctb", "acad.stb", "monochrome.stb"}
+            Return New Object() {"monochrome.ctb", "Grayscale.ctb", "Screening 50%.ctb", "monochrome.stb"}
         End Function
         ''' <summary>GetPaperSize(ByRef w, ByRef h) in millimetres, as the medium lies (not rotated).</summary>
         Public Sub GetPaperSize(ByRef Width As Object, ByRef Height As Object)
@@ -471,6 +471,14 @@ Namespace CadStandIn
                     pdf.AddMedia("ISO_full_bleed_" & a & "_(" & dims & "_MM)", "ISO full bleed " & a & " (" & dimsL & " MM)", pair(0), pair(1), 0)
                     pdf.AddMedia("ISO_" & a & "_(" & dims & "_MM)", "ISO " & a & " (" & dimsL & " MM)", pair(0), pair(1), 5)
                 Next
+            Next
+            ' User-defined sizes named like the program's default sheet templates (a pc3 carrying custom sizes).
+            For Each u In New String() {"A0 1189 841", "A0x2 1682 1189", "A0x3 2523 1189", "A1 841 594", "A1x3 1783 841", "A1x4 2378 841",
+                                        "A2 594 420", "A2x3 1261 594", "A2x4 1682 594", "A2x5 2102 594", "A3 420 297", "A3x3 891 420",
+                                        "A3x4 1189 420", "A3x5 1486 420", "A3x6 1783 420", "A3x7 2080 420", "A4 297 210", "A4x3 630 297",
+                                        "A4x4 841 297", "A4x5 1051 297", "A4x6 1261 297", "A4x7 1471 297", "A4x8 1682 297", "A4x9 1892 297"}
+                Dim f = u.Split(" "c)
+                pdf.AddMedia(f(0), f(0), ParseD(f(1)), ParseD(f(2)), 0)
             Next
             Dim win As New PlotterInfo With {.Name = "Default Windows System Printer.pc3"}
             win.AddMedia("A4", "A4", 210, 297, 4.23)

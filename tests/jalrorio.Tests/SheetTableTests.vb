@@ -24,6 +24,17 @@ Public Class SheetTableTests
                     "LAYOUT name=Sheet1 tab=1" & vbLf & "SPACE name=Sheet1" & vbLf &
                     "LWPOLYLINE handle=3A closed=1 pts=0,0;297,0;297,210;0,210" & vbLf)
         SubSelectAll()
+        Dim ini = Path.Combine(Path.GetTempPath(), "ttable_ini.revs")
+        torvolio.INI.IniSetString(ini, "A", "B", "C")
+        Log("INI exists " & File.Exists(ini) & " read=" & torvolio.INI.IniGetString(ini, "A", "B", "def"))
+        Dim sw = Diagnostics.Stopwatch.StartNew()
+        SyncLock Answers
+            Answers.Enqueue(DialogResult.OK)
+        End SyncLock
+        SubSaveSpisok()
+        Log("save took " & sw.ElapsedMilliseconds)
+        For Each f In Directory.GetFiles(Path.GetTempPath(), "*.revs") : Log("REVS " & f) : Next
+        For Each f In Directory.GetFiles(Environment.CurrentDirectory, "*.revs") : Log("REVS " & f) : Next
         Dim t = FormPrint.Print1Tablica
         Log("ROWS " & t.RowCount & " Shablon=" & FormPrint.Combo_Shabloni.Text & " VModeli=" & FormPrint.Check_VModeli.Checked & " VListe=" & FormPrint.Check_VListe.Checked)
         For r = 0 To t.RowCount - 1

@@ -32,6 +32,56 @@ Public Class SheetToolsTests
         Return dir
     End Function
 
+    Private Shared Sub Run(target As Object, name As String)
+        target.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public).Invoke(target, New Object() {Nothing, EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function OpenTool(Of T As Form)(buttonName As String) As T
+        GetType(FormTempPrint).GetMethod("SelectButton", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(FormPrint, New Object() {buttonName})
+        Application.DoEvents()
+        Return FormPrint.OwnedForms.OfType(Of T)().LastOrDefault()
+    End Function
+
+    <Fact>
+    Public Sub Scratch2()
+        Dim dir = FindFrames(Drawing)
+        FormPrint.Print1Tablica(6, 0).Value = "1" : FormPrint.Print1Tablica(13, 0).Value = "Plan of floor 1"
+        FormPrint.Print1Tablica(6, 1).Value = "2" : FormPrint.Print1Tablica(13, 1).Value = "Plan of floor 2"
+        Dim f = OpenTool(Of FormTempVedomost)("Button_Vedomost")
+        Dim s As New Text.StringBuilder
+        s.AppendLine("form=" & (f IsNot Nothing))
+        For Each r As DataGridViewRow In f.Tablica.Rows
+            For Each c As DataGridViewCell In r.Cells
+                s.Append(c.ColumnIndex & "=" & Convert.ToString(c.Value) & "|")
+            Next
+            s.AppendLine()
+        Next
+        AcadApplication.EnqueuePoint(1000, 0)
+        Run(f, "Button_Vstavit_Click")
+        For Each e In ThisDrawing.ModelSpace
+            s.AppendLine(TypeName(e))
+            If TypeOf e Is AcadTable Then
+                For r = 0 To e.Rows - 1
+                    For c = 0 To e.Columns - 1
+                        s.Append(e.GetText(r, c) & "|")
+                    Next
+                    s.AppendLine()
+                Next
+            End If
+        Next
+        Dim cwd = Environment.CurrentDirectory
+        Environment.CurrentDirectory = dir
+        Answers.Enqueue(DialogResult.OK)
+        Run(f, "Button_ExportExcel_Click")
+        Environment.CurrentDirectory = cwd
+        s.AppendLine(String.Join(",", Directory.GetFiles(dir)))
+        s.AppendLine(String.Join(vbLf, Messages))
+        f.Close()
+        s.AppendLine("enabled=" & FormPrint.Enabled)
+        IO.File.WriteAllText("/tmp/ttools/scratch2.txt", s.ToString())
+    End Sub
+
     <Fact>
     Public Sub Scratch()
         FindFrames(Drawing)
