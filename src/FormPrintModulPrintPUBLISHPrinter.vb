@@ -92,7 +92,7 @@ Module FormPrintModulPrintPUBLISHPrinter
         PoiskZagruzkaModule.ZagruzkaFormShow = True
 
 
-        For RcFn = 1 To FormPrint.Print1Tablica.RowCount - 1
+        For RcFn = 0 To FormPrint.Print1Tablica.RowCount - 1
             ' The first row with an empty tab name ends the loop; later rows are ignored.
             If FormPrint.Print1Tablica.Item(FormPrintModul.StolbecNameVkladka, RcFn).Value = "" Then Exit For
             If FormPrint.Print1Tablica.Item(FormPrintModul.StolbecPechatIliNet, RcFn).Value = True Then

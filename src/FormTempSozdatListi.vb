@@ -104,12 +104,6 @@ Public Class FormTempSozdatListi
         API.AutoTolkoCifraMnogoTire(e)
     End Sub
 
-    Private Sub Button_OpenAutoViewport_Click(sender As Object, e As EventArgs) Handles Button_OpenAutoViewport.Click
-        'Открыть в браузере сайт программы
-        On Error Resume Next
-        Call FileParam.ProcessStartOpenFile(ModulAPIPublic.SaitPrograma)
-    End Sub
-
     Private Sub Button_Default_Click(sender As Object, e As EventArgs) Handles Button_Default.Click
         On Error Resume Next
         ResetParamNastrAndFormToDefault(Of ParFormSozdatListi)(ParamFormSozdatListi, Me)

@@ -30,12 +30,12 @@ Namespace torvolio
 																												 ByVal lpFileName As String) As Integer
 		End Function
 
-		' Where kernel32 is absent (Mono), the profile API's stand-in in stubs/ProfileApi does the work.
+		' Where kernel32 is absent (Mono), the profile API's stand-in in stubs/WindowsApi does the work.
 		Public Shared Function WritePrivateProfileString(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
 			Try
 				Return WritePrivateProfileStringW(lpAppName, lpKeyName, lpString, lpFileName)
 			Catch ex As Exception When TypeOf ex Is DllNotFoundException OrElse TypeOf ex Is EntryPointNotFoundException
-				Return ProfileApi.PrivateProfile.WritePrivateProfileString(lpAppName, lpKeyName, lpString, lpFileName)
+				Return WindowsApi.PrivateProfile.WritePrivateProfileString(lpAppName, lpKeyName, lpString, lpFileName)
 			End Try
 		End Function
 
@@ -43,7 +43,7 @@ Namespace torvolio
 			Try
 				Return GetPrivateProfileStringW(lpAppName, lpKeyName, lpDefault, lpReturnedString, nSize, lpFileName)
 			Catch ex As Exception When TypeOf ex Is DllNotFoundException OrElse TypeOf ex Is EntryPointNotFoundException
-				Return ProfileApi.PrivateProfile.GetPrivateProfileString(lpAppName, lpKeyName, lpDefault, lpReturnedString, nSize, lpFileName)
+				Return WindowsApi.PrivateProfile.GetPrivateProfileString(lpAppName, lpKeyName, lpDefault, lpReturnedString, nSize, lpFileName)
 			End Try
 		End Function
 

@@ -11,7 +11,13 @@
 '                                     per sheet in OUT named after the sheet, 2 to the device
 '   -PSETUPIN file pattern          - page setups of a stand-in drawing file are copied in
 '   QSAVE                           - the drawing is saved
-' Everything else (UCS, ZOOM, pedit, chprop...) is only recorded.
+'   COPYTOLAYER ss "" layer         - each object of the selection set is copied onto the layer
+'   PEDIT Multiple ss "" Join fuzz  - lines and two-point polylines of the set that meet end to end
+'                                     (within fuzz) become one polyline each, closed when the chain closes
+' Of AutoLISP also: setq and symbols (kept per run), quote, if, repeat, or, and, < > = /= 1-,
+' ssget "_X" with a filter list, sslength, ssname, ssdel, entget/assoc/cdr of points 10 and 11,
+' distance, vlax-ename->vla-object and vla-get-Length, as the lines-to-frames pass sends them.
+' Everything else (UCS, ZOOM, chprop...) is only recorded.
 Imports System.Collections.Generic
 Imports System.Text
 
@@ -19,7 +25,10 @@ Namespace CadStandIn
 
     Public Module CadCommands
 
+        Private ReadOnly Vars As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
+
         Public Sub Run(doc As AcadDocument, text As String)
+            Vars.Clear()
             SyncLock AcadApplication.Commands
                 AcadApplication.Commands.Add(text)
             End SyncLock
@@ -101,17 +110,88 @@ Namespace CadStandIn
         Private Function Eval(doc As AcadDocument, x As Object) As Object
             Dim form = TryCast(x, List(Of Object))
             If form Is Nothing Then
-                If TypeOf x Is Symbol Then Return Nothing
+                If TypeOf x Is Symbol Then
+                    Dim v As Object = Nothing
+                    Vars.TryGetValue(CType(x, Symbol).Name, v)
+                    Return v
+                End If
                 Return x
             End If
             If form.Count = 0 OrElse Not TypeOf form(0) Is Symbol Then Return Nothing
             Dim fn = CType(form(0), Symbol).Name.ToLowerInvariant()
             Select Case fn
                 Case "command", "vl-cmdf", "command-s"
-                    Dim args As New List(Of Object)
-                    For k As Integer = 1 To form.Count - 1 : args.Add(Eval(doc, form(k))) : Next
-                    RunStream(doc, args)
+                    RunStream(doc, Args(doc, form))
                     Return Nothing
+                Case "setq"
+                    Dim last As Object = Nothing
+                    For k As Integer = 1 To form.Count - 2 Step 2
+                        last = Eval(doc, form(k + 1))
+                        Vars(CType(form(k), Symbol).Name) = last
+                    Next
+                    Return last
+                Case "if"
+                    If Eval(doc, form(1)) IsNot Nothing Then Return Eval(doc, form(2))
+                    Return If(form.Count > 3, Eval(doc, form(3)), Nothing)
+                Case "repeat"
+                    Dim n = CInt(Eval(doc, form(1)))
+                    For r As Integer = 1 To n
+                        For k As Integer = 2 To form.Count - 1 : Eval(doc, form(k)) : Next
+                    Next
+                    Return Nothing
+                Case "or"
+                    For k As Integer = 1 To form.Count - 1
+                        If Eval(doc, form(k)) IsNot Nothing Then Return True
+                    Next
+                    Return Nothing
+                Case "and"
+                    For k As Integer = 1 To form.Count - 1
+                        If Eval(doc, form(k)) Is Nothing Then Return Nothing
+                    Next
+                    Return True
+                Case "<", ">", "="
+                    Dim a = Args(doc, form)
+                    Dim c = Convert.ToDouble(a(0)).CompareTo(Convert.ToDouble(a(1)))
+                    If (fn = "<" AndAlso c < 0) OrElse (fn = ">" AndAlso c > 0) OrElse (fn = "=" AndAlso c = 0) Then Return True
+                    Return Nothing
+                Case "/="
+                    Dim a = Args(doc, form)
+                    If Equals(a(0), a(1)) Then Return Nothing
+                    Return True
+                Case "1-"
+                    Return Convert.ToDouble(Eval(doc, form(1))) - 1
+                Case "ssget"
+                    Dim a = Args(doc, form)
+                    Dim filter = TryCast(a(a.Count - 1), List(Of Object))
+                    Dim types As New List(Of Short), values As New List(Of Object)
+                    If filter IsNot Nothing Then
+                        For Each pair As List(Of Object) In filter
+                            types.Add(Convert.ToInt16(pair(0))) : values.Add(pair(pair.Count - 1))
+                        Next
+                    End If
+                    Dim ss As New AcadSelectionSet With {.Doc = doc}
+                    ss.Select(5, Nothing, Nothing, types.ToArray(), values.ToArray())
+                    Return If(ss.Count = 0, Nothing, ss)
+                Case "sslength"
+                    Return CDbl(CType(Eval(doc, form(1)), AcadSelectionSet).Count)
+                Case "ssname"
+                    Dim a = Args(doc, form)
+                    Return CType(a(0), AcadSelectionSet).Items(CInt(a(1)))
+                Case "ssdel"
+                    Dim a = Args(doc, form)
+                    CType(a(1), AcadSelectionSet).Items.Remove(CType(a(0), AcadEntity))
+                    Return a(1)
+                Case "entget", "vlax-ename->vla-object", "cdr"
+                    Return Eval(doc, form(1))
+                Case "assoc"
+                    Dim a = Args(doc, form)
+                    Return CallByName(a(1), If(Convert.ToInt32(a(0)) = 10, "StartPoint", "EndPoint"), CallType.Get)
+                Case "distance"
+                    Dim a = Args(doc, form)
+                    Dim p = Pt3(a(0)), q = Pt3(a(1))
+                    Return Math.Sqrt((p(0) - q(0)) ^ 2 + (p(1) - q(1)) ^ 2)
+                Case "vla-get-length"
+                    Return CDbl(CallByName(Eval(doc, form(1)), "Length", CallType.Get))
                 Case "setvar"
                     Dim v = Eval(doc, form(2))
                     doc.SetVariable(CStr(Eval(doc, form(1))), VarValue(v))
@@ -131,6 +211,20 @@ Namespace CadStandIn
                 Case Else
                     Return Nothing
             End Select
+        End Function
+
+        ''' <summary>The arguments of a form, evaluated; a quoted one (') is taken as written.</summary>
+        Private Function Args(doc As AcadDocument, form As List(Of Object)) As List(Of Object)
+            Dim r As New List(Of Object)
+            Dim k As Integer = 1
+            While k < form.Count
+                If TypeOf form(k) Is Symbol AndAlso CType(form(k), Symbol).Name = "'" AndAlso k + 1 < form.Count Then
+                    r.Add(form(k + 1)) : k += 2
+                Else
+                    r.Add(Eval(doc, form(k))) : k += 1
+                End If
+            End While
+            Return r
         End Function
 
         Private Function VarValue(v As Object) As Object
@@ -174,8 +268,69 @@ Namespace CadStandIn
                         PsetupIn(doc, file, pattern)
                     Case "QSAVE"
                         If doc.Titled Then doc.Save()
+                    Case "COPYTOLAYER"
+                        Dim ss = TryCast(nextArg(), AcadSelectionSet)
+                        nextArg()
+                        Dim layer = Str(nextArg())
+                        If ss IsNot Nothing Then
+                            For Each e In ss.Items.ToArray()
+                                CType(e.Copy(), AcadEntity).Layer = layer
+                            Next
+                        End If
+                    Case "PEDIT"
+                        If Str(nextArg()).TrimStart("_"c).StartsWith("M", StringComparison.OrdinalIgnoreCase) Then
+                            Dim ss = TryCast(nextArg(), AcadSelectionSet)
+                            nextArg() : nextArg()
+                            Dim fuzz = Convert.ToDouble(nextArg(), Globalization.CultureInfo.InvariantCulture)
+                            If ss IsNot Nothing Then JoinSegments(ss.Items.ToArray(), fuzz)
+                        End If
                 End Select
                 i += 1
+            End While
+        End Sub
+
+        ''' <summary>PEDIT Multiple Join: chains of segments meeting end to end become one polyline each.</summary>
+        Private Sub JoinSegments(ents As AcadEntity(), fuzz As Double)
+            Dim segs As New List(Of KeyValuePair(Of AcadEntity, Double()()))
+            For Each e In ents
+                If TypeOf e Is AcadLine Then
+                    segs.Add(New KeyValuePair(Of AcadEntity, Double()())(e, {CType(e, AcadLine).SP, CType(e, AcadLine).EP}))
+                ElseIf TypeOf e Is AcadLWPolyline AndAlso CType(e, AcadLWPolyline).Verts.Count = 2 AndAlso Not CType(e, AcadLWPolyline).IsClosed Then
+                    segs.Add(New KeyValuePair(Of AcadEntity, Double()())(e, CType(e, AcadLWPolyline).Verts.ToArray()))
+                End If
+            Next
+            Dim near = Function(a As Double(), b As Double()) Math.Abs(a(0) - b(0)) <= fuzz AndAlso Math.Abs(a(1) - b(1)) <= fuzz
+            While segs.Count > 0
+                Dim first = segs(0).Key
+                Dim pts As New List(Of Double()) From {segs(0).Value(0), segs(0).Value(1)}
+                segs.RemoveAt(0)
+                Dim grown = True
+                While grown
+                    grown = False
+                    For k As Integer = 0 To segs.Count - 1
+                        Dim a = segs(k).Value(0), b = segs(k).Value(1)
+                        If near(a, pts(pts.Count - 1)) Then
+                            pts.Add(b)
+                        ElseIf near(b, pts(pts.Count - 1)) Then
+                            pts.Add(a)
+                        Else
+                            Continue For
+                        End If
+                        segs(k).Key.Delete()
+                        segs.RemoveAt(k)
+                        grown = True
+                        Exit For
+                    Next
+                End While
+                Dim closed = pts.Count > 3 AndAlso near(pts(0), pts(pts.Count - 1))
+                If closed Then pts.RemoveAt(pts.Count - 1)
+                Dim flat As New List(Of Double)
+                For Each p In pts : flat.Add(p(0)) : flat.Add(p(1)) : Next
+                Dim blk = CType(first.OwnerObj, AcadBlock)
+                Dim pl = CType(blk.AddLightWeightPolyline(flat.ToArray()), AcadLWPolyline)
+                pl.Layer = first.Layer
+                pl.IsClosed = closed
+                first.Delete()
             End While
         End Sub
 

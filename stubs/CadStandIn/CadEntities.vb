@@ -1030,6 +1030,12 @@ Namespace CadStandIn
         Public Sub SetAnnotationScales(scales As Object)
             AnnoScales = scales
         End Sub
+        ''' <summary>69 = viewport ID: 1 is the layout's own paper viewport (not held here), so the viewports of a layout count from 2.</summary>
+        Friend Overrides Function DxfValues(code As Integer) As List(Of Object)
+            Dim blk = TryCast(OwnerObj, AcadBlock)
+            If code = 69 AndAlso blk IsNot Nothing Then Return New List(Of Object) From {2 + blk.Entities.OfType(Of AcadPViewport)().ToList().IndexOf(Me)}
+            Return MyBase.DxfValues(code)
+        End Function
         Friend Overrides Function Shapes() As List(Of Shape)
             Return New List(Of Shape) From {RectShape(C(0) - Width / 2, C(1) - Height / 2, C(0) + Width / 2, C(1) + Height / 2, False)}
         End Function

@@ -325,8 +325,8 @@ Namespace CadStandIn
         Private Sub ReadSettings(s As PlotSettingsBase, kv As Dictionary(Of String, String))
             For Each p In kv
                 Select Case p.Key
-                    Case "device" : s.ConfigName = p.Value
-                    Case "media" : s.CanonicalMediaName = p.Value
+                    Case "device" : s.m_Config = p.Value
+                    Case "media" : s.m_Media = p.Value
                     Case "style" : s.StyleSheet = p.Value
                     Case "plottype" : s.PlotType = CInt(ParseD(p.Value))
                     Case "rotation" : s.PlotRotation = CInt(ParseD(p.Value))

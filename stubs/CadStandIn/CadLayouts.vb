@@ -12,8 +12,40 @@ Namespace CadStandIn
     Public MustInherit Class PlotSettingsBase
         Inherits AcadObject
         Public Name As String = ""
-        Public ConfigName As String = "None"
-        Public CanonicalMediaName As String = "none_user_media"
+        Friend m_Config As String = "None"
+        Friend m_Media As String = "none_user_media"
+        ''' <summary>The plot device: "None" or an installed plotter (AcadApplication.Plotters); anything else is an error.
+        ''' A medium the new device lacks is replaced by the device's first medium.</summary>
+        Public Property ConfigName As String
+            Get
+                Return m_Config
+            End Get
+            Set(value As String)
+                If String.Equals(value, "None", StringComparison.OrdinalIgnoreCase) Then
+                    m_Config = "None" : m_Media = "none_user_media" : Return
+                End If
+                Dim p = PlotterInfo.Find(value)
+                If p Is Nothing Then Throw New COMException("Invalid input: unknown plot device " & value, -2145386493)
+                m_Config = p.Name
+                If p.FindMedia(m_Media) Is Nothing AndAlso p.Media.Count > 0 Then m_Media = p.Media(0).Canonical
+            End Set
+        End Property
+        ''' <summary>Canonical medium name; it must be one of the device's media (unchecked for "None").</summary>
+        Public Property CanonicalMediaName As String
+            Get
+                Return m_Media
+            End Get
+            Set(value As String)
+                Dim p = Plotter
+                If p IsNot Nothing Then
+                    Dim m = p.FindMedia(value)
+                    If m Is Nothing Then Throw New COMException("Invalid input: medium " & value & " is not offered by " & p.Name, -2145386493)
+                    m_Media = m.Canonical
+                Else
+                    m_Media = value
+                End If
+            End Set
+        End Property
         Public PlotType As Integer = 5
         Public PaperUnits As Integer = 1
         Public PlotRotation As Integer
@@ -43,7 +75,7 @@ Namespace CadStandIn
         Public Sub CopyFrom(pPlotConfig As Object)
             Dim s = CType(pPlotConfig, PlotSettingsBase)
             If s Is Me Then Return
-            ConfigName = s.ConfigName : CanonicalMediaName = s.CanonicalMediaName : PlotType = s.PlotType
+            m_Config = s.m_Config : m_Media = s.m_Media : PlotType = s.PlotType
             PaperUnits = s.PaperUnits : PlotRotation = s.PlotRotation : PlotOrigin = Dbl(s.PlotOrigin)
             PlotWithPlotStyles = s.PlotWithPlotStyles : PlotHidden = s.PlotHidden : CenterPlot = s.CenterPlot
             StyleSheet = s.StyleSheet : PlotViewportsFirst = s.PlotViewportsFirst : ScaleLineweights = s.ScaleLineweights
@@ -471,6 +503,14 @@ Namespace CadStandIn
                     pdf.AddMedia("ISO_full_bleed_" & a & "_(" & dims & "_MM)", "ISO full bleed " & a & " (" & dimsL & " MM)", pair(0), pair(1), 0)
                     pdf.AddMedia("ISO_" & a & "_(" & dims & "_MM)", "ISO " & a & " (" & dimsL & " MM)", pair(0), pair(1), 5)
                 Next
+            Next
+            ' User-defined sizes named like the program's default sheet templates (a pc3 carrying custom sizes).
+            For Each u In New String() {"A0 1189 841", "A0x2 1682 1189", "A0x3 2523 1189", "A1 841 594", "A1x3 1783 841", "A1x4 2378 841",
+                                        "A2 594 420", "A2x3 1261 594", "A2x4 1682 594", "A2x5 2102 594", "A3 420 297", "A3x3 891 420",
+                                        "A3x4 1189 420", "A3x5 1486 420", "A3x6 1783 420", "A3x7 2080 420", "A4 297 210", "A4x3 630 297",
+                                        "A4x4 841 297", "A4x5 1051 297", "A4x6 1261 297", "A4x7 1471 297", "A4x8 1682 297", "A4x9 1892 297"}
+                Dim f = u.Split(" "c)
+                pdf.AddMedia(f(0), f(0), ParseD(f(1)), ParseD(f(2)), 0)
             Next
             ' User-defined sizes named like the program's default sheet templates (a pc3 carrying custom sizes).
             For Each u In New String() {"A0 1189 841", "A0x2 1682 1189", "A0x3 2523 1189", "A1 841 594", "A1x3 1783 841", "A1x4 2378 841",

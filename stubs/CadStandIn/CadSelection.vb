@@ -1,6 +1,6 @@
 ' STAND-IN for the CAD application ("AutoCAD.Application" ProgID), written for this project.
 ' Selection sets and the DXF group-code filters: 0 type (wildcards, comma lists), 2 block name,
-' 8 layer, 60 visibility, 66 attributes follow, 67 paper/model, 70 flags, 90 vertex count,
+' 8 layer, 60 visibility, 66 attributes follow, 67 paper/model, 69 viewport ID, 70 flags, 90 vertex count,
 ' 410 layout name, 1001 xdata application, other codes given in the file; -4 "<OR" "OR>" "<AND"
 ' "AND>" "<NOT" "NOT>" "<XOR" "XOR>" and the relational operators (= != /= <> < <= > >= *).
 Imports System.Collections

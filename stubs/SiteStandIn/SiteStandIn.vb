@@ -16,7 +16,7 @@ Namespace SiteStandIn
 
         Public Shared ReadOnly Property Certificate As X509Certificate2
             Get
-                Return New X509Certificate2(Path.Combine(Path.GetDirectoryName(GetType(Site).Assembly.Location), "localhost.pfx"), "")
+                Return New X509Certificate2(Path.Combine(Path.GetDirectoryName(New Uri(GetType(Site).Assembly.CodeBase).LocalPath), "localhost.pfx"), "")
             End Get
         End Property
 

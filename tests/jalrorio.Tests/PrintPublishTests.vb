@@ -1,54 +1,230 @@
 Imports CadStandIn
 Imports Xunit
 
+' Jobs 30-37: printing, publishing, batch and folder printing, the sheet counter and the actions.
 Public Class PrintPublishTests
 
-    ' Two A3 frames in model space, each with a title-block text.
-    Private Shared Function MakeDrawing(name As String) As String
-        Dim dir = Path.Combine(Path.GetTempPath(), "tprint")
+    Private Shared ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "tprint")
+
+    ''' <summary>Writes a drawing with two A3 frames (handles 1A and 2A) in model space.</summary>
+    Private Shared Function MakeDrawing(dir As String, name As String) As String
         Directory.CreateDirectory(dir)
         Dim f = Path.Combine(dir, name)
-        File.WriteAllText(f, "LAYER name=Frames" & vbLf &
-            "LWPOLYLINE layer=Frames closed=1 pts=0,0;420,0;420,297;0,297" & vbLf &
-            "TEXT pt=300,30 h=5 text=""Sheet 1""" & vbLf &
-            "LWPOLYLINE layer=Frames closed=1 pts=500,0;920,0;920,297;500,297" & vbLf &
-            "TEXT pt=800,30 h=5 text=""Sheet 2""" & vbLf)
+        File.WriteAllText(f, "LWPOLYLINE handle=1A closed=1 pts=0,0;420,0;420,297;0,297" & vbLf &
+                             "LWPOLYLINE handle=2A closed=1 pts=500,0;920,0;920,297;500,297" & vbLf)
         Return f
     End Function
 
-    ' The A3 template of the AutoCAD set; the sizes the search matches come from ShablonTabl.ini,
-    ' which Mono cannot read, so they are given as GetMinRazmerVsehShablonov leaves them without it.
-    Private Shared Sub SetTemplates()
+    ''' <summary>Starts the program and the CAD stand-in with no drawing open, and sets the AutoCAD
+    ''' template set (A3 to "DWG To PDF.pc3"), so found frames get the Print mark.</summary>
+    Private Shared Function StartCad() As Object
         StartProgram()
-        AcadApplication.Reset()
-        ProverkaSpisokPrinterov = True
+        ' The runner shadow-copies the program; its shipped Template folder lies beside the original.
+        MeFolderPath = Path.GetDirectoryName(New Uri(GetType(StartDLL).Assembly.CodeBase).LocalPath)
+        Dim App As Object = DLLKDM.GetObjectCAD("AutoCAD.Application")
+        If App Is Nothing Then App = DLLKDM.CreateObjectCAD("AutoCAD.Application")
+        App.Documents.Close()
+        GetAllParamPrinterPerviZapusk()
         FormShablonModul.SetTablicaAutoCAD()
-        File.Delete(Path.Combine(PutPapkaSaveOpenINI, NameIniFileShablonTablIni))
-        RazmerDlinaVsehShablonov = {420 + 297}
-        MinRazmerVsehShablonov = 297 - 5
-        DopuskShablonov = 5
+        AcadApplication.Reset()
         FormPrint.Check_DobavitVtablicu.Checked = False
-        FormPrint.Text_PrintCopy.Text = "1"
         FormPrint.Check_DeystvieStart.Checked = False
+        FormPrint.Text_PrintCopy.Text = "1"
+        Return App
+    End Function
+
+    ''' <summary>Opens a two-frame drawing and finds its frames, as "Find all" does.</summary>
+    Private Shared Function FindInNewDrawing(name As String) As Object
+        Dim App = StartCad()
+        Dim Doc = App.Documents.Open(MakeDrawing(Folder, name))
+        SubSelectAll()
+        Assert.Equal(2, FormPrint.Print1Tablica.RowCount)
+        AcadApplication.Reset()
+        Return Doc
+    End Function
+
+    Private Shared Sub RestoreTemplates()
+        FormShablonModul.GetActivTablicaShablonIni(FormShablon.Combo_Shabloni.Text)
     End Sub
 
-    ' Job 30: print the marked sheets of a searched drawing.
+    Private Shared Function Windows() As List(Of String)
+        Return AcadApplication.Plots.Select(Function(p) p.WindowMin(0) & "," & p.WindowMax(0)).ToList()
+    End Function
+
+    ' Job 30 rules: only ticked rows print, once per copy; with none ticked nothing prints and a message says so.
     <Fact>
-    Public Sub PrintMarkedSheets()
-        SetTemplates()
-        Assert.True(GetCADPodklusen(False))
-        AppCAD.Documents.Open(MakeDrawing("print30.dwg"))
-        SubSelectAll()
-        Dim t = FormPrint.Print1Tablica
-        Dim s = ""
-        For r = 0 To t.RowCount - 1
-            For c = 0 To t.ColumnCount - 1
-                s &= t.Columns(c).Name & "=" & CStr(t.Item(c, r).Value) & "|"
+    Public Sub PrintTakesTickedRowsOncePerCopy()
+        FindInNewDrawing("copies.dwg")
+        Try
+            FormPrint.Print1Tablica.Item(StolbecPechatIliNet, 0).Value = False
+            FormPrint.Text_PrintCopy.Text = "2"
+            FormPrint.Mnu_Print.PerformClick()
+            Assert.Equal({"500,920", "500,920"}, Windows())
+            Assert.All(AcadApplication.Plots, Sub(p) Assert.Equal("DWG To PDF.pc3", p.Device))
+
+            AcadApplication.Reset()
+            Messages.Clear()
+            FormPrint.Print1Tablica.Item(StolbecPechatIliNet, 1).Value = False
+            FormPrint.Mnu_Print.PerformClick()
+            Assert.Empty(AcadApplication.Plots)
+            Assert.Contains(Messages, Function(m) m.Contains(MSGNotOtmechenihFormatov))
+        Finally
+            FormPrint.Text_PrintCopy.Text = "1"
+            RestoreTemplates()
+        End Try
+    End Sub
+
+    ' Job 31: publish the marked sheets to the printer through a DSD file.
+    <Fact>
+    Public Sub PublishToPrinterPlotsEveryMarkedSheet()
+        FindInNewDrawing("dsd.dwg")
+        Try
+            SubPublishPrinter()
+            Assert.True(File.Exists(Path.Combine(PutPapkaSaveOpenINI, "PrintPUBLISH.dsd")))
+            Assert.Contains(AcadApplication.Commands, Function(c) c.Contains("-PUBLISH"))
+            Assert.Equal({"0,420", "500,920"}, Windows())
+        Finally
+            RestoreTemplates()
+        End Try
+    End Sub
+
+    ' Job 32: publish the marked sheets to PDF.
+    <Fact>
+    Public Sub PublishToPdfWritesAFilePerSheet()
+        FindInNewDrawing("pdf.dwg")
+        Try
+            FormPrint.Mnu_PublishPDF.PerformClick()
+            Assert.Equal({"0,420", "500,920"}, Windows())
+            ' By default the sheets of one drawing go to one PDF named after the drawing.
+            Dim Pdf = AcadApplication.Plots.Select(Function(p) p.FileName).Distinct().Single()
+            Assert.True(File.Exists(Pdf))
+            Assert.StartsWith(Path.Combine(Folder, "pdf-Model"), Pdf)
+        Finally
+            RestoreTemplates()
+        End Try
+    End Sub
+
+    ' Job 33: the quick settings window shows the PDF-publish settings and edits them.
+    <Fact>
+    Public Sub QuickPdfSettingsEditThePublishSettings()
+        StartProgram()
+        Dim Setting = ParamFormNastrPrintPUBLISH.Settings.Text_StrokaNameFile
+        Dim Old = Setting.Value
+        Dim Frm As New FormTempMiniNastrPublishPDF
+        Try
+            Setting.Value = "20-10"
+            Frm.Show(FormPrint)
+            Dim Inner = Frm.Panel_Parent.Controls.OfType(Of FormTempNastrPrintPUBLISH)().Single()
+            Assert.Equal("20-10", Inner.Text_StrokaNameFile.Text)
+            ' Save stops at the licence library check; this is what it does after it.
+            Inner.Text_StrokaNameFile.Text = "30-10"
+            SetFormControlsToNastr(ParamFormNastrPrintPUBLISH, Inner)
+            Assert.Equal("30-10", Setting.Value)
+        Finally
+            Setting.Value = Old
+            Frm.Dispose()
+        End Try
+    End Sub
+
+    ' Job 36: the counter adds the printed sheets to the total and to today's count, shown by the viewer.
+    <Fact>
+    Public Sub PrintedSheetsAreCounted()
+        FindInNewDrawing("count.dwg")
+        Dim Ini = Path.Combine(PutPapkaSaveOpenINI, "ListLogPrint.ini")
+        Try
+            Dim All = CInt(torvolio.INI.IniGetString(Ini, "Print", "All", "0"))
+            ' A count kept on an earlier day starts again from zero.
+            torvolio.INI.IniSetString(Ini, "Print", "Date", New Date(2000, 1, 1).ToString())
+            torvolio.INI.IniSetString(Ini, "Print", "Day", "7")
+            SubStartPrint()
+            Assert.Equal(2, AcadApplication.Plots.Count)
+            Assert.Equal(CStr(All + 2), torvolio.INI.IniGetString(Ini, "Print", "All", "0"))
+            Assert.Equal("2", torvolio.INI.IniGetString(Ini, "Print", "Day", "0"))
+            Messages.Clear()
+            SubPoluchitLogPUBLISH()
+            Assert.Contains(Messages, Function(m) m.Contains(Lang_SegodniaOtpravlenoNaPrinter & " 2 "))
+        Finally
+            RestoreTemplates()
+        End Try
+    End Sub
+
+    ' Job 34 (issue 7): a list of two drawing files printed from the batch window.
+    <Fact>
+    Public Sub BatchPrintPrintsEveryFrameOfEveryFile()
+        Dim App = StartCad()
+        Dim Frm As New FormTempAutoPrint
+        Try
+            Frm.Show(FormPrint)
+            For Each Name In {"batch1.dwg", "batch2.dwg"}
+                Frm.Tablica.Rows.Add(Name, MakeDrawing(Folder, Name))
             Next
-            s &= vbLf
-        Next
-        FormPrint.Button_Print.PerformClick()
-        Dim p = String.Join(vbLf, AcadApplication.Plots.Select(Function(x) x.ToString()))
-        Assert.True(False, s & vbLf & p & vbLf & String.Join(vbLf, Messages))
+            Frm.Button_Print.PerformClick()
+            Assert.Equal({"batch1.dwg", "batch1.dwg", "batch2.dwg", "batch2.dwg"}, AcadApplication.Plots.Select(Function(p) p.Document))
+            Assert.Equal(Drawing.Color.PaleGreen, Frm.Tablica.Rows(1).DefaultCellStyle.BackColor)
+            Assert.Equal(0, CInt(App.Documents.Count))
+            Assert.False(FormAutoPrintModulPrint.StartAutoPrint)
+        Finally
+            Frm.Dispose()
+            RestoreTemplates()
+        End Try
+    End Sub
+
+    ' Job 35 (issue 7): a drawing put in the watched folder is printed on the timer and moved aside.
+    <Fact>
+    Public Sub WatchedFolderPrintsANewDrawingOnTheTimer()
+        StartCad()
+        Dim Dir = Path.Combine(Folder, "watch")
+        If Directory.Exists(Dir) Then Directory.Delete(Dir, True)
+        Dim Src = MakeDrawing(Dir, "new.dwg")
+        With ParamFormNastrAutoFolderPrint.Settings
+            Dim Old = { .Text_PutFolderPrint.Value, .Text_PeriodProverka.Value}
+            Dim OldShow = .Check_ShowFormAutoFolderPrint.Value
+            Try
+                .Text_PutFolderPrint.Value = Dir
+                .Text_PeriodProverka.Value = "1"
+                .Check_ShowFormAutoFolderPrint.Value = False
+                FormPrint.Check_AutoFolderPrint.Checked = True
+                Dim Till = Date.Now.AddSeconds(10)
+                While AcadApplication.Plots.Count < 2 AndAlso Date.Now < Till
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(20)
+                End While
+                FormPrint.Check_AutoFolderPrint.Checked = False
+                Assert.Equal(2, AcadApplication.Plots.Count)
+                Assert.False(File.Exists(Src))
+                Assert.Single(Directory.GetFiles(Dir, "new.dwg", SearchOption.AllDirectories))
+            Finally
+                FormPrint.Check_AutoFolderPrint.Checked = False
+                .Text_PutFolderPrint.Value = Old(0)
+                .Text_PeriodProverka.Value = Old(1)
+                .Check_ShowFormAutoFolderPrint.Value = OldShow
+                RestoreTemplates()
+            End Try
+        End With
+    End Sub
+
+    ' Job 37 (issue 9): a command set in the actions window runs before the search.
+    <Fact>
+    Public Sub ActionCommandRunsBeforeTheSearch()
+        Dim App = StartCad()
+        App.Documents.Open(MakeDrawing(Folder, "actions.dwg"))
+        Dim Frm As New FormTempDeystvie
+        Try
+            Frm.Show(FormPrint)
+            Frm.Check_StartPeredPoisk.Checked = True
+            Frm.Control_DeystviePeredPoisk.Check_PeredPoiskComStr.Checked = True
+            Frm.Control_DeystviePeredPoisk.Text_PeredPoiskComStrText.Text = "_ZOOM _E"
+            ' Save stops at the licence library check; this is what it does after it.
+            SetFormControlsToNastr(ParamFormDeystvie, Frm)
+            FormPrint.Check_DeystvieStart.Checked = True
+            SubSelectAll()
+            Assert.Contains(AcadApplication.Commands, Function(c) c.StartsWith("(command ""_ZOOM""""_E"")"))
+            Assert.Equal(2, FormPrint.Print1Tablica.RowCount)
+        Finally
+            FormPrint.Check_DeystvieStart.Checked = False
+            Frm.Button_Default.PerformClick()
+            Frm.Dispose()
+            RestoreTemplates()
+        End Try
     End Sub
 End Class

@@ -19,6 +19,11 @@ Public Module ProgramFixture
     Public Sub StartProgram()
         If Started Then Return
         Started = True
+        ' Fonts are set up here on the test's thread before the program's splash and worker threads
+        ' draw: Mono's font library is not safe to set up from two threads at once.
+        Using Warm As New Form
+            TextRenderer.MeasureText("Revers", Warm.Font)
+        End Using
         Dim Watcher As New Thread(AddressOf CloseModalWindows) With {.IsBackground = True}
         Watcher.Start()
         ProvStartPDF = True

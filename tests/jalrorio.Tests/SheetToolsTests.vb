@@ -1,106 +1,385 @@
-Imports Xunit
+Imports System.Reflection
 Imports CadStandIn
+Imports ClosedXML.Excel
+Imports Xunit
 
+' Jobs 38-42 and 44-50: the tool windows that work on the table of found frames.
 Public Class SheetToolsTests
-    Private Const Drawing As String =
-        "LAYER name=Frames" & vbLf &
-        "BLOCK name=STAMP base=0,0" & vbLf &
-        "LWPOLYLINE closed=1 pts=0,0;185,0;185,55;0,55" & vbLf &
-        "ATTDEF tag=NAME pt=70,30 h=5 text=""""" & vbLf &
-        "ENDBLOCK" & vbLf &
-        "SPACE name=Model" & vbLf &
-        "LWPOLYLINE handle=1A layer=Frames closed=1 pts=0,0;420,0;420,297;0,297" & vbLf &
-        "TEXT handle=1B pt=300,30 h=5 text=""Plan of floor 1""" & vbLf &
-        "LWPOLYLINE handle=2A layer=Frames closed=1 pts=500,0;920,0;920,297;500,297" & vbLf &
-        "INSERT handle=2B name=STAMP pt=735,0" & vbLf &
-        "ATTRIB tag=NAME pt=805,30 h=5 text=""Plan of floor 2""" & vbLf
 
-    Private Shared Function FindFrames(text As String) As String
+    ' Two A3 frames in model space, each with a form-3 title block holding the name and the sheet
+    ' number where the form-3 settings look for them; the second title block is the block STAMP
+    ' with one attribute.
+    Private Shared ReadOnly Drawing As String = String.Join(vbLf, {
+        "LAYER name=Frames",
+        "BLOCK name=STAMP base=0,0", "LWPOLYLINE closed=1 pts=0,0;185,0;185,55;0,55",
+        "ATTDEF tag=CODE pt=100,45 h=3 text=""""", "ENDBLOCK",
+        "LWPOLYLINE handle=1A layer=Frames closed=1 pts=0,0;420,0;420,297;0,297",
+        "LWPOLYLINE handle=1B closed=1 pts=230,5;415,5;415,60;230,60",
+        "TEXT handle=1C pt=320,10 h=5 text=""Plan of floor 1""", "TEXT handle=1D pt=386,23 h=3 text=7",
+        "LWPOLYLINE handle=2A layer=Frames closed=1 pts=500,0;920,0;920,297;500,297",
+        "INSERT handle=2B name=STAMP pt=730,5", "ATTRIB tag=CODE pt=830,50 h=3 text=old",
+        "TEXT handle=2C pt=820,10 h=5 text=""Plan of floor 2""", "TEXT handle=2D pt=886,23 h=3 text=8"})
+
+    Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+
+    ''' <summary>Opens the drawing in the CAD stand-in as the only one and finds its frames with
+    ''' the main window's "find all"; returns the drawing's folder.</summary>
+    Private Shared Function FindFrames() As String
         StartProgram()
-        Dim dir = Path.Combine(Path.GetTempPath(), "ttools_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(dir)
-        Dim file = Path.Combine(dir, "plan.dwg")
-        IO.File.WriteAllText(file, text)
-        Dim app = DLLKDM.GetObjectCAD("AutoCAD.Application")
-        If app Is Nothing Then app = DLLKDM.CreateObjectCAD("AutoCAD.Application")
-        app.Documents.Close()
-        app.Documents.Open(file)
-        FormPrint.Combo_VersiaCAD.Text = "AutoCAD"
-        FormPrint.Combo_NomerAutoCAD.Text = "Auto"
+        AcadApplication.Reset()
+        Dim Dir = Path.Combine(Path.GetTempPath(), "ttools_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Dir)
+        File.WriteAllText(Path.Combine(Dir, "plan.dwg"), Drawing)
+        Dim App = DLLKDM.GetObjectCAD("AutoCAD.Application")
+        If App Is Nothing Then App = DLLKDM.CreateObjectCAD("AutoCAD.Application")
+        App.Documents.Close()
+        App.Documents.Open(Path.Combine(Dir, "plan.dwg"))
+        ' The first-start printer scan resets the templates; it is done before the search.
+        GetAllParamPrinterPerviZapusk()
         FormPrint.Check_DobavitVtablicu.Checked = False
-        SubSelectAll()
-        Return dir
+        FormPrint.Button_NaitiFormati.PerformClick()
+        Assert.Equal(2, FormPrint.Print1Tablica.RowCount)
+        Return Dir
     End Function
 
-    Private Shared Sub Run(target As Object, name As String)
-        target.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public).Invoke(target, New Object() {Nothing, EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
-
+    ''' <summary>Opens a tool window as the main window's button does.</summary>
     Private Shared Function OpenTool(Of T As Form)(buttonName As String) As T
-        GetType(FormTempPrint).GetMethod("SelectButton", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(FormPrint, New Object() {buttonName})
+        GetType(FormTempPrint).GetMethod("SelectButton", Flags).Invoke(FormPrint, New Object() {buttonName})
         Application.DoEvents()
         Return FormPrint.OwnedForms.OfType(Of T)().LastOrDefault()
     End Function
 
-    <Fact>
-    Public Sub Scratch2()
-        Dim dir = FindFrames(Drawing)
-        FormPrint.Print1Tablica(6, 0).Value = "1" : FormPrint.Print1Tablica(13, 0).Value = "Plan of floor 1"
-        FormPrint.Print1Tablica(6, 1).Value = "2" : FormPrint.Print1Tablica(13, 1).Value = "Plan of floor 2"
-        Dim f = OpenTool(Of FormTempVedomost)("Button_Vedomost")
-        Dim s As New Text.StringBuilder
-        s.AppendLine("form=" & (f IsNot Nothing))
-        For Each r As DataGridViewRow In f.Tablica.Rows
-            For Each c As DataGridViewCell In r.Cells
-                s.Append(c.ColumnIndex & "=" & Convert.ToString(c.Value) & "|")
-            Next
-            s.AppendLine()
-        Next
-        AcadApplication.EnqueuePoint(1000, 0)
-        Run(f, "Button_Vstavit_Click")
-        For Each e In ThisDrawing.ModelSpace
-            s.AppendLine(TypeName(e))
-            If TypeOf e Is AcadTable Then
-                For r = 0 To e.Rows - 1
-                    For c = 0 To e.Columns - 1
-                        s.Append(e.GetText(r, c) & "|")
-                    Next
-                    s.AppendLine()
-                Next
-            End If
-        Next
-        Dim cwd = Environment.CurrentDirectory
-        Environment.CurrentDirectory = dir
-        Answers.Enqueue(DialogResult.OK)
-        Run(f, "Button_ExportExcel_Click")
-        Environment.CurrentDirectory = cwd
-        s.AppendLine(String.Join(",", Directory.GetFiles(dir)))
-        s.AppendLine(String.Join(vbLf, Messages))
-        f.Close()
-        s.AppendLine("enabled=" & FormPrint.Enabled)
-        IO.File.WriteAllText("/tmp/ttools/scratch2.txt", s.ToString())
+    ''' <summary>Runs a click handler of a form (PerformClick does nothing on hidden controls).</summary>
+    Private Shared Sub Click(target As Object, handler As String)
+        target.GetType().GetMethod(handler, Flags).Invoke(target, New Object() {Nothing, EventArgs.Empty})
+        Application.DoEvents()
     End Sub
 
+    Private Shared Function ModelTexts() As List(Of String)
+        Dim Res As New List(Of String)
+        For Each e In ThisDrawing.ModelSpace
+            If TypeOf e Is AcadText OrElse TypeOf e Is AcadMText Then Res.Add(e.TextString)
+        Next
+        Return Res
+    End Function
+
+    Private Shared Function LayoutNames() As List(Of String)
+        Dim Res As New List(Of String)
+        For Each l In ThisDrawing.Layouts
+            If l.Name <> "Model" Then Res.Add(l.Name)
+        Next
+        Return Res
+    End Function
+
+    ''' <summary>Runs act, answering its file dialog with file and closing any other modal window.
+    ''' The fixture's watcher waits on Messages meanwhile, so it cannot cancel the dialog first.</summary>
+    Private Shared Sub WithFileDialog(file As String, act As Action)
+        Dim Answer As EventHandler =
+            Sub(sender, e)
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If Not f.Modal Then Continue For
+                    Dim Dialog = TryCast(f.GetType().GetField("owner", Flags)?.GetValue(f), FileDialog)
+                    Messages.Add(f.Text & ": " & f.GetType().Name)
+                    If Dialog Is Nothing Then
+                        f.Close()
+                    Else
+                        CType(GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(Dialog), ComboBox).Text = file
+                        GetType(FileDialog).GetMethod("OnClickOpenSaveButton", Flags).Invoke(Dialog, New Object() {Nothing, EventArgs.Empty})
+                    End If
+                Next
+            End Sub
+        SyncLock Messages
+            AddHandler Application.Idle, Answer
+            Try
+                act()
+            Finally
+                RemoveHandler Application.Idle, Answer
+            End Try
+        End SyncLock
+    End Sub
+
+    ' Job 38: the register of the found sheets, inserted as a CAD table and written to Excel.
     <Fact>
-    Public Sub Scratch()
-        FindFrames(Drawing)
-        Dim t = FormPrint.Print1Tablica
-        Dim s As New Text.StringBuilder
-        For Each c As DataGridViewColumn In t.Columns
-            s.Append(c.Index & ":" & c.Name & "|")
-        Next
-        s.AppendLine()
-        For Each r As DataGridViewRow In t.Rows
-            For Each c As DataGridViewCell In r.Cells
-                s.Append(c.ColumnIndex & "=" & Convert.ToString(c.Value) & "|")
+    Public Sub RegisterIsInsertedAsACadTableAndExportedToExcel()
+        Dim Dir = FindFrames()
+        Dim Frm = OpenTool(Of FormTempVedomost)("Button_Vedomost")
+        Try
+            Assert.Equal({"7", "Plan of floor 1", "8", "Plan of floor 2"},
+                         {Frm.Tablica(0, 0).Value, Frm.Tablica(1, 0).Value, Frm.Tablica(0, 1).Value, Frm.Tablica(1, 1).Value})
+            AcadApplication.EnqueuePoint(1000, 0)
+            Click(Frm, "Button_Vstavit_Click")
+            Dim Tb As AcadTable = Nothing
+            For Each e In ThisDrawing.ModelSpace
+                If TypeOf e Is AcadTable Then Tb = e
             Next
-            s.AppendLine()
+            Assert.NotNull(Tb)
+            Assert.Equal(New Double() {1000, 0, 0}, CType(Tb.InsertionPoint, Double()))
+            Assert.Equal({Frm.Text_Nazvanie.Text, Frm.Text_StolbecName.Text, "7", "Plan of floor 1", "8", "Plan of floor 2"},
+                         {Tb.GetText(0, 0), Tb.GetText(1, 1), Tb.GetText(2, 0), Tb.GetText(2, 1), Tb.GetText(3, 0), Tb.GetText(3, 1)})
+            Assert.Equal(4, Tb.Rows)
+
+            Dim Xlsx = Path.Combine(Dir, "register.xlsx")
+            WithFileDialog(Xlsx, Sub() Click(Frm, "Button_ExportExcel_Click"))
+            Using Wb As New XLWorkbook(Xlsx)
+                Dim Ws = Wb.Worksheet("Vedomost")
+                Assert.Equal(Frm.Text_Nazvanie.Text, Ws.Cell(1, 1).GetString())
+                Assert.Equal({7.0, 8.0}, {Ws.Cell(3, 1).GetDouble(), Ws.Cell(4, 1).GetDouble()})
+                Assert.Equal({"Plan of floor 1", "Plan of floor 2"}, {Ws.Cell(3, 2).GetString(), Ws.Cell(4, 2).GetString()})
+            End Using
+        Finally
+            Frm.Close()
+        End Try
+    End Sub
+
+    ' Job 38 rule: rows without a name are left out unless "rows without name" is checked.
+    <Fact>
+    Public Sub RegisterDropsRowsWithoutANameUnlessAsked()
+        FindFrames()
+        FormPrint.Print1Tablica(StolbecNaimenovanie, 1).Value = ""
+        Dim Frm = OpenTool(Of FormTempVedomost)("Button_Vedomost")
+        Try
+            Frm.Check_UchetVseh.Checked = False
+            Frm.Check_UchetBezNaimenovania.Checked = False
+            Assert.Equal(1, Frm.Tablica.RowCount)
+            Frm.Check_UchetBezNaimenovania.Checked = True
+            Assert.Equal(2, Frm.Tablica.RowCount)
+            Assert.Equal("8", Frm.Tablica(0, 1).Value)
+        Finally
+            Frm.Close()
+        End Try
+    End Sub
+
+    ' Job 38, harmless mistake: on an empty sheet table the button only says there is nothing to do.
+    <Fact>
+    Public Sub RegisterOnAnEmptyTableOnlyWarns()
+        StartProgram()
+        FormPrint.Print1Tablica.Rows.Clear()
+        SyncLock Messages
+            Messages.Clear()
+        End SyncLock
+        Assert.Null(OpenTool(Of FormTempVedomost)("Button_Vedomost"))
+        Assert.Contains(Messages, Function(m) m.Contains(Lang_NoObjectsToProcess))
+        Assert.True(FormPrint.Enabled)
+    End Sub
+
+    ' Job 39: the numbering window renumbers the found sheets from the start number of its
+    ' ZNumerationList settings.
+    <Fact>
+    Public Sub NumberingRenumbersTheSheetsFromTheStartNumber()
+        FindFrames()
+        Dim Frm = OpenTool(Of FormTempNumeration)("Button_Numeration")
+        Try
+            Frm.Control_ListNumeration.Check_ListIzmenit.Checked = True
+            Frm.Control_ListNumeration.Text_ListNachalo.Text = "5"
+            Click(Frm, "Button_Update_Click")
+            Click(Frm, "Button_Start_Click")
+            Assert.Contains("5", ModelTexts())
+            Assert.Contains("6", ModelTexts())
+            Assert.DoesNotContain("7", ModelTexts())
+        Finally
+            Frm.Close()
+        End Try
+    End Sub
+
+    ' Job 40: the first user attribute of the frame block gets the value built from the template.
+    <Fact>
+    Public Sub AttributeIsFilledFromTheNamingTemplate()
+        FindFrames()
+        ' The second frame as if found as a block whose first user attribute is CODE.
+        FormPrint.Print1Tablica(StolbecRamkaBlockHWND, 1).Value = "2B"
+        Dim OldTag = ParamFormNastrShtampBlock.Settings.Text_ImiaAtribut0.Value
+        ParamFormNastrShtampBlock.Settings.Text_ImiaAtribut0.Value = "CODE"
+        Dim Frm = OpenTool(Of FormTempAtributIzmenit)("Button_Atribut")
+        Try
+            Click(Frm, "Button_Update_Click")
+            Dim NewValue = CStr(Frm.Tablica(AtrIzmColumnNew, 1).Value)
+            Assert.StartsWith("plan-Model", NewValue)
+            Click(Frm, "Button_Start_Click")
+            Assert.Equal(NewValue, ThisDrawing.HandleToObject("2B").GetAttributes()(0).TextString)
+            Assert.Equal(NewValue, FormPrint.Print1Tablica(StolbecAtribut1, 1).Value)
+        Finally
+            ParamFormNastrShtampBlock.Settings.Text_ImiaAtribut0.Value = OldTag
+            Frm.Close()
+        End Try
+    End Sub
+
+    ' Job 41: a text is added in every found frame.
+    <Fact>
+    Public Sub TextIsInsertedIntoEveryFrame()
+        FindFrames()
+        Dim Frm = OpenTool(Of FormTempSozdatText)("Button_PasteText")
+        Try
+            Click(Frm, "Button_Start_Click")
+            Dim Added As New List(Of Double())
+            For Each e In ThisDrawing.ModelSpace
+                If TypeOf e Is AcadMText Then Added.Add(e.InsertionPoint)
+            Next
+            Assert.Equal(2, Added.Count)
+            Assert.InRange(Added(0)(0), 0, 420)
+            Assert.InRange(Added(1)(0), 500, 920)
+        Finally
+            Frm.Close()
+        End Try
+    End Sub
+
+    ' Jobs 44, 42 and 45: layouts are created for the frames, renamed, then each written to its
+    ' own drawing file.
+    <Fact>
+    Public Sub LayoutsAreCreatedRenamedAndExportedOnePerFile()
+        Dim Dir = FindFrames()
+        Dim Listi = OpenTool(Of FormTempSozdatListi)("Button_SozdatListi")
+        Click(Listi, "Button_Update_Click")
+        Assert.Equal(2, Listi.Tablica.RowCount)
+        Click(Listi, "Button_Start_Click")
+        Listi.Close()
+        Dim Created = LayoutNames()
+        Assert.Equal(3, Created.Count)
+        For Each Name In Created.Skip(1)
+            Dim Vp = 0
+            For Each e In ThisDrawing.Layouts.Item(Name).Block
+                If TypeOf e Is AcadPViewport Then Vp += 1
+            Next
+            Assert.Equal(1, Vp)
         Next
-        s.AppendLine(String.Join(vbLf, Messages))
-        s.AppendLine("shab rows=" & FormShablon.Tablica.RowCount & " combo=" & FormShablon.Combo_Shabloni.Items.Count & " min=" & MinRazmerVsehShablonov)
-        s.AppendLine("AppCAD=" & (AppCAD IsNot Nothing) & " ThisDrawing=" & (ThisDrawing IsNot Nothing) & " model=" & FormPrint.Check_VModeli.Checked & " list=" & FormPrint.Check_VListe.Checked & " act=" & FormPrint.Text_ActivMashtab.Text & " vsloe=" & FormPrint.Check_VSloe.Checked)
-        s.AppendLine("razm=" & ListAllRazmerovVsehShablonov.Count & " ms=" & ThisDrawing.ModelSpace.Count & " cmds=" & String.Join(";", AcadApplication.Commands))
-        IO.File.WriteAllText("/tmp/ttools/scratch.txt", s.ToString())
+
+        Dim Rename = OpenTool(Of FormTempPereimenovatLeyout)("Button_RenameTab")
+        Click(Rename, "Button_Update_Click")
+        Assert.Equal(3, Rename.Tablica.RowCount)
+        Click(Rename, "Button_Start_Click")
+        Rename.Close()
+        Dim Renamed = LayoutNames()
+        Assert.Equal(3, Renamed.Count)
+        Assert.Empty(Renamed.Intersect(Created))
+
+        Dim Export = OpenTool(Of FormTempExportListov)("Button_ExportListov")
+        Click(Export, "Button_Update_Click")
+        Click(Export, "Button_Start_Click")
+        Export.Close()
+        Dim Files = Directory.GetFiles(Dir, "plan_*.dwg").Select(Function(f) Path.GetFileNameWithoutExtension(f)).OrderBy(Function(f) f)
+        Assert.Equal(Renamed.Select(Function(n) "plan_" & n).OrderBy(Function(f) f), Files)
+    End Sub
+
+    ' Job 46: each frame of model space is written to its own drawing holding that frame.
+    <Fact>
+    Public Sub FramesAreExportedOnePerFile()
+        Dim Dir = FindFrames()
+        Dim Frm = OpenTool(Of FormTempExportFormatov)("Button_ExportFormatov")
+        Try
+            Click(Frm, "Button_Update_Click")
+            Click(Frm, "Button_Start_Click")
+        Finally
+            Frm.Close()
+        End Try
+        Dim Files = Directory.GetFiles(Dir, "*.dwg").Where(Function(f) Path.GetFileName(f) <> "plan.dwg").OrderBy(Function(f) f).ToList()
+        Assert.Equal(2, Files.Count)
+        Assert.Contains("handle=1A", File.ReadAllText(Files(0)))
+        Assert.DoesNotContain("handle=2A", File.ReadAllText(Files(0)))
+        Assert.Contains("handle=2A", File.ReadAllText(Files(1)))
+    End Sub
+
+    ' Job 48: a paper size added through the add dialog is saved into the .pmp and read back.
+    <Fact>
+    Public Sub PmpFileGetsANewPaperSize()
+        StartProgram()
+        Dim Dir = Path.Combine(Path.GetTempPath(), "ttools_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Dir)
+        Dim Pmp = Path.Combine(Dir, "test.pmp")
+        File.WriteAllText(Pmp, PmpText)
+        Dim Frm = OpenTool(Of FormTempEditFilePMP)("Button_EditPMPFile")
+        Dim Reread As New FormTempEditFilePMP
+        Try
+            Frm.OtkritFilePMP(Pmp)
+            Assert.Equal(1, Frm.Tablica.RowCount)
+            Using Add As New FormTempEditFilePMPAdd With {.Owner = Frm}
+                Add.Tablica.Rows.Add("A3 test", "420", "297", "5")
+                Add.Combo_Locale.Text = "Latin"
+                Add.Radio_MM.Checked = True
+                Click(Add, "Button_Start_Click")
+            End Using
+            Frm.SohranitFilePMP(Path.Combine(Dir, "out.pmp"))
+            Reread.OtkritFilePMP(Path.Combine(Dir, "out.pmp"))
+            Assert.Equal(2, Reread.Tablica.RowCount)
+            Assert.Contains("A3 test", CStr(Reread.Tablica(0, 1).Value))
+        Finally
+            Frm.Close()
+            Reread.Dispose()
+        End Try
+    End Sub
+
+    Private Const PmpText As String = "meta{
+ driver_tag_line=""Test plotter driver""
+}
+udm{
+ media{
+  size{
+   0{
+    caps_type=2
+    name=""UserDefinedMetric (210.00 x 297.00mm)_1
+    localized_name=""A4 test
+    media_description_name=""UserDefinedMetric Portrait A4_1
+    media_group=15
+    landscape_mode=FALSE
+   }
+  }
+  description{
+   0{
+    caps_type=2
+    name=""UserDefinedMetric Portrait A4_1
+    media_bounds_urx=210.0
+    media_bounds_ury=297.0
+    printable_bounds_llx=5.0
+    printable_bounds_lly=5.0
+    printable_bounds_urx=200.0
+    printable_bounds_ury=287.0
+    printable_area=57400.0
+    dimensional=TRUE
+   }
+  }
+ }
+}
+"
+
+    ' Job 49: the layouts of the active drawing are read into the table and renamed from it.
+    <Fact>
+    Public Sub PageSetupTableRenamesLayouts()
+        FindFrames()
+        Dim Frm = OpenTool(Of FormTempPropLayouts)("Button_EditPropLayouts")
+        Try
+            Click(Frm, "Button_GetActiveDrawing_Click")
+            Dim Row = Enumerable.Range(0, Frm.Tablica.RowCount).Single(Function(r) CStr(Frm.Tablica(LColLayoutName, r).Value) = "Layout1")
+            Frm.Tablica(LColLayoutNewName, Row).Value = "Sheet A"
+            Click(Frm, "Button_NewNameAll_Click")
+            Assert.Equal({"Sheet A"}, LayoutNames())
+        Finally
+            Frm.Close()
+        End Try
+    End Sub
+
+    ' Job 50: copy and paste in the drawing-property table move the selected rows.
+    <Fact>
+    Public Sub PropertyRowsAreCopiedAndPasted()
+        StartProgram()
+        Dim Frm = OpenTool(Of FormTempPropDocs)("Button_EditPropDocs")
+        Try
+            Dim T = Frm.TablicaDrawing
+            T.Rows.Clear()
+            T.Rows.Add("Developer", "Ivanov")
+            T.Rows.Add("Checker", "Petrov")
+            T.Rows.Add("", "")
+            T.Rows.Add("", "")
+            T.ClearSelection()
+            For Each r In {0, 1}
+                For Each c In {0, 1}
+                    T(c, r).Selected = True
+                Next
+            Next
+            Click(Frm, "Menu_CopyPasteCopy_Click")
+            T.CurrentCell = T(0, 2)
+            T(0, 2).Selected = True
+            Click(Frm, "Menu_CopyPastePaste_Click")
+            Assert.Equal({"Developer", "Ivanov", "Checker", "Petrov"}, {T(0, 2).Value, T(1, 2).Value, T(0, 3).Value, T(1, 3).Value})
+        Finally
+            Frm.Close()
+        End Try
     End Sub
 End Class

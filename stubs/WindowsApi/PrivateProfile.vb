@@ -6,7 +6,7 @@ Imports System.Collections.Generic
 Imports System.IO
 Imports System.Text
 
-Namespace ProfileApi
+Namespace WindowsApi
     Public Module PrivateProfile
         Private ReadOnly Gate As New Object
 
