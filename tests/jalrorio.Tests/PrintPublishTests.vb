@@ -19,8 +19,6 @@ Public Class PrintPublishTests
     ''' template set (A3 to "DWG To PDF.pc3"), so found frames get the Print mark.</summary>
     Private Shared Function StartCad() As Object
         StartProgram()
-        ' The runner shadow-copies the program; its shipped Template folder lies beside the original.
-        MeFolderPath = Path.GetDirectoryName(New Uri(GetType(StartDLL).Assembly.CodeBase).LocalPath)
         Dim App As Object = DLLKDM.GetObjectCAD("AutoCAD.Application")
         If App Is Nothing Then App = DLLKDM.CreateObjectCAD("AutoCAD.Application")
         App.Documents.Close()

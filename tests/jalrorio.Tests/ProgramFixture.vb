@@ -17,6 +17,10 @@ Public Module ProgramFixture
     Private Started As Boolean
 
     Public Sub StartProgram()
+        ' Finalizers run now, on the test's thread's watch, and not while the next test draws: Mono's
+        ' drawing library is not safe to free from the finalizer thread at the same time.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         If Started Then Return
         Started = True
         ' Fonts are set up here on the test's thread before the program's splash and worker threads
