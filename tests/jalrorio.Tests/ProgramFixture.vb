@@ -36,6 +36,113 @@ Public Module ProgramFixture
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' Runs Action while the test, not the watcher above, meets the modal windows: the watcher waits
+    ''' on Messages meanwhile, so no window closes before it is read. The first windows go, in order,
+    ''' to Steps (run on each window's own thread); later ones are answered as the watcher would
+    ''' (the next of Answers, else Cancel). Returns one line per window: "title: text" for a message
+    ''' box, else "title: type: texts of its labels". Waits after Action until Count windows were met
+    ''' or TimeoutMs ends (for windows shown by worker threads).
+    ''' </summary>
+    Public Function Dialogs(Action As Action, ParamArray Steps() As Action(Of Form)) As List(Of String)
+        Return Dialogs(0, 0, Nothing, Action, Steps)
+    End Function
+
+    ''' <summary>As above; Rest, if given, meets the windows after Steps.</summary>
+    Public Function Dialogs(Count As Integer, TimeoutMs As Integer, Rest As Action(Of Form), Action As Action, ParamArray Steps() As Action(Of Form)) As List(Of String)
+        If Rest Is Nothing Then Rest = AddressOf Answer
+        Dim Seen As New List(Of String), Met As New HashSet(Of Form), Done As Boolean
+        Dim Left As New Queue(Of Action(Of Form))(Steps)
+        Dim Holding As New ManualResetEvent(False)
+        Dim Closer As New Thread(
+            Sub()
+                SyncLock Messages
+                    Holding.Set()
+                    Do Until Volatile.Read(Done)
+                        Try
+                            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                If Not f.Modal OrElse Not f.Visible OrElse Met.Contains(f) Then Continue For
+                                Met.Add(f)
+                                Dim Window = f, Meet = If(Left.Count > 0, Left.Dequeue(), Rest)
+                                f.BeginInvoke(New MethodInvoker(
+                                    Sub()
+                                        SyncLock Seen
+                                            Seen.Add(Window.Text & ": " & TextOf(Window))
+                                        End SyncLock
+                                        Meet(Window)
+                                        ReEnable(Window)
+                                    End Sub))
+                            Next
+                        Catch
+                        End Try
+                        Thread.Sleep(10)
+                    Loop
+                End SyncLock
+            End Sub) With {.IsBackground = True}
+        Closer.Start()
+        Holding.WaitOne()
+        Try
+            Action()
+            Dim Until = DateTime.Now.AddMilliseconds(TimeoutMs)
+            Do While DateTime.Now < Until
+                SyncLock Seen
+                    If Seen.Count >= Count Then Exit Do
+                End SyncLock
+                Thread.Sleep(20)
+            Loop
+        Finally
+            Volatile.Write(Done, True)
+            Closer.Join(10000)
+        End Try
+        Return Seen
+    End Function
+
+    ''' <summary>A step of Dialogs for a file dialog: types FileName and presses its Save/Open button.</summary>
+    Public Function FileDialog(FileName As String) As Action(Of Form)
+        Return Sub(F)
+                   Dim All = AllControls(F)
+                   All.OfType(Of ComboBox)().First(Function(C) C.GetType() Is GetType(ComboBox) AndAlso C.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
+                   All.OfType(Of Button)().First(Function(B) B.Text = "Save" OrElse B.Text = "Open").PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>
+    ''' Mono gives back the windows a modal window disabled only when it closes; one that hides
+    ''' itself on closing (the program's tool windows do) leaves them disabled, and Close is then
+    ''' ignored on them. Windows enables them again when the modal loop ends: so does this.
+    ''' </summary>
+    Private Sub ReEnable(f As Form)
+        If f.Visible Then Return
+        Dim Disabled = CType(GetType(Form).GetField("disabled_by_showdialog", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ArrayList)
+        For Each d As Form In Disabled
+            If Not d.IsDisposed Then d.Enabled = True
+        Next
+        Disabled.Clear()
+    End Sub
+
+    Private Sub Answer(f As Form)
+        Dim Result = DialogResult.Cancel
+        SyncLock Answers
+            If Answers.Count > 0 Then Result = Answers.Dequeue()
+        End SyncLock
+        f.DialogResult = Result
+        f.Close()
+    End Sub
+
+    Private Function TextOf(f As Form) As String
+        Dim Box = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If Box IsNot Nothing Then Return CStr(Box.GetValue(f))
+        Return f.GetType().Name & ": " & String.Join(" | ", AllControls(f).OfType(Of Label).Select(Function(l) l.Text))
+    End Function
+
+    Private Function AllControls(c As Control) As List(Of Control)
+        Dim All As New List(Of Control) From {c}
+        For Each k As Control In c.Controls
+            All.AddRange(AllControls(k))
+        Next
+        Return All
+    End Function
+
     Private Sub CloseModalWindows()
         Do
             Thread.Sleep(150)
@@ -53,6 +160,7 @@ Public Module ProgramFixture
                     f.BeginInvoke(New MethodInvoker(Sub()
                                                         f.DialogResult = Answer
                                                         f.Close()
+                                                        ReEnable(f)
                                                     End Sub))
                 Next
             Catch

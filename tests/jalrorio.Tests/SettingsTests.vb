@@ -119,21 +119,15 @@ Public Class SettingsTests
         StartProgram()
         Dim combo = FormPrint.Mnu_ProfilCombo, list = Path.Combine(PutPapkaSaveOpenINI, NameIniFileProfilListIni)
         Dim old = If(File.Exists(list), File.ReadAllBytes(list), Nothing)
-        ' The name is typed into the input box while it is open; the watcher then answers OK.
-        Dim typer As New Timer With {.Interval = 20}
-        AddHandler typer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms
-                                       If f.Modal Then
-                                           For Each b In Boxes(f)
-                                               b.Text = "TestProfil"
-                                           Next
-                                       End If
-                                   Next
-                               End Sub
-        typer.Start()
-        Answers.Enqueue(DialogResult.OK)
-        FormPrint.Mnu_ProfilAdd.PerformClick()
-        typer.Stop()
+        ' The name is typed into the input box while it is open, then it is answered OK.
+        Dialogs(AddressOf FormPrint.Mnu_ProfilAdd.PerformClick,
+                Sub(f)
+                    For Each b In Boxes(f)
+                        b.Text = "TestProfil"
+                    Next
+                    f.DialogResult = DialogResult.OK
+                    f.Close()
+                End Sub)
         Assert.Equal("TestProfil", ActivProfilName)
         Assert.Contains("TestProfil", combo.Items.Cast(Of String))
         Dim lines = File.ReadAllLines(list)

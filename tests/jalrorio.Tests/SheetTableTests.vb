@@ -40,7 +40,7 @@ Public Class SheetTableTests
     Private Function Fill(Optional Text As String = Drawing) As String
         Dim F = NewDrawing(Text)
         ParamFormNastrShtampFTitul.Settings.Check_NomerLista.Value = True
-        Run(AddressOf SubSelectAll)
+        Dialogs(AddressOf SubSelectAll)
         ParamFormNastrShtampFTitul.Settings.Check_NomerLista.Value = False
         Return F
     End Function
@@ -62,51 +62,6 @@ Public Class SheetTableTests
         T.Rows(R).Selected = True
     End Sub
 
-    ''' <summary>
-    ''' Runs Start while this test answers the modal windows itself: each step gets the next modal
-    ''' window that appears, later ones are closed (Cancel). The fixture's watcher waits meanwhile,
-    ''' because it needs the Messages lock. Returns "title: text" of every modal window seen.
-    ''' </summary>
-    Private Shared Function Run(Start As Action, ParamArray Steps() As Action(Of Form)) As List(Of String)
-        Dim Left As New Queue(Of Action(Of Form))(Steps)
-        Dim Seen As New HashSet(Of Form)
-        Dim Texts As New List(Of String)
-        Dim Tm As New Timer With {.Interval = 20}
-        AddHandler Tm.Tick, Sub()
-                                For Each F In Application.OpenForms.Cast(Of Form)().ToList()
-                                    If Not F.Modal OrElse Not F.Visible OrElse Seen.Contains(F) Then Continue For
-                                    Seen.Add(F)
-                                    Dim Fld = F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                    Texts.Add(F.Text & ": " & If(Fld Is Nothing, F.GetType().Name, CStr(Fld.GetValue(F))))
-                                    Dim St As Action(Of Form) = If(Left.Count > 0, Left.Dequeue(), Sub(X) X.Close())
-                                    F.BeginInvoke(New MethodInvoker(Sub() St(F)))
-                                Next
-                            End Sub
-        SyncLock Messages
-            Tm.Start()
-            Try
-                Start()
-            Finally
-                Tm.Dispose()
-            End Try
-        End SyncLock
-        Return Texts
-    End Function
-
-    ''' <summary>A step that types FileName into a file dialog and presses its Save/Open button.</summary>
-    Private Shared Function FileDialog(FileName As String) As Action(Of Form)
-        Return Sub(F)
-                   Dim All As New List(Of Control)
-                   Dim Add As Action(Of Control) = Sub(C)
-                                                       All.Add(C)
-                                                       For Each X As Control In C.Controls : Add(X) : Next
-                                                   End Sub
-                   Add(F)
-                   All.OfType(Of ComboBox)().First(Function(C) C.GetType() Is GetType(ComboBox) AndAlso C.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
-                   All.OfType(Of Button)().First(Function(B) B.Text = "Save" OrElse B.Text = "Open").PerformClick()
-               End Sub
-    End Function
-
     Private Shared Function TempFile(Ext As String) As String
         Return Path.Combine(Path.GetTempPath(), "ttable_" & Guid.NewGuid().ToString("N") & Ext)
     End Function
@@ -117,13 +72,13 @@ Public Class SheetTableTests
         Fill()
         T(StolbecNaimenovanie, RowOf("2A")).Value = "Plan of floor 2"
         Dim Revs = TempFile(".revs")
-        Dim Said = Run(AddressOf FormPrint.Button_SaveSpisokFile.PerformClick, FileDialog(Revs))
+        Dim Said = Dialogs(AddressOf FormPrint.Button_SaveSpisokFile.PerformClick, FileDialog(Revs))
         Assert.Equal(2, Said.Count) ' the dialog, then "saved"
         Assert.Equal("9", torvolio.INI.IniGetString(Revs, "Version", "Format", ""))
         Assert.Equal("2", torvolio.INI.IniGetString(Revs, "Count", "CountRows", ""))
 
         T.Rows.Clear()
-        Run(AddressOf FormPrint.Button_OpenSpisokFile.PerformClick, FileDialog(Revs))
+        Dialogs(AddressOf FormPrint.Button_OpenSpisokFile.PerformClick, FileDialog(Revs))
         Assert.Equal(3, T.RowCount)
         Assert.Equal("Plan of floor 2", T(StolbecNaimenovanie, RowOf("2A")).Value)
         Assert.Equal("5", T(StolbecNomerLista, RowOf("1A")).Value)
@@ -139,7 +94,7 @@ Public Class SheetTableTests
                           "[Rows0]" & vbCrLf & T.Columns(StolbecNameDoc).HeaderText & "=a.dwg" & vbCrLf &
                           "[Rows1]" & vbCrLf & T.Columns(StolbecNameDoc).HeaderText & "=b.dwg" & vbCrLf)
         T.Rows.Clear()
-        Run(AddressOf FormPrint.Button_OpenSpisokFile.PerformClick, FileDialog(Revs))
+        Dialogs(AddressOf FormPrint.Button_OpenSpisokFile.PerformClick, FileDialog(Revs))
         Assert.Equal(2, T.RowCount)
         Assert.Equal("b.dwg", T(StolbecNameDoc, 1).Value)
     End Sub
@@ -162,7 +117,7 @@ Public Class SheetTableTests
         Assert.Equal(String.Join(",", Order), Handles_())
 
         SelectRow(1)
-        Dim Said = Run(AddressOf FormPrint.Button_UdalitStroku.PerformClick, Sub(F) F.DialogResult = DialogResult.Yes)
+        Dim Said = Dialogs(AddressOf FormPrint.Button_UdalitStroku.PerformClick, Sub(F) F.DialogResult = DialogResult.Yes)
         Assert.Single(Said) ' the question, answered Yes
         Assert.Equal(Order(0) & "," & Order(2), Handles_())
         Assert.Equal({"1", "2"}, Enumerable.Range(0, 2).Select(Function(R) CStr(T(StolbecNomerStroka, R).Value)))
@@ -197,7 +152,7 @@ Public Class SheetTableTests
                 F.Close()
             End Sub
         Try
-            Dim Said = Run(AddressOf FormPrint.Button_PokazatStolbci.PerformClick, Toggle)
+            Dim Said = Dialogs(AddressOf FormPrint.Button_PokazatStolbci.PerformClick, Toggle)
             Assert.Equal(Not WasVisible, Col.Visible)
             Dim Ini = Path.Combine(PutPapkaSaveOpenINI, "ListCols.ini")
             Dim Saved = Enumerable.Range(0, T.ColumnCount).Select(Function(K) torvolio.INI.IniGetString(Ini, "OcheredStolbci", CStr(K), "")).
@@ -205,7 +160,7 @@ Public Class SheetTableTests
             Assert.Contains(";:;" & (Not WasVisible).ToString() & ";:;", Saved)
             Assert.Equal(2, Said.Count) ' the chooser, then "Ok"
         Finally
-            Run(AddressOf FormPrint.Button_PokazatStolbci.PerformClick, Toggle)
+            Dialogs(AddressOf FormPrint.Button_PokazatStolbci.PerformClick, Toggle)
             ParamFormNastrProgramm.Settings.Check_SaveStolbciProfil.Value = True
         End Try
     End Sub
@@ -242,7 +197,7 @@ Public Class SheetTableTests
         Fill()
         T(StolbecNomerLista, RowOf("1A")).Value = "15"
         T(StolbecNomerLista, RowOf("3A")).Value = "9"
-        Run(AddressOf FormPrint.Button_VernutInDrawing.PerformClick,
+        Dialogs(AddressOf FormPrint.Button_VernutInDrawing.PerformClick,
             Sub(F)
                 CType(F, FormTempVernutInDrawing).Check_NomerLista.Checked = True
                 CType(F, FormTempVernutInDrawing).Button_VernutInDrawing.PerformClick()
@@ -262,11 +217,11 @@ Public Class SheetTableTests
         Dim Doc As AcadDocument = AcadApplication.Current.ActiveDocument
         Dim Marks = Function() CType(Doc.ModelSpace, IEnumerable).Cast(Of Object)().Concat(CType(Doc.Layouts.Item("Sheet1").Block, IEnumerable).Cast(Of Object)()).
                         Count(Function(E) E.Layer = "RevShowFormat" AndAlso E.ObjectName = "AcDbLine")
-        Run(AddressOf FormPrint.Button_VidelitRamki.PerformClick)
+        Dialogs(AddressOf FormPrint.Button_VidelitRamki.PerformClick)
         Assert.Equal(6, Marks()) ' the two diagonals of each frame
-        Run(AddressOf FormPrint.Button_VidelitRamki.PerformClick) ' again: old marks go first
+        Dialogs(AddressOf FormPrint.Button_VidelitRamki.PerformClick) ' again: old marks go first
         Assert.Equal(6, Marks())
-        Run(AddressOf FormPrint.Button_NeVidelitRamki.PerformClick)
+        Dialogs(AddressOf FormPrint.Button_NeVidelitRamki.PerformClick)
         Assert.Equal(0, Marks())
     End Sub
 
@@ -278,10 +233,10 @@ Public Class SheetTableTests
                    "VIEWPORT handle=5B center=300,100 w=150 h=100" & vbLf)
         Dim Doc As AcadDocument = AcadApplication.Current.ActiveDocument
         Dim Ons = Function() {Doc.HandleToObject("5A").ViewportOn, Doc.HandleToObject("5B").ViewportOn}
-        Run(AddressOf FormPrint.Button_VieportOFF.PerformClick)
+        Dialogs(AddressOf FormPrint.Button_VieportOFF.PerformClick)
         Assert.Equal({False, False}, Ons())
         Assert.Equal("Model", Doc.ActiveLayout.Name)
-        Run(AddressOf FormPrint.Button_VieportON.PerformClick)
+        Dialogs(AddressOf FormPrint.Button_VieportON.PerformClick)
         Assert.Equal({True, True}, Ons())
     End Sub
 
@@ -291,7 +246,7 @@ Public Class SheetTableTests
         Fill()
         T(StolbecNomerLista, RowOf("3A")).Value = "5"
         Dim Listed As New List(Of String)
-        Dim Said = Run(AddressOf FormPrint.Button_CheckNomer.PerformClick,
+        Dim Said = Dialogs(AddressOf FormPrint.Button_CheckNomer.PerformClick,
                        Sub(F)
                            Dim Tab = CType(F, FormTempProverkaNomer).Tablica
                            For R = 0 To Tab.RowCount - 1
@@ -303,7 +258,7 @@ Public Class SheetTableTests
         Assert.Equal({"5/Model", "5/Sheet1"}, Listed)
 
         T(StolbecNomerLista, RowOf("3A")).Value = "7" ' no duplicates: a message, no list
-        Said = Run(AddressOf FormPrint.Button_CheckNomer.PerformClick)
+        Said = Dialogs(AddressOf FormPrint.Button_CheckNomer.PerformClick)
         Assert.Single(Said)
         Assert.Contains(Lang_DublicatNotFound, Said(0))
     End Sub
@@ -313,7 +268,7 @@ Public Class SheetTableTests
     Public Sub SheetTableIsExportedToExcel()
         Fill()
         Dim Xlsx = TempFile(".xlsx")
-        Dim Said = Run(AddressOf FormPrint.Button_ExportExcel.PerformClick, FileDialog(Xlsx))
+        Dim Said = Dialogs(AddressOf FormPrint.Button_ExportExcel.PerformClick, FileDialog(Xlsx))
         Assert.Contains(Said, Function(S) S.Contains(Lang_OpenFileVopros)) ' answered No
         Using Book As New XLWorkbook(Xlsx)
             Dim Sheet = Book.Worksheet("Revers")
@@ -332,7 +287,7 @@ Public Class SheetTableTests
         Fill()
         Dim Xlsx = TempFile(".xlsx")
         Dim Counts As New List(Of String)
-        Run(AddressOf FormPrint.Button_CountA4.PerformClick,
+        Dialogs(AddressOf FormPrint.Button_CountA4.PerformClick,
             Sub(F)
                 Dim Tab = CType(F, FormTempVsegoA4).Tablica
                 For R = 0 To Tab.RowCount - 1
@@ -363,7 +318,7 @@ Public Class SheetTableTests
             T.Rows.Clear()
             Dim Data As New DataObject(DataFormats.FileDrop, New String() {Dwg, TempFile(".txt")})
             Dim Args As New DragEventArgs(Data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
-            Run(Sub() GetType(Control).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(T, {Args}))
+            Dialogs(Sub() GetType(Control).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(T, {Args}))
             Assert.Equal("1A,2A,3A", String.Join(",", Handles_().Split(","c).OrderBy(Function(H) H)))
             Assert.Equal(Dwg, T(StolbecDrawingFullPut, 0).Value)
             Assert.Equal(0, AcadApplication.Current.Documents.Count)
@@ -378,7 +333,7 @@ Public Class SheetTableTests
     Public Sub EmptyTableIsRefused()
         T.Rows.Clear()
         For Each B In {FormPrint.Button_SaveSpisokFile, FormPrint.Button_ExportExcel, FormPrint.Button_CountA4}
-            Dim Said = Run(AddressOf B.PerformClick)
+            Dim Said = Dialogs(AddressOf B.PerformClick)
             Assert.Equal({NamePrograma & ": " & Lang_NoObjectsToProcess}, Said)
         Next
         Assert.True(FormPrint.Enabled)

@@ -71,33 +71,6 @@ Public Class SheetToolsTests
         Return Res
     End Function
 
-    ''' <summary>Runs act, answering its file dialog with file and closing any other modal window.
-    ''' The fixture's watcher waits on Messages meanwhile, so it cannot cancel the dialog first.</summary>
-    Private Shared Sub WithFileDialog(file As String, act As Action)
-        Dim Answer As EventHandler =
-            Sub(sender, e)
-                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If Not f.Modal Then Continue For
-                    Dim Dialog = TryCast(f.GetType().GetField("owner", Flags)?.GetValue(f), FileDialog)
-                    Messages.Add(f.Text & ": " & f.GetType().Name)
-                    If Dialog Is Nothing Then
-                        f.Close()
-                    Else
-                        CType(GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(Dialog), ComboBox).Text = file
-                        GetType(FileDialog).GetMethod("OnClickOpenSaveButton", Flags).Invoke(Dialog, New Object() {Nothing, EventArgs.Empty})
-                    End If
-                Next
-            End Sub
-        SyncLock Messages
-            AddHandler Application.Idle, Answer
-            Try
-                act()
-            Finally
-                RemoveHandler Application.Idle, Answer
-            End Try
-        End SyncLock
-    End Sub
-
     ' Job 38: the register of the found sheets, inserted as a CAD table and written to Excel.
     <Fact>
     Public Sub RegisterIsInsertedAsACadTableAndExportedToExcel()
@@ -119,7 +92,7 @@ Public Class SheetToolsTests
             Assert.Equal(4, Tb.Rows)
 
             Dim Xlsx = Path.Combine(Dir, "register.xlsx")
-            WithFileDialog(Xlsx, Sub() Click(Frm, "Button_ExportExcel_Click"))
+            Dialogs(Sub() Click(Frm, "Button_ExportExcel_Click"), FileDialog(Xlsx))
             Using Wb As New XLWorkbook(Xlsx)
                 Dim Ws = Wb.Worksheet("Vedomost")
                 Assert.Equal(Frm.Text_Nazvanie.Text, Ws.Cell(1, 1).GetString())

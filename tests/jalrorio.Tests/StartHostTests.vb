@@ -290,6 +290,15 @@ Public Class StartHostTests
         Directory.Delete(Folder, True)
     End Sub
 
+    ''' <summary>The fixture's Dialogs with every window met by Meet (default: answer Yes and close).</summary>
+    Private Shared Function Dialogs(Action As Action, Optional Meet As Action(Of Form) = Nothing,
+                                    Optional Count As Integer = 0, Optional TimeoutMs As Integer = 0) As List(Of String)
+        Return ProgramFixture.Dialogs(Count, TimeoutMs, If(Meet, Sub(f)
+                                                                     f.DialogResult = DialogResult.Yes
+                                                                     f.Close()
+                                                                 End Sub), Action)
+    End Function
+
     Private Shared Function WaitFor(Condition As Func(Of Boolean), TimeoutMs As Integer) As Boolean
         Dim Until = DateTime.Now.AddMilliseconds(TimeoutMs)
         Do Until Condition()
@@ -297,64 +306,5 @@ Public Class StartHostTests
             Thread.Sleep(20)
         Loop
         Return True
-    End Function
-
-    ''' <summary>
-    ''' Runs Action while this test, not the fixture's watcher, meets the modal windows: the watcher
-    ''' waits on Messages meanwhile, so no window closes before it is read. Each window is handed to
-    ''' Meet on its own thread (default: answer Yes and close); the result holds one line per window:
-    ''' its title, type and texts. Waits after Action until Count windows were met or TimeoutMs ends.
-    ''' </summary>
-    Private Shared Function Dialogs(Action As Action, Optional Meet As Action(Of Form) = Nothing,
-                                    Optional Count As Integer = 0, Optional TimeoutMs As Integer = 0) As List(Of String)
-        Dim Seen As New List(Of String), Met As New HashSet(Of Form), Done As Boolean
-        If Meet Is Nothing Then Meet = Sub(f)
-                                           f.DialogResult = DialogResult.Yes
-                                           f.Close()
-                                       End Sub
-        Dim Closer As New Thread(
-            Sub()
-                SyncLock Messages
-                    Do Until Volatile.Read(Done)
-                        Try
-                            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                If Not f.Modal OrElse Not f.Visible OrElse Met.Contains(f) Then Continue For
-                                Met.Add(f)
-                                Dim Window = f
-                                f.BeginInvoke(New MethodInvoker(
-                                    Sub()
-                                        SyncLock Seen
-                                            Seen.Add(Window.Text & ": " & Window.GetType().Name & ": " & String.Join(" | ", TextsOf(Window)))
-                                        End SyncLock
-                                        Meet(Window)
-                                    End Sub)).AsyncWaitHandle.WaitOne(5000)
-                            Next
-                        Catch
-                        End Try
-                        Thread.Sleep(10)
-                    Loop
-                End SyncLock
-            End Sub) With {.IsBackground = True}
-        Closer.Start()
-        Try
-            Action()
-            WaitFor(Function()
-                        SyncLock Seen
-                            Return Seen.Count >= Count
-                        End SyncLock
-                    End Function, TimeoutMs)
-        Finally
-            Volatile.Write(Done, True)
-            Closer.Join(10000)
-        End Try
-        Return Seen
-    End Function
-
-    Private Shared Function TextsOf(c As Control) As IEnumerable(Of String)
-        Dim Box = c.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Dim Own As New List(Of String)
-        If Box IsNot Nothing Then Own.Add(CStr(Box.GetValue(c)))
-        If TypeOf c Is Label Then Own.Add(c.Text)
-        Return Own.Concat(c.Controls.Cast(Of Control).SelectMany(Function(k) TextsOf(k)))
     End Function
 End Class
