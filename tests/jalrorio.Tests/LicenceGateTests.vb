@@ -1,11 +1,21 @@
 Imports Xunit
 
-' The licence gate: the maker's-library stand-in answers no key, so the gate stays shut.
 Public Class LicenceGateTests
+    ' Job 1: with the stand-in library the licence gate stays shut: GetLib sets neither start flag,
+    ' and the library size check GetFile refuses.
     <Fact>
-    Public Sub StandInLibraryAnswersNoActivationKey()
-        Dim Key As String = DLLKDM.Activation(3, 7, 5, 4, 1)
-        Assert.NotEqual("ACTIVATION-KEY-PLACEHOLDER", Key)
-        Assert.NotEqual("KEY-ACTIVATION-PLACEHOLDER", DLLKDM.GetKeyActivation())
+    Public Sub GateStaysShutWithTheStandInLibrary()
+        StartProgram()
+        ProvStartPDF = False
+        LoadFileHelp = False
+        Try
+            GetLib()
+            Assert.False(ProvStartPDF)
+            Assert.False(LoadFileHelp)
+            Assert.False(GetFile())
+        Finally
+            ProvStartPDF = True
+            LoadFileHelp = True
+        End Try
     End Sub
 End Class
