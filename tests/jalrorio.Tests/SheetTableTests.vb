@@ -191,6 +191,27 @@ Public Class SheetTableTests
         FormPrint.Check_Zadanie.Checked = ByTask
     End Sub
 
+    ' Job 22: sort by sheet number in natural order (1, 2, 10, not the text order 1, 10, 2) and renumber the rows.
+    <Fact>
+    Public Sub SortBySheetNumberIsNatural()
+        Fill("SPACE name=Model" & vbLf &
+             "LWPOLYLINE handle=1A closed=1 pts=0,0;420,0;420,297;0,297" & vbLf & "TEXT handle=1B pt=387.5,25 h=3 text=10" & vbLf &
+             "LWPOLYLINE handle=2A closed=1 pts=500,0;920,0;920,297;500,297" & vbLf & "TEXT handle=2B pt=887.5,25 h=3 text=2" & vbLf &
+             "LWPOLYLINE handle=3A closed=1 pts=1000,0;1420,0;1420,297;1000,297" & vbLf & "TEXT handle=3B pt=1387.5,25 h=3 text=1" & vbLf)
+        Dim Was = {FormPrint.Radio_SortirovkaList, FormPrint.Radio_SortirovkaXY, FormPrint.Radio_SortirovkaYX, FormPrint.Radio_SortirovkaXY2,
+                   FormPrint.Radio_SortirovkaYX2, FormPrint.Radio_SortirovkaFormat, FormPrint.Radio_SortirovkaStranica,
+                   FormPrint.Radio_SortirovkaVkladka, FormPrint.Radio_SortirovkaByLine}.FirstOrDefault(Function(R) R.Checked)
+        Try
+            FormPrint.Radio_SortirovkaXY.PerformClick()
+            FormPrint.Radio_SortirovkaList.PerformClick()
+            Assert.Equal("3A,2A,1A", Handles_())
+            Assert.Equal({"1", "2", "10"}, Enumerable.Range(0, 3).Select(Function(R) CStr(T(StolbecNomerLista, R).Value)))
+            Assert.Equal({"1", "2", "3"}, Enumerable.Range(0, 3).Select(Function(R) CStr(T(StolbecNomerStroka, R).Value)))
+        Finally
+            If Was IsNot Nothing Then Was.Checked = True
+        End Try
+    End Sub
+
     ' Job 23: write an edited sheet number back into the drawing; a frame without one gets a new text.
     <Fact>
     Public Sub EditedSheetNumbersGoBackIntoTheDrawing()
