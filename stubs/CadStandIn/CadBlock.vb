@@ -178,47 +178,23 @@ Namespace CadStandIn
 
     ''' <summary>The Blocks table (definitions and the layout blocks).</summary>
     Public Class AcadBlocks
-        Inherits AcadObject
-        Implements IEnumerable
-        Friend List As New List(Of AcadBlock)
+        Inherits AcadNamedCollection(Of AcadBlock)
 
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbBlockTable"
             End Get
         End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return List.Count
-            End Get
-        End Property
-        Friend Function Find(name As String) As AcadBlock
-            For Each b In List
-                If String.Equals(b.Name, name, StringComparison.OrdinalIgnoreCase) Then Return b
-            Next
-            Return Nothing
+        Friend Overrides Function ItemName(item As AcadBlock) As String
+            Return item.Name
         End Function
-        Default Public ReadOnly Property Item(Index As Object) As Object
-            Get
-                If TypeOf Index Is String Then
-                    Dim b = Find(CStr(Index))
-                    If b Is Nothing Then Throw New Runtime.InteropServices.COMException("Key not found", -2145386476)
-                    Return b
-                End If
-                Return List(Convert.ToInt32(Index))
-            End Get
-        End Property
         Public Function Add(InsertionPoint As Object, Name As String) As Object
             Dim b = Find(Name)
             If b IsNot Nothing Then Return b
             Return AddBlock(Name, Pt3(InsertionPoint))
         End Function
         Friend Function AddBlock(name As String, origin As Double()) As AcadBlock
-            Dim b As New AcadBlock With {.Name = name, .Origin = origin}
-            Doc.Register(b)
-            b.OwnerObj = Me
-            List.Add(b)
-            Return b
+            Return AddNew(New AcadBlock With {.Name = name, .Origin = origin})
         End Function
         ''' <summary>A definition from a drawing file of the stand-in's format: its model space entities and blocks.</summary>
         Friend Function FromFile(path As String, name As String, xref As Boolean) As AcadBlock
@@ -232,9 +208,6 @@ Namespace CadStandIn
             Next
             For Each e In src.ModelBlock.Entities : def.AddEntity(e.CloneEntity()) : Next
             Return def
-        End Function
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return List.ToArray().GetEnumerator()
         End Function
     End Class
 End Namespace

@@ -503,46 +503,19 @@ Namespace CadStandIn
     End Class
 
     Public Class AcadLayers
-        Inherits AcadObject
-        Implements IEnumerable
-        Friend List As New List(Of AcadLayer)
+        Inherits AcadNamedCollection(Of AcadLayer)
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbLayerTable"
             End Get
         End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return List.Count
-            End Get
-        End Property
-        Friend Function Find(name As String) As AcadLayer
-            For Each l In List
-                If String.Equals(l.Name, name, StringComparison.OrdinalIgnoreCase) Then Return l
-            Next
-            Return Nothing
+        Friend Overrides Function ItemName(item As AcadLayer) As String
+            Return item.Name
         End Function
-        Default Public ReadOnly Property Item(Index As Object) As Object
-            Get
-                If TypeOf Index Is String Then
-                    Dim l = Find(CStr(Index))
-                    If l Is Nothing Then Throw New COMException("Key not found", -2145386476)
-                    Return l
-                End If
-                Return List(Convert.ToInt32(Index))
-            End Get
-        End Property
         Public Function Add(Name As String) As Object
             Dim l = Find(Name)
             If l IsNot Nothing Then Return l
-            l = New AcadLayer With {.Name = Name}
-            Doc.Register(l)
-            l.OwnerObj = Me
-            List.Add(l)
-            Return l
-        End Function
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return List.ToArray().GetEnumerator()
+            Return AddNew(New AcadLayer With {.Name = Name})
         End Function
     End Class
 
@@ -572,46 +545,19 @@ Namespace CadStandIn
     End Class
 
     Public Class AcadTextStyles
-        Inherits AcadObject
-        Implements IEnumerable
-        Friend List As New List(Of AcadTextStyle)
+        Inherits AcadNamedCollection(Of AcadTextStyle)
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbTextStyleTable"
             End Get
         End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return List.Count
-            End Get
-        End Property
-        Friend Function Find(name As String) As AcadTextStyle
-            For Each s In List
-                If String.Equals(s.Name, name, StringComparison.OrdinalIgnoreCase) Then Return s
-            Next
-            Return Nothing
+        Friend Overrides Function ItemName(item As AcadTextStyle) As String
+            Return item.Name
         End Function
-        Default Public ReadOnly Property Item(Index As Object) As Object
-            Get
-                If TypeOf Index Is String Then
-                    Dim s = Find(CStr(Index))
-                    If s Is Nothing Then Throw New COMException("Key not found", -2145386476)
-                    Return s
-                End If
-                Return List(Convert.ToInt32(Index))
-            End Get
-        End Property
         Public Function Add(Name As String) As Object
             Dim s = Find(Name)
             If s IsNot Nothing Then Return s
-            s = New AcadTextStyle With {.Name = Name}
-            Doc.Register(s)
-            s.OwnerObj = Me
-            List.Add(s)
-            Return s
-        End Function
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return List.ToArray().GetEnumerator()
+            Return AddNew(New AcadTextStyle With {.Name = Name})
         End Function
     End Class
 

@@ -119,6 +119,51 @@ Namespace CadStandIn
         End Function
     End Class
 
+    ''' <summary>A table of named objects (layers, text styles, blocks, layouts, page setups): Count,
+    ''' Item(name or index), For Each over a copy; names are found without regard to case.</summary>
+    Public MustInherit Class AcadNamedCollection(Of T As AcadObject)
+        Inherits AcadObject
+        Implements IEnumerable
+        Friend List As New List(Of T)
+
+        Friend MustOverride Function ItemName(item As T) As String
+        ''' <summary>The items in index order: the list itself unless the collection sorts them.</summary>
+        Friend Overridable Function Ordered() As List(Of T)
+            Return List
+        End Function
+        Public ReadOnly Property Count As Integer
+            Get
+                Return List.Count
+            End Get
+        End Property
+        Friend Function Find(name As String) As T
+            For Each x In List
+                If String.Equals(ItemName(x), name, StringComparison.OrdinalIgnoreCase) Then Return x
+            Next
+            Return Nothing
+        End Function
+        Default Public ReadOnly Property Item(Index As Object) As Object
+            Get
+                If TypeOf Index Is String Then
+                    Dim x = Find(CStr(Index))
+                    If x Is Nothing Then Throw New COMException("Key not found", -2145386476)
+                    Return x
+                End If
+                Return Ordered()(Convert.ToInt32(Index))
+            End Get
+        End Property
+        ''' <summary>Puts a new item in the table: its handle, its owner, the end of the list.</summary>
+        Friend Function AddNew(x As T) As T
+            Doc.Register(x)
+            x.OwnerObj = Me
+            List.Add(x)
+            Return x
+        End Function
+        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return Ordered().ToArray().GetEnumerator()
+        End Function
+    End Class
+
     ''' <summary>Common entity members (AcadEntity).</summary>
     Public MustInherit Class AcadEntity
         Inherits AcadObject
@@ -250,12 +295,61 @@ Namespace CadStandIn
         End Function
     End Class
 
-    ''' <summary>LWPOLYLINE (AcDbPolyline).</summary>
-    Public Class AcadLWPolyline
+    ''' <summary>What LWPOLYLINE and POLYLINE share: the vertices, Closed, the plan length and Explode.</summary>
+    Public MustInherit Class AcadPolylineBase
         Inherits AcadEntity
         Friend Verts As New List(Of Double())
-        Friend Bulges As New List(Of Double)
         Friend IsClosed As Boolean
+
+        Public Property Closed As Boolean
+            Get
+                Return IsClosed
+            End Get
+            Set(value As Boolean)
+                IsClosed = value
+            End Set
+        End Property
+        Public ReadOnly Property Length As Double
+            Get
+                Dim s As Double = 0
+                Dim n = Verts.Count
+                For i As Integer = 0 To n - 2
+                    s += Dist(Verts(i), Verts(i + 1))
+                Next
+                If IsClosed AndAlso n > 2 Then s += Dist(Verts(n - 1), Verts(0))
+                Return s
+            End Get
+        End Property
+        Friend Shared Function Dist(a As Double(), b As Double()) As Double
+            Return Math.Sqrt((a(0) - b(0)) ^ 2 + (a(1) - b(1)) ^ 2)
+        End Function
+
+        ''' <summary>Explode: lines along the segments, added to the same block.</summary>
+        Public Function Explode() As Object
+            Dim res As New List(Of Object)
+            Dim blk = TryCast(OwnerObj, AcadBlock)
+            Dim n = Verts.Count
+            Dim last = If(IsClosed, n - 1, n - 2)
+            For i As Integer = 0 To last
+                Dim a = Verts(i), b = Verts((i + 1) Mod n)
+                Dim ln As New AcadLine With {.Layer = Layer, .SP = Pt3(a), .EP = Pt3(b)}
+                If blk IsNot Nothing Then blk.AddEntity(ln) Else Doc.Register(ln)
+                res.Add(ln)
+            Next
+            Return res.ToArray()
+        End Function
+        Friend Overrides Function CloneEntity() As AcadEntity
+            Dim c = CType(MyBase.CloneEntity(), AcadPolylineBase)
+            c.Verts = New List(Of Double())
+            For Each v In Verts : c.Verts.Add(CType(v.Clone(), Double())) : Next
+            Return c
+        End Function
+    End Class
+
+    ''' <summary>LWPOLYLINE (AcDbPolyline).</summary>
+    Public Class AcadLWPolyline
+        Inherits AcadPolylineBase
+        Friend Bulges As New List(Of Double)
         Public LinetypeGeneration As Boolean
         Public ConstantWidth As Double
         Public Elevation As Double
@@ -301,25 +395,6 @@ Namespace CadStandIn
                 Verts(Index) = New Double() {p(0), p(1)}
             End Set
         End Property
-        Public Property Closed As Boolean
-            Get
-                Return IsClosed
-            End Get
-            Set(value As Boolean)
-                IsClosed = value
-            End Set
-        End Property
-        Public ReadOnly Property Length As Double
-            Get
-                Dim s As Double = 0
-                Dim n = Verts.Count
-                For i As Integer = 0 To n - 2
-                    s += Dist(Verts(i), Verts(i + 1))
-                Next
-                If IsClosed AndAlso n > 2 Then s += Dist(Verts(n - 1), Verts(0))
-                Return s
-            End Get
-        End Property
         Public ReadOnly Property Area As Double
             Get
                 Dim s As Double = 0
@@ -330,9 +405,6 @@ Namespace CadStandIn
                 Return Math.Abs(s) / 2
             End Get
         End Property
-        Friend Shared Function Dist(a As Double(), b As Double()) As Double
-            Return Math.Sqrt((a(0) - b(0)) ^ 2 + (a(1) - b(1)) ^ 2)
-        End Function
         Public Function GetBulge(Index As Integer) As Double
             Return Bulges(Index)
         End Function
@@ -344,21 +416,6 @@ Namespace CadStandIn
             Verts.Insert(Index, New Double() {p(0), p(1)}) : Bulges.Insert(Index, 0)
         End Sub
 
-        ''' <summary>Explode: lines along the segments, added to the same block.</summary>
-        Public Function Explode() As Object
-            Dim res As New List(Of Object)
-            Dim blk = TryCast(OwnerObj, AcadBlock)
-            Dim n = Verts.Count
-            Dim last = If(IsClosed, n - 1, n - 2)
-            For i As Integer = 0 To last
-                Dim a = Verts(i), b = Verts((i + 1) Mod n)
-                Dim ln As New AcadLine With {.Layer = Layer, .SP = P3(a(0), a(1)), .EP = P3(b(0), b(1))}
-                If blk IsNot Nothing Then blk.AddEntity(ln) Else Doc.Register(ln)
-                res.Add(ln)
-            Next
-            Return res.ToArray()
-        End Function
-
         Friend Overrides Function Shapes() As List(Of Shape)
             Dim sh As New Shape With {.Closed = IsClosed}
             For Each v In Verts : sh.Pts.Add(v) : Next
@@ -369,8 +426,6 @@ Namespace CadStandIn
         End Sub
         Friend Overrides Function CloneEntity() As AcadEntity
             Dim c = CType(MyBase.CloneEntity(), AcadLWPolyline)
-            c.Verts = New List(Of Double())
-            For Each v In Verts : c.Verts.Add(CType(v.Clone(), Double())) : Next
             c.Bulges = New List(Of Double)(Bulges)
             Return c
         End Function
@@ -385,9 +440,7 @@ Namespace CadStandIn
 
     ''' <summary>Old-style POLYLINE: AcDb2dPolyline, or AcDb3dPolyline when Is3D. Coordinates are x,y,z triples.</summary>
     Public Class AcadPolyline
-        Inherits AcadEntity
-        Friend Verts As New List(Of Double())
-        Friend IsClosed As Boolean
+        Inherits AcadPolylineBase
         Public Is3D As Boolean
 
         Public Overrides ReadOnly Property ObjectName As String
@@ -427,34 +480,6 @@ Namespace CadStandIn
                 Verts(Index) = Pt3(value)
             End Set
         End Property
-        Public Property Closed As Boolean
-            Get
-                Return IsClosed
-            End Get
-            Set(value As Boolean)
-                IsClosed = value
-            End Set
-        End Property
-        Public ReadOnly Property Length As Double
-            Get
-                Dim s As Double = 0
-                For i As Integer = 0 To Verts.Count - 2 : s += AcadLWPolyline.Dist(Verts(i), Verts(i + 1)) : Next
-                If IsClosed AndAlso Verts.Count > 2 Then s += AcadLWPolyline.Dist(Verts(Verts.Count - 1), Verts(0))
-                Return s
-            End Get
-        End Property
-        Public Function Explode() As Object
-            Dim res As New List(Of Object)
-            Dim blk = TryCast(OwnerObj, AcadBlock)
-            Dim n = Verts.Count
-            For i As Integer = 0 To If(IsClosed, n - 1, n - 2)
-                Dim a = Verts(i), b = Verts((i + 1) Mod n)
-                Dim ln As New AcadLine With {.Layer = Layer, .SP = Pt3(a), .EP = Pt3(b)}
-                If blk IsNot Nothing Then blk.AddEntity(ln) Else Doc.Register(ln)
-                res.Add(ln)
-            Next
-            Return res.ToArray()
-        End Function
         Friend Overrides Function Shapes() As List(Of Shape)
             Dim sh As New Shape With {.Closed = IsClosed}
             For Each v In Verts : sh.Pts.Add(New Double() {v(0), v(1)}) : Next
@@ -465,12 +490,6 @@ Namespace CadStandIn
                 Dim p = xf.Apply(Verts(i)) : Verts(i) = New Double() {p(0), p(1), Verts(i)(2)}
             Next
         End Sub
-        Friend Overrides Function CloneEntity() As AcadEntity
-            Dim c = CType(MyBase.CloneEntity(), AcadPolyline)
-            c.Verts = New List(Of Double())
-            For Each v In Verts : c.Verts.Add(CType(v.Clone(), Double())) : Next
-            Return c
-        End Function
         Friend Overrides Function DxfValues(code As Integer) As List(Of Object)
             If code = 70 Then Return New List(Of Object) From {If(IsClosed, 1, 0) + If(Is3D, 8, 0)}
             Return MyBase.DxfValues(code)
@@ -509,7 +528,7 @@ Namespace CadStandIn
         End Property
         Public ReadOnly Property Length As Double
             Get
-                Return AcadLWPolyline.Dist(SP, EP)
+                Return AcadPolylineBase.Dist(SP, EP)
             End Get
         End Property
         Public ReadOnly Property Angle As Double

@@ -211,41 +211,21 @@ Namespace CadStandIn
 
     ''' <summary>The Layouts collection.</summary>
     Public Class AcadLayouts
-        Inherits AcadObject
-        Implements IEnumerable
-        Friend List As New List(Of AcadLayout)
+        Inherits AcadNamedCollection(Of AcadLayout)
 
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbDictionary"
             End Get
         End Property
-        Friend Function Ordered() As List(Of AcadLayout)
+        Friend Overrides Function ItemName(item As AcadLayout) As String
+            Return item.Name
+        End Function
+        Friend Overrides Function Ordered() As List(Of AcadLayout)
             Dim l As New List(Of AcadLayout)(List)
             l.Sort(Function(a, b) a.Tab.CompareTo(b.Tab))
             Return l
         End Function
-        Friend Function Find(name As String) As AcadLayout
-            For Each l In List
-                If String.Equals(l.Name, name, StringComparison.OrdinalIgnoreCase) Then Return l
-            Next
-            Return Nothing
-        End Function
-        Public ReadOnly Property Count As Integer
-            Get
-                Return List.Count
-            End Get
-        End Property
-        Default Public ReadOnly Property Item(Index As Object) As Object
-            Get
-                If TypeOf Index Is String Then
-                    Dim l = Find(CStr(Index))
-                    If l Is Nothing Then Throw New COMException("Key not found", -2145386476)
-                    Return l
-                End If
-                Return Ordered()(Convert.ToInt32(Index))
-            End Get
-        End Property
         ''' <summary>Adds a paper layout (new block) at the end of the tabs; an existing name is returned as is.</summary>
         Public Function Add(Name As String) As Object
             Dim l = Find(Name)
@@ -275,9 +255,6 @@ Namespace CadStandIn
             List.Add(l)
             Return l
         End Function
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Ordered().ToArray().GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>A named page setup (AcadPlotConfiguration).</summary>
@@ -295,48 +272,22 @@ Namespace CadStandIn
     End Class
 
     Public Class AcadPlotConfigurations
-        Inherits AcadObject
-        Implements IEnumerable
-        Friend List As New List(Of AcadPlotConfiguration)
+        Inherits AcadNamedCollection(Of AcadPlotConfiguration)
 
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbDictionary"
             End Get
         End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return List.Count
-            End Get
-        End Property
-        Friend Function Find(name As String) As AcadPlotConfiguration
-            For Each p In List
-                If String.Equals(p.Name, name, StringComparison.OrdinalIgnoreCase) Then Return p
-            Next
-            Return Nothing
+        Friend Overrides Function ItemName(item As AcadPlotConfiguration) As String
+            Return item.Name
         End Function
-        Default Public ReadOnly Property Item(Index As Object) As Object
-            Get
-                If TypeOf Index Is String Then
-                    Dim p = Find(CStr(Index))
-                    If p Is Nothing Then Throw New COMException("Key not found", -2145386476)
-                    Return p
-                End If
-                Return List(Convert.ToInt32(Index))
-            End Get
-        End Property
         Public Function Add(Name As String, Optional ModelType As Object = Nothing) As Object
             Dim p = Find(Name)
             If p IsNot Nothing Then Return p
             p = New AcadPlotConfiguration With {.Name = Name, .IsModelType = Not IsMissing(ModelType) AndAlso CBool(ModelType)}
             p.PlotType = If(p.IsModelType, 0, 5)
-            Doc.Register(p)
-            p.OwnerObj = Me
-            List.Add(p)
-            Return p
-        End Function
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return List.ToArray().GetEnumerator()
+            Return AddNew(p)
         End Function
     End Class
 
@@ -503,14 +454,6 @@ Namespace CadStandIn
                     pdf.AddMedia("ISO_full_bleed_" & a & "_(" & dims & "_MM)", "ISO full bleed " & a & " (" & dimsL & " MM)", pair(0), pair(1), 0)
                     pdf.AddMedia("ISO_" & a & "_(" & dims & "_MM)", "ISO " & a & " (" & dimsL & " MM)", pair(0), pair(1), 5)
                 Next
-            Next
-            ' User-defined sizes named like the program's default sheet templates (a pc3 carrying custom sizes).
-            For Each u In New String() {"A0 1189 841", "A0x2 1682 1189", "A0x3 2523 1189", "A1 841 594", "A1x3 1783 841", "A1x4 2378 841",
-                                        "A2 594 420", "A2x3 1261 594", "A2x4 1682 594", "A2x5 2102 594", "A3 420 297", "A3x3 891 420",
-                                        "A3x4 1189 420", "A3x5 1486 420", "A3x6 1783 420", "A3x7 2080 420", "A4 297 210", "A4x3 630 297",
-                                        "A4x4 841 297", "A4x5 1051 297", "A4x6 1261 297", "A4x7 1471 297", "A4x8 1682 297", "A4x9 1892 297"}
-                Dim f = u.Split(" "c)
-                pdf.AddMedia(f(0), f(0), ParseD(f(1)), ParseD(f(2)), 0)
             Next
             ' User-defined sizes named like the program's default sheet templates (a pc3 carrying custom sizes).
             For Each u In New String() {"A0 1189 841", "A0x2 1682 1189", "A0x3 2523 1189", "A1 841 594", "A1x3 1783 841", "A1x4 2378 841",
