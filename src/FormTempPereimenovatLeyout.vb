@@ -19,7 +19,7 @@ Public Class FormTempPereimenovatLeyout
 
         FormTempPereimenovatLeyoutLang.ApplyLanguage(Me, ActivLang)
 
-        ' No reference to this instance is kept.
+        ' Only the table's event handlers keep this instance; the local is not used again.
         Dim TableGrid As New TableGridClass(Tablica, True, 20, 4, True, True)
         Control_ButtonTableAuto.Table = Tablica
         Control_ButtonTableAuto.MeTextZaprosDeleteRow = Lang_DeleteRowsTabl

@@ -69,6 +69,7 @@ BegFor:
         End If
 
         If StartProgStop Then
+            FormTempStartProg.Close()
             StopThread()
             Exit Sub
         End If

@@ -35,14 +35,10 @@ Public Module ProgramFixture
         Call New StartDLL().StartMe("EXE")
         ' Mono's drawing and X11 libraries don't survive windows pumped from several threads at
         ' once: the program's progress windows poll on threads of their own, so they are stopped
-        ' here as the program stops them at its exit, and the start window left open is closed.
-        ' The jobs then run without progress windows.
+        ' here as the program stops them at its exit. The jobs then run without progress windows.
         ZagruzkaStop = True
         ZagruzkaUpdatePrinterStop = True
         Thread.Sleep(500)
-        For Each Splash In Application.OpenForms.OfType(Of FormTempStartProg)().ToList()
-            Splash.Dispose()
-        Next
         Application.DoEvents()
     End Sub
 

@@ -6,10 +6,12 @@ Imports Xunit
 ' Start-up, hosting, command line; about, help, update check, news and the first-start help.
 Public Class StartHostTests
 
-    ' Job 1: the launcher's start runs the whole start-up chain of Main, not only the window
+    ' Job 1: the launcher's start runs the whole start-up chain of Main, not only the window,
+    ' and closes its start window
     <Fact>
     Public Sub StartBuildsTheSettingsRootTheVersionCaptionAndTheStartHelp()
         StartProgram()
+        Assert.Empty(Application.OpenForms.OfType(Of FormTempStartProg)())
         Assert.EndsWith("ReversV9 Settings", CStr(PutPapkaSaveOpenINI).TrimEnd("\"c, "/"c))
         Assert.True(Directory.Exists(CStr(PutPapkaSaveOpenINI)))
         Assert.Equal("v-8.1.93 " & If(IntPtr.Size = 4, "32bit", "64bit"), FormPrint.Mnu_Bit.Text)
