@@ -87,9 +87,10 @@ Module FormPrintModulPoisk
     End Sub
     ''' <summary>
     ''' Prepares a search run, decides between adding to the print table and replacing it, runs
-    ''' NaitiLinii, and then the optional follow-up steps. Mode is passed on unchanged.
+    ''' NaitiLinii, and then the optional follow-up steps. Mode is passed on unchanged. In polyline
+    ''' mode only the first call of a pick (StartPoiskSelectPolyline True) replaces the table.
     ''' </summary>
-    Public Sub SubNaitiFormati(ByVal Mode As Integer, ByVal BBoxVnutriPolyline As BoundingBox, EndPoiskSelectPolyline As Boolean)
+    Public Sub SubNaitiFormati(ByVal Mode As Integer, ByVal BBoxVnutriPolyline As BoundingBox, EndPoiskSelectPolyline As Boolean, Optional StartPoiskSelectPolyline As Boolean = True)
         On Error Resume Next
         With FormPrint
             .TXT_NaidenoVsego.Text = "0000"
@@ -124,11 +125,11 @@ Module FormPrintModulPoisk
 
             ' Adding keeps the table rows, TempSpisokLWPOLYLINE and NomerTempPOLYLINE, and gives
             ' the new rows the next job number. Replacing clears them all and starts numbering at
-            ' 1.
+            ' 1; the later calls of one polyline pick add to what its first call found.
             If .Check_DobavitVtablicu.Checked = True Then
                 NomerTempPOLYLINE = NomerTempPOLYLINE
                 PublicNomerZadanie += 1
-            Else
+            ElseIf StartPoiskSelectPolyline = True Then
                 .Print1Tablica.Rows.Clear()
                 NomerTempPOLYLINE = 0
                 ' A fresh buffer of 100001 slots.

@@ -19,7 +19,8 @@ Module FormPrintModulPoiskSelectPolyline
             ' n counts down from the last index, so j2 becomes true only on the final item.
             If n = 0 Then j2 = True ' удаление старых точек для повторногозаполнения
 
-            FormPrintModulPoisk.SubNaitiFormati(0, rect, j2)
+            ' n still equals its start on the first item: only that call clears the table.
+            FormPrintModulPoisk.SubNaitiFormati(0, rect, j2, n = sset.Count - 1)
 
             n -= 1
         Next

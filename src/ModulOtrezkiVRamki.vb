@@ -481,6 +481,11 @@ Module ModulOtrezkiVRamki
     Public Sub SubStartLineToFormat()
         On Error Resume Next
 
+        ' The template list is loaded on first use, as the search does.
+        If ProverkaSpisokPrinterov = False Then
+            GetAllParamPrinterPerviZapusk()
+        End If
+
         If GetCADPodklusen(True) = False Then Exit Sub
 
         If FormShablon.Combo_Shabloni.Text <> FormPrint.Combo_Shabloni.Text Then

@@ -65,7 +65,7 @@ Namespace CadStandIn
             If Doc IsNot Nothing Then Doc.Unregister(Me)
         End Sub
 
-        ''' <summary>SetXData(types, values): replaces the data of the app named by the 1001 entry.</summary>
+        ''' <summary>SetXData(types, values): replaces the data of the app named by the 1001 entry; the name alone removes it.</summary>
         Public Sub SetXData(XDataType As Object, XDataValue As Object)
             Dim t As Array = CType(XDataType, Array), v As Array = CType(XDataValue, Array)
             Dim groups As New List(Of List(Of KeyValuePair(Of Short, Object)))
@@ -80,7 +80,7 @@ Namespace CadStandIn
             For Each g In groups
                 If g(0).Key <> 1001 Then Continue For
                 RemoveXDataApp(CStr(g(0).Value))
-                XData.AddRange(g)
+                If g.Count > 1 Then XData.AddRange(g)
             Next
         End Sub
 

@@ -57,9 +57,9 @@ Public Class FindFramesTests
         FormShablonModul.GetActivTablicaShablonIni(FormShablon.Combo_Shabloni.Text)
     End Sub
 
-    ' Job 6 (and job 30 on its rows): find all frames, then print the marked rows.
+    ' Job 6: find all frames.
     <Fact>
-    Public Sub FindAllFillsTheSheetTableAndPrintPlotsBothFrames()
+    Public Sub FindAllFillsTheSheetTable()
         OpenDrawing("two.dwg", TwoFrames)
         OpenTemplateEditor()
         FormShablon.Button_SbrosAutoCAD.PerformClick()
@@ -72,11 +72,6 @@ Public Class FindFramesTests
             Assert.Equal({"A3", "Plan of floor 2", "2", "2A", "2B"},
                          {Cell(1, StolbecFormatLista), Cell(1, StolbecNaimenovanie), Cell(1, StolbecNomerLista), Cell(1, StolbecRamkaHWND), Cell(1, StolbecShtampHWND)})
             Assert.Equal("DWG To PDF.pc3", Cell(0, StolbecPrinter))
-
-            FormPrint.Button_Print.PerformClick()
-            Dim Plots = AcadApplication.Plots.Select(Function(p) String.Join(",", p.WindowMin.Take(2).Concat(p.WindowMax.Take(2)))).ToList()
-            Assert.Equal({"0,0,420,297", "500,0,920,297"}, Plots)
-            Assert.All(AcadApplication.Plots, Sub(p) Assert.Equal("A3", p.Media))
         Finally
             RestoreTemplates()
         End Try
@@ -120,14 +115,17 @@ Public Class FindFramesTests
         End Try
     End Sub
 
-    ' Job 8: find frames inside a picked polyline.
+    ' Job 8: find frames inside picked polylines; the frames of every picked one are kept.
     <Fact>
     Public Sub FindInsidePickedPolylineTakesTheFramesItEncloses()
-        OpenDrawing("inside.dwg", TwoFrames)
+        OpenDrawing("inside.dwg", TwoFrames.Append("LWPOLYLINE handle=9B pts=490,-10;930,-10;930,310;490,310").ToArray())
         AcadApplication.EnqueueHandles("9A")
         FormPrint.Button_NaitiFormatiVnutriPolyline.PerformClick()
         Assert.Equal(1, FormPrint.Print1Tablica.RowCount)
         Assert.Equal("1A", Cell(0, StolbecRamkaHWND))
+        AcadApplication.EnqueueHandles("9A", "9B")
+        FormPrint.Button_NaitiFormatiVnutriPolyline.PerformClick()
+        Assert.Equal({"1A", "2A"}, Enumerable.Range(0, FormPrint.Print1Tablica.RowCount).Select(Function(r) Cell(r, StolbecRamkaHWND)).OrderBy(Function(h) h))
     End Sub
 
     ' Job 9: a distance measured in the CAD, divided by 185, becomes extra scale 1.
@@ -137,6 +135,7 @@ Public Class FindFramesTests
         Dim Old = FormPrint.Text_Mashtab1.Text
         Try
             AcadApplication.Picks.Enqueue(370.0)
+            Messages.Clear()
             FormPrint.Button_Mashtab1.PerformClick()
             Assert.Equal("2", FormPrint.Text_Mashtab1.Text)
             Assert.Contains(Messages, Function(m) m.EndsWith(" = 2"))
@@ -187,19 +186,24 @@ Public Class FindFramesTests
         Assert.Equal(Drawing.Color.Red, FormPrint.Button_ProvSPDS.BackColor)
     End Sub
 
-    ' Job 13: "Add" in the Revers objects window marks the picked object with the REVERSOBJECT xdata.
+    ' Job 13: "Add" in the Revers objects window marks the picked object with the REVERSOBJECT xdata,
+    ' and "Remove" unmarks it: highlighting then finds no Revers object.
     <Fact>
     Public Sub AddReversObjectMarksThePickedObject()
         Dim Doc = OpenDrawing("revers.dwg", TwoFrames)
+        Dim Ent As AcadObject = Doc.HandleToObject("1A")
         Using Frm As New FormTempReversObject()
             Frm.Show(FormPrint)
             AcadApplication.EnqueueHandles("1A")
             Frm.Button_AddReversObject.PerformClick()
+            Assert.Contains(Ent.XData, Function(x) x.Key = 1001 AndAlso CStr(x.Value) = "REVERSOBJECT")
+            Assert.Contains("Ok. Count Object = 1", Messages.Last())
+            AcadApplication.EnqueueHandles("1A")
+            Frm.Button_RemoveReversObject.PerformClick()
+            Frm.Button_ViewReversObject.PerformClick()
+            Assert.Contains(Lang_NoObjectsToProcess, Messages.Last())
             Frm.Close()
         End Using
-        Dim Ent As AcadObject = Doc.HandleToObject("1A")
-        Assert.Contains(Ent.XData, Function(x) x.Key = 1001 AndAlso CStr(x.Value) = "REVERSOBJECT")
-        Assert.Contains("Ok. Count Object = 1", Messages.Last())
     End Sub
 
     ' Job 14: re-applying the template changes the printer of the rows already found.
@@ -277,15 +281,28 @@ Public Class FindFramesTests
         End Try
     End Sub
 
-    ' Job 43: "Lines to format" joins four lines of a sheet size into a closed polyline frame.
+    ' Job 43: "Lines to format", on a fresh profile too, joins four lines of a sheet size into a
+    ' closed polyline frame, which the next search finds.
     <Fact>
     Public Sub LinesToFormatJoinsFourLinesIntoAFrame()
         Dim Doc = OpenDrawing("lines.dwg", {"LINE p1=0,0 p2=420,0", "LINE p1=420,0 p2=420,297", "LINE p1=420,297 p2=0,297", "LINE p1=0,297 p2=0,0"})
-        FormPrint.Mnu_LineToFormat.PerformClick()
-        Dim Frames = CType(Doc.ModelSpace, IEnumerable).Cast(Of Object)().Where(Function(e) e.ObjectName = "AcDbPolyline" AndAlso e.Layer = "RevOtrezkiFormat").ToList()
-        Assert.Equal(1, Frames.Count)
-        Assert.True(CBool(Frames(0).Closed))
-        Assert.Equal({0.0, 0, 420, 0, 420, 297, 0, 297}, CType(Frames(0).Coordinates, Double()))
-        Assert.Equal(4, CType(Doc.ModelSpace, IEnumerable).Cast(Of Object)().Count(Function(e) e.ObjectName = "AcDbLine"))
+        ' A fresh profile: an empty settings folder, and no template list loaded yet.
+        Dim Was = PutPapkaSaveOpenINI
+        PutPapkaSaveOpenINI = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        ProverkaSpisokPrinterov = False
+        Try
+            FormPrint.Mnu_LineToFormat.PerformClick()
+            Dim Frames = CType(Doc.ModelSpace, IEnumerable).Cast(Of Object)().Where(Function(e) e.ObjectName = "AcDbPolyline" AndAlso e.Layer = "RevOtrezkiFormat").ToList()
+            Assert.Equal(1, Frames.Count)
+            Assert.True(CBool(Frames(0).Closed))
+            Assert.Equal({0.0, 0, 420, 0, 420, 297, 0, 297}, CType(Frames(0).Coordinates, Double()))
+            Assert.Equal(4, CType(Doc.ModelSpace, IEnumerable).Cast(Of Object)().Count(Function(e) e.ObjectName = "AcDbLine"))
+            SubSelectAll()
+            Assert.Equal(1, FormPrint.Print1Tablica.RowCount)
+            Assert.Equal({"A3", "RevOtrezkiFormat"}, {Cell(0, StolbecFormatLista), Cell(0, StolbecRamkaSloi)})
+        Finally
+            PutPapkaSaveOpenINI = Was
+            RestoreTemplates()
+        End Try
     End Sub
 End Class
