@@ -481,10 +481,7 @@ Module ModulOtrezkiVRamki
     Public Sub SubStartLineToFormat()
         On Error Resume Next
 
-        ' The template list is loaded on first use, as the search does.
-        If ProverkaSpisokPrinterov = False Then
-            GetAllParamPrinterPerviZapusk()
-        End If
+        If ProverkaSpisokPrinterov = False Then GetAllParamPrinterPerviZapusk()
 
         If GetCADPodklusen(True) = False Then Exit Sub
 
