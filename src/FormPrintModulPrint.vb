@@ -133,7 +133,7 @@ Module FormPrintModulPrint
         ZagruzkaMaximum = MaxStolbec       'Максимум для бегунка
         ZagruzkaFormShow = True
 
-        Dim StartNomer As Integer = API.CDbl_Text(ParamFormNastrPrintPDF.Settings.Text_StartNomer.Value)
+        NomerPoPoradku = API.CDbl_Text(ParamFormNastrPrintPDF.Settings.Text_StartNomer.Value)
 
 
         ' Rows print in table order. The PrintOld* cache only saves work when rows for the same

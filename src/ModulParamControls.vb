@@ -206,9 +206,9 @@ Module ModulParamControls
 
     ''' <summary>
     ''' Copies control states back into the settings. The field type must match what the control
-    ''' gives: Boolean for check and radio buttons, String for text controls, Decimal for
-    ''' NumericUpDown, DateTime for DateTimePicker and Integer for TrackBar. Otherwise SetValue
-    ''' throws, and the setting keeps its old value.
+    ''' gives: Boolean for check and radio buttons, String for combo and list boxes, Decimal for
+    ''' NumericUpDown, DateTime for DateTimePicker and Integer for TrackBar; a TextBox's text is
+    ''' converted to the field's type. Otherwise SetValue throws, and the setting keeps its old value.
     ''' </summary>
     Public Sub SetFormControlsToNastr(Of T As New)(ByVal Container As SettingsContainer(Of T), TargetForm As Form)
         On Error Resume Next
@@ -234,7 +234,7 @@ Module ModulParamControls
             ElseIf TypeOf (FormControl) Is RadioButton Then
                 ValueField.SetValue(ControlValueObject, DirectCast(FormControl, RadioButton).Checked)
             ElseIf TypeOf (FormControl) Is TextBox Then
-                ValueField.SetValue(ControlValueObject, DirectCast(FormControl, TextBox).Text)
+                ValueField.SetValue(ControlValueObject, Convert.ChangeType(DirectCast(FormControl, TextBox).Text, ValueField.FieldType))
             ElseIf TypeOf (FormControl) Is ComboBox Then
                 ValueField.SetValue(ControlValueObject, DirectCast(FormControl, ComboBox).Text)
             ElseIf TypeOf (FormControl) Is NumericUpDown Then

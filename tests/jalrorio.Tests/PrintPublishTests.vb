@@ -72,6 +72,33 @@ Public Class PrintPublishTests
         End Try
     End Sub
 
+    ' Jobs 30, 57 (issue 16): a start number typed on the Print-to-PDF page is saved, and each print run names its first PDF with it.
+    <Fact>
+    Public Sub PdfPrintRunsStartFromTheStartNumber()
+        FindInNewDrawing("start.dwg")
+        Dim Setting = ParamFormNastrPrintPDF.Settings.Text_StartNomer, Old = Setting.Value
+        Dim Frm As New FormTempNastrPrintPDF
+        Try
+            Frm.Show(FormPrint)
+            Frm.Control_NomerName.Text_StartNomer.Text = "5"
+            ' Save stops at the licence library check; this is what it does after it.
+            SetFormControlsToNastr(ParamFormNastrPrintPDF, Frm)
+            Assert.Equal(5, Setting.Value)
+            For RunNo = 1 To 2
+                FormPrint.Mnu_Print.PerformClick()
+                Dim Pdfs = AcadApplication.Plots.Select(Function(p) p.FileName).ToList()
+                Pdfs.ForEach(AddressOf File.Delete)
+                AcadApplication.Reset()
+                Assert.EndsWith("5.pdf", Pdfs(0))
+                Assert.EndsWith("6.pdf", Pdfs(1))
+            Next
+        Finally
+            Setting.Value = Old
+            Frm.Dispose()
+            RestoreTemplates()
+        End Try
+    End Sub
+
     ' Job 31: publish the marked sheets to the printer through a DSD file.
     <Fact>
     Public Sub PublishToPrinterPlotsEveryMarkedSheet()
