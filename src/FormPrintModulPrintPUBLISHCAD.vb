@@ -886,6 +886,7 @@ Module FormPrintModulPrintPUBLISHCAD
 
         ' The publish command is sent before FILEDIA and transparency are restored.
         SubStartPUBLISH(ProverkaDoc, ProverkaEstNetNPL)
+        If Prervat = True Then Exit Sub
         SubSohranitLogPUBLISH(IsRowInventor)
 
         SetVariableFILEDIA(1)
@@ -1196,6 +1197,7 @@ Module FormPrintModulPrintPUBLISHCAD
                             Next
                             ZagruzkaFormShow = False
                         Else
+                            Prervat = True
                             Exit Sub
                         End If
                     End If

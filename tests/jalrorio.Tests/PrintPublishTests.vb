@@ -129,6 +129,28 @@ Public Class PrintPublishTests
         End Try
     End Sub
 
+    ' Job 32 (issue 16): Cancel at the question to save the open drawings stops the publishing: no count, no check window, no completion message.
+    <Fact>
+    Public Sub PublishToPdfCancelAtTheSaveQuestionStops()
+        Dim App = StartCad()
+        Dim WasActiv = FormPrint.Radio_DokumentActiv.Checked
+        Dim Ini = Path.Combine(PutPapkaSaveOpenINI, "ListLogPrint.ini")
+        Try
+            App.Documents.Open(MakeDrawing(Folder, "cancel1.dwg"))
+            App.Documents.Open(MakeDrawing(Folder, "cancel2.dwg"))
+            FormPrint.Radio_DokumentAll.Checked = True
+            SubSelectAll()
+            Dim All = torvolio.INI.IniGetString(Ini, "PUBLISH", "All", "0")
+            Dim Seen = Dialogs(AddressOf FormPrint.Mnu_PublishPDF.PerformClick)
+            ' The question is the last window: neither the check window nor the completion message follows.
+            Assert.Equal(NamePrograma & ": " & MSGOkSaveFile, Seen.Last())
+            Assert.Equal(All, torvolio.INI.IniGetString(Ini, "PUBLISH", "All", "0"))
+        Finally
+            If WasActiv Then FormPrint.Radio_DokumentActiv.Checked = True
+            RestoreTemplates()
+        End Try
+    End Sub
+
     ' Job 33: the quick settings window shows the PDF-publish settings and edits them.
     <Fact>
     Public Sub QuickPdfSettingsEditThePublishSettings()
