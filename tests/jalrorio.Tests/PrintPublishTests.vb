@@ -72,6 +72,33 @@ Public Class PrintPublishTests
         End Try
     End Sub
 
+    ' Jobs 30, 57 (issue 16): a start number typed on the Print-to-PDF page is saved, and each print run names its first PDF with it.
+    <Fact>
+    Public Sub PdfPrintRunsStartFromTheStartNumber()
+        FindInNewDrawing("start.dwg")
+        Dim Setting = ParamFormNastrPrintPDF.Settings.Text_StartNomer, Old = Setting.Value
+        Dim Frm As New FormTempNastrPrintPDF
+        Try
+            Frm.Show(FormPrint)
+            Frm.Control_NomerName.Text_StartNomer.Text = "5"
+            ' Save stops at the licence library check; this is what it does after it.
+            SetFormControlsToNastr(ParamFormNastrPrintPDF, Frm)
+            Assert.Equal(5, Setting.Value)
+            For RunNo = 1 To 2
+                FormPrint.Mnu_Print.PerformClick()
+                Dim Pdfs = AcadApplication.Plots.Select(Function(p) p.FileName).ToList()
+                Pdfs.ForEach(AddressOf File.Delete)
+                AcadApplication.Reset()
+                Assert.EndsWith("5.pdf", Pdfs(0))
+                Assert.EndsWith("6.pdf", Pdfs(1))
+            Next
+        Finally
+            Setting.Value = Old
+            Frm.Dispose()
+            RestoreTemplates()
+        End Try
+    End Sub
+
     ' Job 31: publish the marked sheets to the printer through a DSD file.
     <Fact>
     Public Sub PublishToPrinterPlotsEveryMarkedSheet()
@@ -98,6 +125,28 @@ Public Class PrintPublishTests
             Assert.True(File.Exists(Pdf))
             Assert.StartsWith(Path.Combine(Folder, "pdf-Model"), Pdf)
         Finally
+            RestoreTemplates()
+        End Try
+    End Sub
+
+    ' Job 32 (issue 16): Cancel at the question to save the open drawings stops the publishing: no count, no check window, no completion message.
+    <Fact>
+    Public Sub PublishToPdfCancelAtTheSaveQuestionStops()
+        Dim App = StartCad()
+        Dim WasActiv = FormPrint.Radio_DokumentActiv.Checked
+        Dim Ini = Path.Combine(PutPapkaSaveOpenINI, "ListLogPrint.ini")
+        Try
+            App.Documents.Open(MakeDrawing(Folder, "cancel1.dwg"))
+            App.Documents.Open(MakeDrawing(Folder, "cancel2.dwg"))
+            FormPrint.Radio_DokumentAll.Checked = True
+            SubSelectAll()
+            Dim All = torvolio.INI.IniGetString(Ini, "PUBLISH", "All", "0")
+            Dim Seen = Dialogs(AddressOf FormPrint.Mnu_PublishPDF.PerformClick)
+            ' The question is the last window: neither the check window nor the completion message follows.
+            Assert.Equal(NamePrograma & ": " & MSGOkSaveFile, Seen.Last())
+            Assert.Equal(All, torvolio.INI.IniGetString(Ini, "PUBLISH", "All", "0"))
+        Finally
+            If WasActiv Then FormPrint.Radio_DokumentActiv.Checked = True
             RestoreTemplates()
         End Try
     End Sub
