@@ -52,7 +52,7 @@ Module NumerationUdalit
             ' DataGridView.Item takes (column, row), not (row, column).
             NameDocument = API.CStr_IsNothingNullEmptyToStr(TabDataTable.Item(FormPrintModul.StolbecNameDoc, i).Value)
             NameVkladka = API.CStr_IsNothingNullEmptyToStr(TabDataTable.Item(FormPrintModul.StolbecNameVkladka, i).Value)
-            Dim NameDocumentAPI_FileName As String = API.CStr_IsNothingNullEmptyToStr(TabDataTable.Item(FormPrintModul.StolbecNameVkladka, i).Value)
+            Dim NameDocumentAPI_FileName As String = API.CStr_IsNothingNullEmptyToStr(TabDataTable.Item(FormPrintModul.StolbecDrawingFullPut, i).Value)
             Dim NomerListaAtribut As String = API.CStr_IsNothingNullEmptyToStr(TabDataTable.Item(FormPrintModul.StolbecNomerLista, i).Value)
             NomerListaObj = API.CStr_IsNothingNullEmptyToStr(TabDataTable.Item(FormPrintModul.StolbecNomerListaObj, i).Value)
             NomerListaObjHWND = API.CStr_IsNothingNullEmptyToStr(TabDataTable.Item(FormPrintModul.StolbecNomerListaObjHWND, i).Value)

@@ -154,6 +154,30 @@ Public Class SheetToolsTests
         End Try
     End Sub
 
+    ' Job 39: with the frames of two drawings in the table, deleting the sheet numbers clears them
+    ' in the drawing of each row.
+    <Fact>
+    Public Sub DeletingNumbersClearsThemInTheDrawingOfEachRow()
+        Dim Dir = FindFrames()
+        File.Copy(Path.Combine(Dir, "plan.dwg"), Path.Combine(Dir, "plan2.dwg"))
+        AppCAD.Documents.Open(Path.Combine(Dir, "plan2.dwg"))
+        FormPrint.Radio_DokumentAll.Checked = True
+        FormPrint.Button_NaitiFormati.PerformClick()
+        FormPrint.Radio_DokumentActiv.Checked = True
+        Assert.Equal(4, FormPrint.Print1Tablica.RowCount)
+        Dim Frm = OpenTool(Of FormTempNumeration)("Button_Numeration")
+        Try
+            Frm.Check_UdalitNomerLista.Checked = True
+            Click(Frm, "Button_UdalitNomera_Click")
+            For Each Doc In AppCAD.Documents
+                ThisDrawing = Doc
+                Assert.Equal({"Plan of floor 1", "Plan of floor 2"}, ModelTexts())
+            Next
+        Finally
+            Frm.Close()
+        End Try
+    End Sub
+
     ' Job 40: the first user attribute of the frame block gets the value built from the template.
     <Fact>
     Public Sub AttributeIsFilledFromTheNamingTemplate()
