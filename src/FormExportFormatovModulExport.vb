@@ -68,13 +68,13 @@ Module FormExportFormatovModulExport
                 Dim ExportFormatMaxX As Double = API.CDbl_Text(CStr(FormExportFormatov.Tablica.Item(ExportFormatColumnMaxX, jjj).Value))
                 Dim ExportFormatMaxY As Double = API.CDbl_Text(CStr(FormExportFormatov.Tablica.Item(ExportFormatColumnMaxY, jjj).Value))
 
-                '--Выставление уникального имени чтоб не было вылетов если уже кто-то копируется - пока не работает
+                '--Выставление уникального имени чтоб не было вылетов если уже кто-то копируется
                 If Unicode.UnicodeNaitiFail(DrawingPutNameFaileSave) Then
                     ' The suffix is added after the full name, extension included. For example,
                     ' "Plan.dwg" becomes "Plan.dwg(1).dwg". If suffixes 1 to 10000 are all taken,
                     ' the name is left unchanged.
                     For i = 1 To 10000
-                        If Unicode.UnicodeNaitiFail(DrawingPutNameFaileSave & "(" & i & ").dwg") Then
+                        If Not Unicode.UnicodeNaitiFail(DrawingPutNameFaileSave & "(" & i & ").dwg") Then
                             DrawingPutNameFaileSave = DrawingPutNameFaileSave & "(" & i & ").dwg"
                             Exit For
                         End If

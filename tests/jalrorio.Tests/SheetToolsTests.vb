@@ -256,7 +256,8 @@ Public Class SheetToolsTests
         Assert.Equal(Renamed.Select(Function(n) "plan_" & n).OrderBy(Function(f) f), Files)
     End Sub
 
-    ' Job 46: each frame of model space is written to its own drawing holding that frame.
+    ' Job 46: each frame of model space is written to its own drawing holding that frame; a second
+    ' export keeps the files of the first and writes "(1)" copies beside them.
     <Fact>
     Public Sub FramesAreExportedOnePerFile()
         Dim Dir = FindFrames()
@@ -264,14 +265,16 @@ Public Class SheetToolsTests
         Try
             Click(Frm, "Button_Update_Click")
             Click(Frm, "Button_Start_Click")
+            Click(Frm, "Button_Start_Click")
         Finally
             Frm.Close()
         End Try
         Dim Files = Directory.GetFiles(Dir, "*.dwg").Where(Function(f) Path.GetFileName(f) <> "plan.dwg").OrderBy(Function(f) f).ToList()
-        Assert.Equal(2, Files.Count)
+        Assert.Equal(4, Files.Count)
+        Assert.Equal(Files(0) & "(1).dwg", Files(1))
         Assert.Contains("handle=1A", File.ReadAllText(Files(0)))
         Assert.DoesNotContain("handle=2A", File.ReadAllText(Files(0)))
-        Assert.Contains("handle=2A", File.ReadAllText(Files(1)))
+        Assert.Contains("handle=2A", File.ReadAllText(Files(2)))
     End Sub
 
     ' Job 48: a paper size added through the add dialog is saved into the .pmp and read back.
