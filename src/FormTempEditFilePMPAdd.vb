@@ -287,7 +287,7 @@ Public Class FormTempEditFilePMPAdd
             Dim Cell_Height As String = API.CStr_IsNothingNullEmptyToStr(Tablica.Item(2, RowTable).Value)
             If Cell_Height = "" Or Not API.IsTolkoNumber(Cell_Height) Then ErrorZapolnenieTable = True
             Dim Cell_Pole As String = API.CStr_IsNothingNullEmptyToStr(Tablica.Item(3, RowTable).Value)
-            If Cell_Pole = "" Or Not API.IsTolkoNumber(Cell_Pole) Then ErrorZapolnenieTable = True
+            If Cell_Pole = "" Or Not (API.IsTolkoNumber(Cell_Pole) Or Cell_Pole.Split(":"c).Length = 4 And Array.TrueForAll(Cell_Pole.Split(":"c), AddressOf API.IsTolkoNumber)) Then ErrorZapolnenieTable = True
         Next
         If ErrorZapolnenieTable Then
             TopMostMessageBox.Show(LangAllModul.Lang_ErrorData, NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Error)

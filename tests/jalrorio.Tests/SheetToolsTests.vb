@@ -277,7 +277,8 @@ Public Class SheetToolsTests
         Assert.Contains("handle=2A", File.ReadAllText(Files(2)))
     End Sub
 
-    ' Job 48: a paper size added through the add dialog is saved into the .pmp and read back.
+    ' Job 48: paper sizes added through the add dialog, with one margin or T:B:L:R margins, are
+    ' saved into the .pmp and read back.
     <Fact>
     Public Sub PmpFileGetsANewPaperSize()
         StartProgram()
@@ -292,14 +293,16 @@ Public Class SheetToolsTests
             Assert.Equal(1, Frm.Tablica.RowCount)
             Using Add As New FormTempEditFilePMPAdd With {.Owner = Frm}
                 Add.Tablica.Rows.Add("A3 test", "420", "297", "5")
+                Add.Tablica.Rows.Add("A2 test", "594", "420", "10:10:20:5")
                 Add.Combo_Locale.Text = "Latin"
                 Add.Radio_MM.Checked = True
                 Click(Add, "Button_Start_Click")
             End Using
             Frm.SohranitFilePMP(Path.Combine(Dir, "out.pmp"))
             Reread.OtkritFilePMP(Path.Combine(Dir, "out.pmp"))
-            Assert.Equal(2, Reread.Tablica.RowCount)
+            Assert.Equal(3, Reread.Tablica.RowCount)
             Assert.Contains("A3 test", CStr(Reread.Tablica(0, 1).Value))
+            Assert.Contains("A2 test", CStr(Reread.Tablica(0, 2).Value))
         Finally
             Frm.Close()
             Reread.Dispose()
