@@ -188,6 +188,17 @@ Namespace CadStandIn
                 For i As Integer = 0 To list.Count - 1 : list(i).Tab = i : Next
             End Set
         End Property
+        ''' <summary>Renaming to the name of another layout is an error, as in the CAD.</summary>
+        Public Shadows Property Name As String
+            Get
+                Return MyBase.Name
+            End Get
+            Set(value As String)
+                Dim l = If(Doc Is Nothing, Nothing, Doc.LayoutsColl.Find(value))
+                If l IsNot Nothing AndAlso l IsNot Me Then Throw New COMException("Duplicate record name", -2145386405)
+                MyBase.Name = value
+            End Set
+        End Property
         Public Property LayoutName As String
             Get
                 Return Name

@@ -242,11 +242,14 @@ Public Class SheetToolsTests
         Dim Rename = OpenTool(Of FormTempPereimenovatLeyout)("Button_RenameTab")
         Click(Rename, "Button_Update_Click")
         Assert.Equal(3, Rename.Tablica.RowCount)
+        ' The name of a layout not yet renamed is refused, as in the CAD: the first keeps its name.
+        Rename.Tablica(PereimLeyoutColNewName, 0).Value = Created(1)
         Click(Rename, "Button_Start_Click")
         Rename.Close()
         Dim Renamed = LayoutNames()
         Assert.Equal(3, Renamed.Count)
-        Assert.Empty(Renamed.Intersect(Created))
+        Assert.Equal(Created(0), Renamed(0))
+        Assert.Empty(Renamed.Skip(1).Intersect(Created))
 
         Dim Export = OpenTool(Of FormTempExportListov)("Button_ExportListov")
         Click(Export, "Button_Update_Click")
