@@ -154,6 +154,30 @@ Public Class SheetToolsTests
         End Try
     End Sub
 
+    ' Job 39: with the frames of two drawings in the table, deleting the sheet numbers clears them
+    ' in the drawing of each row.
+    <Fact>
+    Public Sub DeletingNumbersClearsThemInTheDrawingOfEachRow()
+        Dim Dir = FindFrames()
+        File.Copy(Path.Combine(Dir, "plan.dwg"), Path.Combine(Dir, "plan2.dwg"))
+        AppCAD.Documents.Open(Path.Combine(Dir, "plan2.dwg"))
+        FormPrint.Radio_DokumentAll.Checked = True
+        FormPrint.Button_NaitiFormati.PerformClick()
+        FormPrint.Radio_DokumentActiv.Checked = True
+        Assert.Equal(4, FormPrint.Print1Tablica.RowCount)
+        Dim Frm = OpenTool(Of FormTempNumeration)("Button_Numeration")
+        Try
+            Frm.Check_UdalitNomerLista.Checked = True
+            Click(Frm, "Button_UdalitNomera_Click")
+            For Each Doc In AppCAD.Documents
+                ThisDrawing = Doc
+                Assert.Equal({"Plan of floor 1", "Plan of floor 2"}, ModelTexts())
+            Next
+        Finally
+            Frm.Close()
+        End Try
+    End Sub
+
     ' Job 40: the first user attribute of the frame block gets the value built from the template.
     <Fact>
     Public Sub AttributeIsFilledFromTheNamingTemplate()
@@ -218,11 +242,14 @@ Public Class SheetToolsTests
         Dim Rename = OpenTool(Of FormTempPereimenovatLeyout)("Button_RenameTab")
         Click(Rename, "Button_Update_Click")
         Assert.Equal(3, Rename.Tablica.RowCount)
+        ' The name of a layout not yet renamed is refused, as in the CAD: the first keeps its name.
+        Rename.Tablica(PereimLeyoutColNewName, 0).Value = Created(1)
         Click(Rename, "Button_Start_Click")
         Rename.Close()
         Dim Renamed = LayoutNames()
         Assert.Equal(3, Renamed.Count)
-        Assert.Empty(Renamed.Intersect(Created))
+        Assert.Equal(Created(0), Renamed(0))
+        Assert.Empty(Renamed.Skip(1).Intersect(Created))
 
         Dim Export = OpenTool(Of FormTempExportListov)("Button_ExportListov")
         Click(Export, "Button_Update_Click")
@@ -232,7 +259,8 @@ Public Class SheetToolsTests
         Assert.Equal(Renamed.Select(Function(n) "plan_" & n).OrderBy(Function(f) f), Files)
     End Sub
 
-    ' Job 46: each frame of model space is written to its own drawing holding that frame.
+    ' Job 46: each frame of model space is written to its own drawing holding that frame; a second
+    ' export keeps the files of the first and writes "(1)" copies beside them.
     <Fact>
     Public Sub FramesAreExportedOnePerFile()
         Dim Dir = FindFrames()
@@ -240,17 +268,20 @@ Public Class SheetToolsTests
         Try
             Click(Frm, "Button_Update_Click")
             Click(Frm, "Button_Start_Click")
+            Click(Frm, "Button_Start_Click")
         Finally
             Frm.Close()
         End Try
         Dim Files = Directory.GetFiles(Dir, "*.dwg").Where(Function(f) Path.GetFileName(f) <> "plan.dwg").OrderBy(Function(f) f).ToList()
-        Assert.Equal(2, Files.Count)
+        Assert.Equal(4, Files.Count)
+        Assert.Equal(Files(0) & "(1).dwg", Files(1))
         Assert.Contains("handle=1A", File.ReadAllText(Files(0)))
         Assert.DoesNotContain("handle=2A", File.ReadAllText(Files(0)))
-        Assert.Contains("handle=2A", File.ReadAllText(Files(1)))
+        Assert.Contains("handle=2A", File.ReadAllText(Files(2)))
     End Sub
 
-    ' Job 48: a paper size added through the add dialog is saved into the .pmp and read back.
+    ' Job 48: paper sizes added through the add dialog, with one margin or T:B:L:R margins, are
+    ' saved into the .pmp and read back.
     <Fact>
     Public Sub PmpFileGetsANewPaperSize()
         StartProgram()
@@ -265,14 +296,16 @@ Public Class SheetToolsTests
             Assert.Equal(1, Frm.Tablica.RowCount)
             Using Add As New FormTempEditFilePMPAdd With {.Owner = Frm}
                 Add.Tablica.Rows.Add("A3 test", "420", "297", "5")
+                Add.Tablica.Rows.Add("A2 test", "594", "420", "10:10:20:5")
                 Add.Combo_Locale.Text = "Latin"
                 Add.Radio_MM.Checked = True
                 Click(Add, "Button_Start_Click")
             End Using
             Frm.SohranitFilePMP(Path.Combine(Dir, "out.pmp"))
             Reread.OtkritFilePMP(Path.Combine(Dir, "out.pmp"))
-            Assert.Equal(2, Reread.Tablica.RowCount)
+            Assert.Equal(3, Reread.Tablica.RowCount)
             Assert.Contains("A3 test", CStr(Reread.Tablica(0, 1).Value))
+            Assert.Contains("A2 test", CStr(Reread.Tablica(0, 2).Value))
         Finally
             Frm.Close()
             Reread.Dispose()
