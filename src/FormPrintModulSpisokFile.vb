@@ -199,9 +199,7 @@ Module FormPrintModulSpisokFile
             End If
             FormProgress.Close()
             FormProgress.Dispose()
-            ' This shows the last row index taken from the file, which is one less than the number
-            ' of rows added.
-            FPrint.TXT_NaidenoVsego.Text = CountForProgress
+            FPrint.TXT_NaidenoVsego.Text = FPrint.Print1Tablica.RowCount
             ' With this setting on, the drawings named in the loaded list are opened straight
             ' away.
             If ParamFormNastrObshii.Settings.Check_OpenSpisokOpenFile.Value = True Then GetOpenDocOpenSpisokFile()

@@ -128,6 +128,7 @@ Module FormProverkaNomerModul
             DtTempData = view.ToTable()
         End If
         If DtTempData.Rows.Count = 0 Then
+            If IsUpdate Then FormProverkaNomer.Tablica.Rows.Clear()
             If PokazatSoobsenie Then TopMostMessageBox.Show(LangAllModul.Lang_DublicatNotFound, NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             ' IsUpdate refreshes the grid of the dialog that is already open and does not

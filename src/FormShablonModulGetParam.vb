@@ -16,6 +16,8 @@ Friend Module FormShablonModulGetParam
         If ProverkaPervogoZapuskaGetListPrinter() = False Then
             If GetCADPodklusen(True) = False Then Exit Sub
             GetAllParamPrinter(LayoutGetActiveObject())
+            GetFileListPrinter()
+            GetFileListStile()
             FormShablonModul.SetTablicaStandart()
             SaveFormShablon()
             ProverkaSpisokPrinterov = True

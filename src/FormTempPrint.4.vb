@@ -446,11 +446,11 @@ Partial Public Class FormTempPrint
         On Error Resume Next
         If Print1Tablica.Rows.Count = 0 Then Exit Sub
         If Print1Tablica.CurrentCell.ColumnIndex = StolbecPrinter Then
-            ' FindStringExact returns -1 when no item matches; the combo then keeps its previous
-            ' selection.
+            ' FindStringExact returns -1 when no item matches; the combo then opens with nothing
+            ' selected, so any item picked is a change.
             Dim imProvoda As Object = torvolio.API.CStr_IsNothingNullEmptyToStr(Print1Tablica.CurrentCell.Value)
             Dim nomerProvoda As Integer = Combo_NamePrinter.FindStringExact(imProvoda)
-            If nomerProvoda >= 0 Then Combo_NamePrinter.SelectedIndex = nomerProvoda
+            Combo_NamePrinter.SelectedIndex = nomerProvoda
             GridEditCombo(Combo_NamePrinter)
         End If
         If Print1Tablica.CurrentCell.ColumnIndex = StolbecPechatNaListe Then
@@ -458,8 +458,9 @@ Partial Public Class FormTempPrint
             ' before the combo opens.
             GetFileListFormatov(CStr(Print1Tablica.Item(StolbecPrinter, Print1Tablica.CurrentCell.RowIndex).Value))
             SubDobavitFormatiRazbivkiNaListi(Combo_FormatLista)
+            Combo_FormatLista.SelectedIndex = -1
             For i = 0 To Combo_FormatLista.Items.Count - 1
-                If Combo_FormatLista.Items(i).ToString = Print1Tablica.Text Then
+                If Combo_FormatLista.Items(i).ToString = CStr(Print1Tablica.CurrentCell.Value) Then
                     Combo_FormatLista.SelectedIndex = i
                 End If
             Next
@@ -469,13 +470,13 @@ Partial Public Class FormTempPrint
         If Print1Tablica.CurrentCell.ColumnIndex = StolbecStilPechati Then
             Dim imProvoda As Object = torvolio.API.CStr_IsNothingNullEmptyToStr(Print1Tablica.CurrentCell.Value)
             Dim nomerProvoda As Integer = Combo_StilPeshati.FindStringExact(imProvoda)
-            If nomerProvoda >= 0 Then Combo_StilPeshati.SelectedIndex = nomerProvoda
+            Combo_StilPeshati.SelectedIndex = nomerProvoda
             GridEditCombo(Combo_StilPeshati)
         End If
         If Print1Tablica.CurrentCell.ColumnIndex = StolbecPerevorotLista Then
             Dim imProvoda As Object = torvolio.API.CStr_IsNothingNullEmptyToStr(Print1Tablica.CurrentCell.Value)
             Dim nomerProvoda As Integer = Combo_PerevorotLista.FindStringExact(imProvoda)
-            If nomerProvoda >= 0 Then Combo_PerevorotLista.SelectedIndex = nomerProvoda
+            Combo_PerevorotLista.SelectedIndex = nomerProvoda
             GridEditCombo(Combo_PerevorotLista)
         End If
     End Sub

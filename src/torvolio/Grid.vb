@@ -255,14 +255,15 @@ Namespace torvolio
         'NumerovatHeaderRow
         '_________________________________________________________________
         ''' <summary>
-        ''' The row numbers in the row headers are painted by TableGridClass.RowPostPaint from the
-        ''' row index, so after rows are deleted or moved it is enough to repaint the table; no
-        ''' value is written.
+        ''' Visible row headers get their numbers painted by TableGridClass.RowPostPaint from the
+        ''' row index, so a repaint renumbers them. With the row headers hidden, column 0 holds the
+        ''' row numbers (the sheet table's No column) and is renumbered 1..N.
         ''' </summary>
         Public Sub NumerovatHeaderRow(ByVal Tablica As DataGridView)
             On Error Resume Next
             If Tablica Is Nothing Then Exit Sub
 
+            If Not Tablica.RowHeadersVisible Then SubPereNumerovatStolbec(Tablica, 0)
             Tablica.Invalidate()
         End Sub
 

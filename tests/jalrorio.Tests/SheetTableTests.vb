@@ -80,6 +80,7 @@ Public Class SheetTableTests
         T.Rows.Clear()
         Dialogs(AddressOf FormPrint.Button_OpenSpisokFile.PerformClick, FileDialog(Revs))
         Assert.Equal(3, T.RowCount)
+        Assert.Equal("3", FormPrint.TXT_NaidenoVsego.Text) ' the found counter
         Assert.Equal("Plan of floor 2", T(StolbecNaimenovanie, RowOf("2A")).Value)
         Assert.Equal("5", T(StolbecNomerLista, RowOf("1A")).Value)
         Assert.Equal("Sheet1", T(StolbecNameVkladka, RowOf("3A")).Value)
@@ -121,6 +122,44 @@ Public Class SheetTableTests
         Assert.Single(Said) ' the question, answered Yes
         Assert.Equal(Order(0) & "," & Order(2), Handles_())
         Assert.Equal({"1", "2"}, Enumerable.Range(0, 2).Select(Function(R) CStr(T(StolbecNomerStroka, R).Value)))
+    End Sub
+
+    ' Job 19: after the first search of a first start the in-cell combos offer the printer lists it wrote, open on the
+    ' cell's value (on none when the value is not listed, so the first item can be picked), and the context menu's
+    ' "Delete rows" renumbers the No column.
+    <Fact>
+    Public Sub InCellCombosAndContextMenuDelete()
+        File.Delete(Path.Combine(PutPapkaSaveOpenINI, NameIniFileShablonListPrinterIni))
+        ProverkaSpisokPrinterov = False
+        FormPrint.Combo_NamePrinter.Items.Clear() : FormPrint.Combo_StilPeshati.Items.Clear()
+        Fill()
+        Dim R = RowOf("1A")
+        Dim Open = Sub(Col As Integer)
+                       T.CurrentCell = T(Col, R)
+                       GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(T, {EventArgs.Empty})
+                   End Sub
+        T(StolbecPrinter, R).Value = "Default Windows System Printer.pc3"
+        T(StolbecPechatNaListe, R).Value = "A3"
+        Open(StolbecPechatNaListe)
+        Assert.Equal("A3", FormPrint.Combo_FormatLista.Text)
+        FormPrint.Combo_FormatLista.SelectedIndex = 0
+        Assert.Equal("A4", T(StolbecPechatNaListe, R).Value)
+        For Each C In {(StolbecPechatNaListe, FormPrint.Combo_FormatLista), (StolbecPrinter, FormPrint.Combo_NamePrinter),
+                       (StolbecStilPechati, FormPrint.Combo_StilPeshati), (StolbecPerevorotLista, FormPrint.Combo_PerevorotLista)}
+            For Pass = 1 To 2 ' the second time the combo still holds the first pick
+                T(C.Item1, R).Value = "not listed"
+                Open(C.Item1)
+                C.Item2.SelectedIndex = 0
+                Assert.Equal(C.Item2.Items(0), T(C.Item1, R).Value)
+            Next
+        Next
+
+        SelectRow(0)
+        GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(T, {Message.Create(T.Handle, &H7B, T.Handle, New IntPtr(-1))}) ' WM_CONTEXTMENU, as a right click sends
+        FormPrint.ContMenu_DeleteRow.PerformClick()
+        FormPrint.Menu_CopyPast.Close()
+        Assert.Equal(2, T.RowCount)
+        Assert.Equal({"1", "2"}, Enumerable.Range(0, 2).Select(Function(K) CStr(T(StolbecNomerStroka, K).Value)))
     End Sub
 
     ' Job 20 (issue 6): "show frame" activates the frame's layout and zooms to the frame.
@@ -261,7 +300,7 @@ Public Class SheetTableTests
         Assert.Equal({True, True}, Ons())
     End Sub
 
-    ' Job 26: the duplicate check shows the rows that share a sheet number.
+    ' Job 26: the duplicate check shows the rows that share a sheet number; its refresh empties the list when none are left.
     <Fact>
     Public Sub DuplicateSheetNumbersAreListed()
         Fill()
@@ -273,13 +312,15 @@ Public Class SheetTableTests
                            For R = 0 To Tab.RowCount - 1
                                Listed.Add(Tab(ProvNomerColumnNomerLista, R).Value & "/" & Tab(ProvNomerColumnNameVkladka, R).Value)
                            Next
+                           T(StolbecNomerLista, RowOf("3A")).Value = "7" ' refreshed with no duplicates left: no rows
+                           CType(F, FormTempProverkaNomer).Button_Update.PerformClick()
+                           Listed.Add(CStr(Tab.RowCount))
                            F.Close()
                        End Sub)
         Listed.Sort()
-        Assert.Equal({"5/Model", "5/Sheet1"}, Listed)
+        Assert.Equal({"0", "5/Model", "5/Sheet1"}, Listed)
 
-        T(StolbecNomerLista, RowOf("3A")).Value = "7" ' no duplicates: a message, no list
-        Said = Dialogs(AddressOf FormPrint.Button_CheckNomer.PerformClick)
+        Said = Dialogs(AddressOf FormPrint.Button_CheckNomer.PerformClick) ' no duplicates: a message, no list
         Assert.Single(Said)
         Assert.Contains(Lang_DublicatNotFound, Said(0))
     End Sub
