@@ -76,7 +76,7 @@ Module FormPereimenovatLeyoutStartModul
             Next
             .ZProgress.NewValue(0)
 
-            If ParamFormNastrUvedomlenie.Settings.Check_UvedomlenieExport.Value Then
+            If ParamFormNastrUvedomlenie.Settings.Check_UvedomleniePereimenovat.Value Then
 
                 Call MessageProcessCompleted()
 

@@ -352,7 +352,7 @@ Partial Public Class FormTempPrint
                 ViewportAllOnOff(False)
                 ZagruzkaFormShow = False
 
-                TopMostMessageBox.ShowOk(NamePrograma)
+                If ParamFormNastrUvedomlenie.Settings.Check_UvedomlenieViewportOnOff.Value = True Then TopMostMessageBox.ShowOk(NamePrograma)
             
             Case Button_VieportON.Name, Mnu_VieportON.Name
                 ZagruzkaNameProcess = Lang_ViewportON
@@ -366,7 +366,7 @@ Partial Public Class FormTempPrint
                 ViewportAllOnOff(True)
                 ZagruzkaFormShow = False
 
-                TopMostMessageBox.ShowOk(NamePrograma)
+                If ParamFormNastrUvedomlenie.Settings.Check_UvedomlenieViewportOnOff.Value = True Then TopMostMessageBox.ShowOk(NamePrograma)
             
             Case Button_SozdatListi.Name
                 If SubProverkaPustoTablica() = True then Exit Sub

@@ -269,7 +269,7 @@ Module ModulExportExcel
         Dim TempNameFile As String
         TempNameFile = ExcelVedomost(FormVedomost)
         If TempNameFile <> "" Then
-            If ParamFormNastrUvedomlenie.Settings.Check_UvedomlenieExport.Value = True Then
+            If ParamFormNastrUvedomlenie.Settings.Check_UvedomlenieSozdatVedomost.Value = True Then
                 If MessageProcessCompletedOpenile(NamePrograma) = DialogResult.Yes Then
                     ProcessStartOpenFile(TempNameFile)
                 End If

@@ -522,7 +522,7 @@ Module ModulOtrezkiVRamki
         LayoutActivateByName(ActiveLayot)
         ZagruzkaFormShow = False
 
-        torvolio.TopMostMessageBox.ShowOk(NamePrograma)
+        If ParamFormNastrUvedomlenie.Settings.Check_UvedomlenieSozdatRamki.Value = True Then torvolio.TopMostMessageBox.ShowOk(NamePrograma)
     End Sub
 
 End Module

@@ -311,4 +311,23 @@ Public Class SettingsTests
         Assert.EndsWith(Lang_FolderNotFound & " " & Path.Combine(Path.GetTempPath(), "tnastr_missing"), Messages.Last())
         FormNastr.Close()
     End Sub
+
+    ' Job 73: a switch of the notifications page silences its message (viewports off).
+    <Fact>
+    Public Sub NotificationSwitchSilencesMessage()
+        StartProgram()
+        AcadApplication.Reset()
+        If DLLKDM.GetObjectCAD("AutoCAD.Application") Is Nothing Then DLLKDM.CreateObjectCAD("AutoCAD.Application")
+        Assert.True(GetCADPodklusen(False))
+        Dim f = Path.Combine(Path.GetTempPath(), "tsettings", "viewports73.dwg")
+        Directory.CreateDirectory(Path.GetDirectoryName(f))
+        File.WriteAllText(f, "LAYOUT name=Sheet1 tab=1" & vbLf)
+        AppCAD.Documents.Open(f)
+        Dim s = ParamFormNastrUvedomlenie.Settings.Check_UvedomlenieViewportOnOff
+        s.Value = False
+        Assert.Empty(Dialogs(AddressOf FormPrint.Button_VieportOFF.PerformClick))
+        s.Value = True
+        Assert.Single(Dialogs(AddressOf FormPrint.Button_VieportOFF.PerformClick))
+        AppCAD.Documents.Close()
+    End Sub
 End Class
