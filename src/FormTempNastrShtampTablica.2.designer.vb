@@ -2127,7 +2127,6 @@ Partial Class FormTempNastrShtampTablica
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "FormTempNastrShtampTablica"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Штамп создан таблицей - Настройка"
         Me.Group_User2.ResumeLayout(False)
         Me.Group_User2.PerformLayout()

@@ -63,6 +63,20 @@ Partial Public Class FormTempNastrShtampTablica
     Dim UserFormInitialize As Boolean
 #End Region
 
+    Public Sub New()
+        On Error Resume Next
+        InitializeComponent()
+
+        UserFormInitialize = True
+
+        FormTempNastrShtampTablicaLang.ApplyLanguage(Me, ModulLang.ActivLang)
+    End Sub
+    Private Sub Form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        On Error Resume Next
+        ' Pinned to the top-left corner of the settings panel on load.
+        Location = New Point(0, 0)
+    End Sub
+
     ''' <summary>
     ''' Only an exactly empty box is replaced with "0", so a cleared cell number is never saved
     ''' blank.

@@ -274,6 +274,17 @@ Public Class SettingsTests
         FormNastr.Close()
     End Sub
 
+    ' Job 70: the table stamp page is shown in the interface language at the panel's top-left, its Save in view.
+    <Fact>
+    Public Sub TableStampPageInLanguageAtTopLeft()
+        OpenNastr()
+        Dim p = Page("StripButton_PoiskStampTabl")
+        Assert.Equal("Stamp created by table - Settings", p.Text)
+        Assert.Equal(Drawing.Point.Empty, p.Location)
+        Assert.True(Find(Of Button)(p, "Button_Save").Bottom <= FormNastr.Panel_Parent.ClientSize.Height)
+        FormNastr.Close()
+    End Sub
+
     ' Job 71: the REVERSFORMAT entry highlights the blocks marked REVERSFORMAT in the drawing.
     <Fact>
     Public Sub ReversFormatBlocksCounted()
