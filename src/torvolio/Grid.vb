@@ -210,6 +210,7 @@ Namespace torvolio
                 NewStroki.Add(KolvoStrok - Stroki.Count + i)
             Next
             SubPeremestitStroki(Tablica, Stroki, NewStroki)
+            If ParamFormNastrProgramm.Settings.Check_ScrollFullTabl.Value = True Then Tablica.FirstDisplayedScrollingRowIndex = NewStroki(0)
         End Sub
 
         '/////////////////////////////////////////////////////////////////

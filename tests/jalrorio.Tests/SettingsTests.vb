@@ -341,4 +341,20 @@ Public Class SettingsTests
         Assert.Single(Dialogs(AddressOf FormPrint.Button_VieportOFF.PerformClick))
         AppCAD.Documents.Close()
     End Sub
+
+    ' Job 74: with "scroll file table when moving row to end" on, the table scrolls to the row moved to its end.
+    <Fact>
+    Public Sub MoveToEndScrollsTable()
+        StartProgram()
+        Dim T = FormPrint.Print1Tablica, s = ParamFormNastrProgramm.Settings.Check_ScrollFullTabl
+        T.Rows.Clear()
+        T.Rows.Add(60)
+        T.CurrentCell = T(StolbecNameDoc, 0)
+        s.Value = True
+        FormPrint.Button_MoveFullDown.PerformClick()
+        s.Value = False
+        Assert.Equal(59, T.CurrentRow.Index)
+        Assert.True(T.FirstDisplayedScrollingRowIndex > 40, T.FirstDisplayedScrollingRowIndex.ToString())
+        T.Rows.Clear()
+    End Sub
 End Class
