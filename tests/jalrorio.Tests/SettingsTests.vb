@@ -357,4 +357,20 @@ Public Class SettingsTests
         Assert.True(T.FirstDisplayedScrollingRowIndex > 40, T.FirstDisplayedScrollingRowIndex.ToString())
         T.Rows.Clear()
     End Sub
+
+    ' Job 74: Save with "start with the system" on puts the program's shortcut in the Startup folder, and off removes it.
+    <Fact>
+    Public Sub AutostartShortcutSaved()
+        OpenNastr()
+        Dim p = Page("StripButton_Programm"), box = Find(Of CheckBox)(p, "Check_Avtozapusk"), was = box.Checked
+        Dim lnk = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Startup), Path.GetFileNameWithoutExtension(Application.ExecutablePath) & ".lnk")
+        box.Checked = True
+        Find(Of Button)(p, "Button_Save").PerformClick()
+        Assert.Contains("TargetPath=" & Application.ExecutablePath, File.ReadAllLines(lnk))
+        box.Checked = False
+        Find(Of Button)(p, "Button_Save").PerformClick()
+        Assert.False(File.Exists(lnk))
+        box.Checked = was
+        FormNastr.Close()
+    End Sub
 End Class
