@@ -524,7 +524,7 @@ Module ModulOtrezkiVRamki
         LayoutActivateByName(ActiveLayot)
         ZagruzkaFormShow = False
 
-        torvolio.TopMostMessageBox.ShowOk(NamePrograma)
+        If ParamFormNastrUvedomlenie.Settings.Check_UvedomlenieSozdatRamki.Value = True Then torvolio.TopMostMessageBox.ShowOk(NamePrograma)
     End Sub
 
 End Module

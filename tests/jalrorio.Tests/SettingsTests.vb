@@ -274,6 +274,17 @@ Public Class SettingsTests
         FormNastr.Close()
     End Sub
 
+    ' Job 70: the table stamp page is shown in the interface language at the panel's top-left, its Save in view.
+    <Fact>
+    Public Sub TableStampPageInLanguageAtTopLeft()
+        OpenNastr()
+        Dim p = Page("StripButton_PoiskStampTabl")
+        Assert.Equal("Stamp created by table - Settings", p.Text)
+        Assert.Equal(Drawing.Point.Empty, p.Location)
+        Assert.True(Find(Of Button)(p, "Button_Save").Bottom <= FormNastr.Panel_Parent.ClientSize.Height)
+        FormNastr.Close()
+    End Sub
+
     ' Job 71: the REVERSFORMAT entry highlights the blocks marked REVERSFORMAT in the drawing.
     <Fact>
     Public Sub ReversFormatBlocksCounted()
@@ -309,6 +320,57 @@ Public Class SettingsTests
         Find(Of Button)(p, "Button_OpenFolderSetings").PerformClick()
         PutPapkaSaveOpenINI = was
         Assert.EndsWith(Lang_FolderNotFound & " " & Path.Combine(Path.GetTempPath(), "tnastr_missing"), Messages.Last())
+        FormNastr.Close()
+    End Sub
+
+    ' Job 73: a switch of the notifications page silences its message (viewports off).
+    <Fact>
+    Public Sub NotificationSwitchSilencesMessage()
+        StartProgram()
+        AcadApplication.Reset()
+        If DLLKDM.GetObjectCAD("AutoCAD.Application") Is Nothing Then DLLKDM.CreateObjectCAD("AutoCAD.Application")
+        Assert.True(GetCADPodklusen(False))
+        Dim f = Path.Combine(Path.GetTempPath(), "tsettings", "viewports73.dwg")
+        Directory.CreateDirectory(Path.GetDirectoryName(f))
+        File.WriteAllText(f, "LAYOUT name=Sheet1 tab=1" & vbLf)
+        AppCAD.Documents.Open(f)
+        Dim s = ParamFormNastrUvedomlenie.Settings.Check_UvedomlenieViewportOnOff
+        s.Value = False
+        Assert.Empty(Dialogs(AddressOf FormPrint.Button_VieportOFF.PerformClick))
+        s.Value = True
+        Assert.Single(Dialogs(AddressOf FormPrint.Button_VieportOFF.PerformClick))
+        AppCAD.Documents.Close()
+    End Sub
+
+    ' Job 74: with "scroll file table when moving row to end" on, the table scrolls to the row moved to its end.
+    <Fact>
+    Public Sub MoveToEndScrollsTable()
+        StartProgram()
+        Dim T = FormPrint.Print1Tablica, s = ParamFormNastrProgramm.Settings.Check_ScrollFullTabl
+        T.Rows.Clear()
+        T.Rows.Add(60)
+        T.CurrentCell = T(StolbecNameDoc, 0)
+        s.Value = True
+        FormPrint.Button_MoveFullDown.PerformClick()
+        s.Value = False
+        Assert.Equal(59, T.CurrentRow.Index)
+        Assert.True(T.FirstDisplayedScrollingRowIndex > 40, T.FirstDisplayedScrollingRowIndex.ToString())
+        T.Rows.Clear()
+    End Sub
+
+    ' Job 74: Save with "start with the system" on puts the program's shortcut in the Startup folder, and off removes it.
+    <Fact>
+    Public Sub AutostartShortcutSaved()
+        OpenNastr()
+        Dim p = Page("StripButton_Programm"), box = Find(Of CheckBox)(p, "Check_Avtozapusk"), was = box.Checked
+        Dim lnk = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Startup), Path.GetFileNameWithoutExtension(Application.ExecutablePath) & ".lnk")
+        box.Checked = True
+        Find(Of Button)(p, "Button_Save").PerformClick()
+        Assert.Contains("TargetPath=" & Application.ExecutablePath, File.ReadAllLines(lnk))
+        box.Checked = False
+        Find(Of Button)(p, "Button_Save").PerformClick()
+        Assert.False(File.Exists(lnk))
+        box.Checked = was
         FormNastr.Close()
     End Sub
 End Class
