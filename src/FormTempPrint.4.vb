@@ -130,7 +130,9 @@ Partial Public Class FormTempPrint
     Private Sub Button_ProvSPDS_Click(sender As Object, e As EventArgs) Handles Button_ProvSPDS.Click
         On Error Resume Next
         If Not GetCADPodklusen(True) Then Exit Sub
-        GetSPDSCSOFT()
+        If Not GetSPDSCSOFT() AndAlso ParamFormNastrUvedomlenie.Settings.Check_UvedomlenieSPSDPodklusen.Value Then
+            torvolio.TopMostMessageBox.Show(MessageLang.MSGSPDSnePoklusen, ModulAPIPublic.NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
     End Sub
 
     Private Sub Check_UchetSPDS_Click(sender As Object, e As EventArgs) Handles Check_UchetSPDS.Click

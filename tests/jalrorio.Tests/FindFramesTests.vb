@@ -177,12 +177,12 @@ Public Class FindFramesTests
                                                  Pts.Where(Function(v, i) i Mod 2 = 1).Min(), Pts.Where(Function(v, i) i Mod 2 = 1).Max()})
     End Sub
 
-    ' Job 12: without the SPDS server the check button turns red.
+    ' Job 12: without the SPDS server the check button turns red and, its notification on, says so.
     <Fact>
     Public Sub SpdsCheckReportsTheServerAbsent()
         OpenDrawing("spds.dwg", TwoFrames)
         FormPrint.Button_ProvSPDS.BackColor = Drawing.SystemColors.Control
-        FormPrint.Button_ProvSPDS.PerformClick()
+        Assert.Equal({NamePrograma & ": " & MSGSPDSnePoklusen}, Dialogs(AddressOf FormPrint.Button_ProvSPDS.PerformClick))
         Assert.Equal(Drawing.Color.Red, FormPrint.Button_ProvSPDS.BackColor)
     End Sub
 
