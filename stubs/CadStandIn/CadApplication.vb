@@ -9,7 +9,6 @@
 '   AcadApplication.Picks     - Queue(Of Object): what a person would pick: Double() points (GetPoint,
 '                               SelectOnScreen window = two points), Strings of handles ("1A" for GetEntity,
 '                               "1A,2B" for SelectOnScreen), numbers for GetDistance
-'   AcadApplication.Plotters  - List(Of PlotterInfo): installed plotters and their media
 '   AcadApplication.Current   - the last application started
 '   AcadApplication.Reset()   - clears the lists and the queue
 Imports System.Collections
@@ -24,7 +23,7 @@ Namespace CadStandIn
         Public Shared ReadOnly Plots As New List(Of PlotRecord)
         Public Shared ReadOnly Commands As New List(Of String)
         Public Shared ReadOnly Picks As New Queue(Of Object)
-        Public Shared ReadOnly Plotters As List(Of PlotterInfo) = PlotterInfo.Defaults()
+        Friend Shared ReadOnly Plotters As List(Of PlotterInfo) = PlotterInfo.Defaults()
         Public Shared Current As AcadApplication
 
         Friend DocsColl As AcadDocuments
@@ -32,8 +31,6 @@ Namespace CadStandIn
         Private ReadOnly Prefs As AcadPreferences
         Public Visible As Boolean
         Public WindowState As Integer = 3
-        Public WindowLeft As Integer, WindowTop As Integer
-        Public Width As Integer = 1600, Height As Integer = 900
         Public ReadOnly Property PlotManager As New PlotManagerInfo
 
         Public Sub New()
@@ -96,21 +93,6 @@ Namespace CadStandIn
                 Return "CAD stand-in" & If(ActiveDoc Is Nothing, "", " - [" & ActiveDoc.Name & "]")
             End Get
         End Property
-        Public ReadOnly Property Name As String
-            Get
-                Return "CadStandIn"
-            End Get
-        End Property
-        Public ReadOnly Property FullName As String
-            Get
-                Return GetType(AcadApplication).Assembly.Location
-            End Get
-        End Property
-        Public ReadOnly Property HWND As Long
-            Get
-                Return 65000
-            End Get
-        End Property
         Public Function GetAcadState() As Object
             Return New AcadState
         End Function
@@ -127,8 +109,6 @@ Namespace CadStandIn
             DocsColl.List.Clear()
             ActiveDoc = Nothing
         End Sub
-        Public Sub Update()
-        End Sub
 
         ' ---- zoom on the active document's view ----
         Public Sub ZoomExtents()
@@ -136,9 +116,6 @@ Namespace CadStandIn
             Dim all As New List(Of Shape)
             For Each e In ActiveDoc.CurrentSpaceBlock().Entities : all.AddRange(e.Shapes()) : Next
             ActiveDoc.View.ZoomTo(Extents(all))
-        End Sub
-        Public Sub ZoomAll()
-            ZoomExtents()
         End Sub
         Public Sub ZoomWindow(LowerLeft As Object, UpperRight As Object)
             If ActiveDoc Is Nothing Then Return
@@ -156,22 +133,8 @@ Namespace CadStandIn
                 ActiveDoc.View.Height = Magnify : ActiveDoc.View.Width = Magnify * ratio
             End If
         End Sub
-        Public Sub ZoomPrevious()
-        End Sub
         Public Sub Regen(WhichViewports As Integer)
         End Sub
-        Public Function ListArx() As Object
-            Return New Object() {}
-        End Function
-        Public Sub LoadArx(Name As String)
-        End Sub
-        Public Sub LoadDVB(Name As String)
-        End Sub
-        Public Sub RunMacro(MacroPath As String)
-        End Sub
-        Public Function GetInterfaceObject(ProgID As String) As Object
-            Throw New COMException("Problem in loading application", -2147221005)
-        End Function
     End Class
 
     Public Class AcadState
@@ -185,7 +148,7 @@ Namespace CadStandIn
     ''' <summary>Application.PlotManager (window plot of other brands): keeps what it is given.</summary>
     Public Class PlotManagerInfo
         Public Area As Integer
-        Public Window As Double() = {0, 0, 0, 0}
+        Friend Window As Double() = {0, 0, 0, 0}
         Public Sub SetWindow(x1 As Double, y1 As Double, x2 As Double, y2 As Double)
             Window = New Double() {x1, y1, x2, y2}
         End Sub
@@ -214,15 +177,9 @@ Namespace CadStandIn
                 Return List(Convert.ToInt32(Index))
             End Get
         End Property
-        Public ReadOnly Property Application As Object
-            Get
-                Return App
-            End Get
-        End Property
         ''' <summary>Open(path[, readOnly]): reads a drawing file of the stand-in's text format and makes it active.</summary>
         Public Function Open(Name As String, Optional [ReadOnly] As Object = Nothing, Optional Password As Object = Nothing) As Object
             Dim d = CadFile.Load(App, Name)
-            d.ReadOnly = Not IsMissing([ReadOnly]) AndAlso CBool([ReadOnly])
             List.Add(d)
             App.ActiveDoc = d
             Return d
@@ -261,14 +218,12 @@ Namespace CadStandIn
         Public ReadOnly Property Display As New AcadPreferencesDisplay
         Public ReadOnly Property OpenSave As New AcadPreferencesOpenSave
         Public ReadOnly Property System As New AcadPreferencesSystem
-        Public ReadOnly Property Output As New AcadPreferencesOutput
     End Class
 
     ''' <summary>Folders of the stand-in: under the temp folder, CadStandIn\Plotters holds an empty .pc3 per installed plotter.</summary>
     Public Class AcadPreferencesFiles
         Public SupportPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "CadStandIn", "Support")
         Public TemplateDwgPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "CadStandIn", "Template")
-        Public PrinterStyleSheetPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "CadStandIn", "Plot Styles")
         Public ReadOnly Property PrinterConfigPath As String
             Get
                 Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "CadStandIn", "Plotters")
@@ -283,7 +238,6 @@ Namespace CadStandIn
     End Class
     Public Class AcadPreferencesDisplay
         Public LayoutCreateViewport As Boolean = True
-        Public LayoutDisplayMargins As Boolean = True
     End Class
     Public Class AcadPreferencesOpenSave
         ''' <summary>acNative = 36 (2018 format).</summary>
@@ -291,8 +245,5 @@ Namespace CadStandIn
     End Class
     Public Class AcadPreferencesSystem
         Public DisplayOLEScale As Boolean = True
-    End Class
-    Public Class AcadPreferencesOutput
-        Public DefaultOutputDevice As String = "Default Windows System Printer.pc3"
     End Class
 End Namespace

@@ -15,16 +15,14 @@ Namespace CadStandIn
         Friend Origin As Double() = P3(0, 0)
         Friend LayoutObj As AcadLayout
         Public IsXRef As Boolean
-        Public Path As String = ""
-        Public Comments As String = ""
-        Public Units As Integer
+        Friend Path As String = ""
 
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbBlockTableRecord"
             End Get
         End Property
-        Public ReadOnly Property IsLayout As Boolean
+        Friend ReadOnly Property IsLayout As Boolean
             Get
                 Return LayoutObj IsNot Nothing
             End Get
@@ -33,19 +31,6 @@ Namespace CadStandIn
             Get
                 Return LayoutObj
             End Get
-        End Property
-        Public ReadOnly Property IsDynamicBlock As Boolean
-            Get
-                Return False
-            End Get
-        End Property
-        Public Property BlockOrigin As Object
-            Get
-                Return CType(Origin.Clone(), Double())
-            End Get
-            Set(value As Object)
-                Origin = Pt3(value)
-            End Set
         End Property
         Public ReadOnly Property Count As Integer
             Get
@@ -89,16 +74,6 @@ Namespace CadStandIn
             p.SetFlat(Dbl(VerticesList))
             Return NewEnt(p)
         End Function
-        Public Function AddPolyline(VerticesList As Object) As Object
-            Dim p As New AcadPolyline
-            p.SetFlat3(Dbl(VerticesList))
-            Return NewEnt(p)
-        End Function
-        Public Function Add3DPoly(PointsArray As Object) As Object
-            Dim p As New AcadPolyline With {.Is3D = True}
-            p.SetFlat3(Dbl(PointsArray))
-            Return NewEnt(p)
-        End Function
         Public Function AddLine(StartPoint As Object, EndPoint As Object) As Object
             Return NewEnt(New AcadLine With {.SP = Pt3(StartPoint), .EP = Pt3(EndPoint)})
         End Function
@@ -111,14 +86,11 @@ Namespace CadStandIn
         Public Function AddMText(InsertionPoint As Object, Width As Double, Text As String) As Object
             Return NewEnt(New AcadMText With {.Ins = Pt3(InsertionPoint), .Width = Width, .TextString = Text, .StyleName = Doc.ActiveStyleName})
         End Function
-        Public Function AddAttribute(Height As Double, Mode As Integer, Prompt As String, InsertionPoint As Object, Tag As String, Value As String) As Object
-            Return NewEnt(New AcadAttribute With {.Height = Height, .Constant = (Mode And 2) <> 0, .Invisible = (Mode And 1) <> 0, .PromptString = Prompt, .Ins = Pt3(InsertionPoint), .TagString = Tag, .TextString = Value})
-        End Function
         Public Function AddPViewport(Center As Object, Width As Double, Height As Double) As Object
             Return NewEnt(New AcadPViewport With {.C = Pt3(Center), .Width = Width, .Height = Height})
         End Function
         Public Function AddRaster(imageFileName As String, InsertionPoint As Object, ScaleFactor As Double, RotationAngle As Double) As Object
-            Dim r As New AcadRasterImage With {.ImageFile = imageFileName, .Org = Pt3(InsertionPoint), .Rotation = RotationAngle}
+            Dim r As New AcadRasterImage With {.Org = Pt3(InsertionPoint), .Rotation = RotationAngle}
             r.ScaleFactor = ScaleFactor
             Return NewEnt(r)
         End Function
@@ -187,11 +159,6 @@ Namespace CadStandIn
         End Property
         Friend Overrides Function ItemName(item As AcadBlock) As String
             Return item.Name
-        End Function
-        Public Function Add(InsertionPoint As Object, Name As String) As Object
-            Dim b = Find(Name)
-            If b IsNot Nothing Then Return b
-            Return AddBlock(Name, Pt3(InsertionPoint))
         End Function
         Friend Function AddBlock(name As String, origin As Double()) As AcadBlock
             Return AddNew(New AcadBlock With {.Name = name, .Origin = origin})

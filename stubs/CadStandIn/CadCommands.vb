@@ -23,11 +23,11 @@ Imports System.Text
 
 Namespace CadStandIn
 
-    Public Module CadCommands
+    Friend Module CadCommands
 
         Private ReadOnly Vars As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
 
-        Public Sub Run(doc As AcadDocument, text As String)
+        Friend Sub Run(doc As AcadDocument, text As String)
             Vars.Clear()
             SyncLock AcadApplication.Commands
                 AcadApplication.Commands.Add(text)

@@ -30,8 +30,7 @@ Namespace CadStandIn
         Friend ModelBlock As AcadBlock
         Friend Vars As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
         Friend View As New AcadViewport
-        Public Saved As Boolean = True
-        Public [ReadOnly] As Boolean
+        Friend Saved As Boolean = True
         Private m_MSpace As Boolean
         Private Shared HwndCounter As Long = 70000
 
@@ -120,23 +119,11 @@ Namespace CadStandIn
             If Registry.TryGetValue(id - IdBase, o) Then Return o
             Throw New COMException("Unknown object id " & id, -2145386484)
         End Function
-        Public Function ObjectIdToObject32(ObjectID As Object) As Object
-            Dim id = Convert.ToInt64(ObjectID, Globalization.CultureInfo.InvariantCulture)
-            For Each o In Registry.Values
-                If o.ObjectID32 = id Then Return o
-            Next
-            Throw New COMException("Unknown object id " & id, -2145386484)
-        End Function
 
         ' ---- identity ----
         Public ReadOnly Property Name As String
             Get
                 Return IO.Path.GetFileName(FullPath)
-            End Get
-        End Property
-        Public ReadOnly Property FullName As String
-            Get
-                Return If(Titled, FullPath, "")
             End Get
         End Property
         Public ReadOnly Property Path As String
@@ -150,12 +137,7 @@ Namespace CadStandIn
                 Return HwndValue
             End Get
         End Property
-        Public ReadOnly Property Database As Object
-            Get
-                Return Me
-            End Get
-        End Property
-        Public Shadows ReadOnly Property Application As Object
+        Public ReadOnly Property Application As Object
             Get
                 Return App
             End Get
@@ -305,14 +287,6 @@ Namespace CadStandIn
                 Vars("VIEWDIR") = Pt3(View.Direction)
             End Set
         End Property
-        Public ReadOnly Property ActivePViewport As Object
-            Get
-                For Each e In ActiveLayoutObj.BlockObj.Entities
-                    If TypeOf e Is AcadPViewport Then Return e
-                Next
-                Return Nothing
-            End Get
-        End Property
 
         ' ---- variables ----
         Public Function GetVariable(Name As String) As Object
@@ -438,10 +412,6 @@ Namespace CadStandIn
             Dim l = ActiveLayoutObj
             AcadPlot.Record(Me, l, l.Name, l.ConfigName, "PrintDrawing", "", If(IsMissing(Copies), 1, Convert.ToInt32(Copies)))
         End Sub
-        Public Sub PurgeAll()
-        End Sub
-        Public Sub AuditInfo(FixErr As Boolean)
-        End Sub
     End Class
 
     ''' <summary>The view of a document (ActiveViewport): centre, height, width of the visible area.</summary>
@@ -451,7 +421,6 @@ Namespace CadStandIn
         Friend CenterPt As Double() = P3(210, 148.5)
         Public Height As Double = 450
         Public Width As Double = 800
-        Public Name As String = "*Active"
         Public Property Center As Object
             Get
                 Return New Double() {CenterPt(0), CenterPt(1)}
@@ -480,12 +449,6 @@ Namespace CadStandIn
         Public LineWeight As Integer = -3
         Public Linetype As String = "Continuous"
         Public Plottable As Boolean = True
-        Public Description As String = ""
-        Public ReadOnly Property Used As Boolean
-            Get
-                Return True
-            End Get
-        End Property
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbLayerTableRecord"
@@ -523,24 +486,16 @@ Namespace CadStandIn
         Inherits AcadObject
         Public Name As String = ""
         Public FontFile As String = "txt.shx"
-        Public BigFontFile As String = ""
         Public Height As Double
         Public Width As Double = 1
         Public ObliqueAngle As Double
-        Friend Typeface As String = ""
-        Friend Bold, Italic As Boolean
-        Friend CharSet, Pitch As Integer
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbTextStyleTableRecord"
             End Get
         End Property
         Public Sub SetFont(Typeface As String, Bold As Boolean, Italic As Boolean, CharSet As Integer, PitchAndFamily As Integer)
-            Me.Typeface = Typeface : Me.Bold = Bold : Me.Italic = Italic : Me.CharSet = CharSet : Pitch = PitchAndFamily
             If Typeface <> "" Then FontFile = ""
-        End Sub
-        Public Sub GetFont(ByRef Typeface As Object, ByRef Bold As Object, ByRef Italic As Object, ByRef CharSet As Object, ByRef PitchAndFamily As Object)
-            Typeface = Me.Typeface : Bold = Me.Bold : Italic = Me.Italic : CharSet = Me.CharSet : PitchAndFamily = Pitch
         End Sub
     End Class
 
@@ -567,9 +522,6 @@ Namespace CadStandIn
         Public Name As String = ""
         Public HorzCellMargin As Double = 1.5
         Public VertCellMargin As Double = 1.5
-        Public Description As String = ""
-        Friend TextStyles As New Dictionary(Of Integer, String)
-        Friend TextHeights As New Dictionary(Of Integer, Double)
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbTableStyle"
@@ -582,26 +534,16 @@ Namespace CadStandIn
         Public Sub SetAlignment(rowTypes As Integer, cellAlignment As Integer)
         End Sub
         Public Sub SetTextStyle(rowTypes As Integer, bstrName As String)
-            TextStyles(rowTypes) = bstrName
         End Sub
-        Public Function GetTextStyle(rowType As Integer) As String
-            Dim s As String = Nothing
-            Return If(TextStyles.TryGetValue(rowType, s), s, "Standard")
-        End Function
         Public Sub SetTextHeight(rowTypes As Integer, TextHeight As Double)
-            TextHeights(rowTypes) = TextHeight
         End Sub
-        Public Function GetTextHeight(rowType As Integer) As Double
-            Dim h As Double
-            Return If(TextHeights.TryGetValue(rowType, h), h, 4.5)
-        End Function
     End Class
 
     ''' <summary>A named object dictionary (AcadDictionary), e.g. ACAD_TABLESTYLE.</summary>
     Public Class AcadDictionary
         Inherits AcadObject
         Implements IEnumerable
-        Public Name As String = ""
+        Friend Name As String = ""
         Friend Entries As New List(Of KeyValuePair(Of String, AcadObject))
         Public Overrides ReadOnly Property ObjectName As String
             Get
@@ -624,9 +566,6 @@ Namespace CadStandIn
                 Return Entries(Convert.ToInt32(Index)).Value
             End Get
         End Property
-        Public Function GetObject(Name As String) As Object
-            Return Item(Name)
-        End Function
         Public Function AddObject(Keyword As String, ObjectName As String) As Object
             For Each kv In Entries
                 If String.Equals(kv.Key, Keyword, StringComparison.OrdinalIgnoreCase) Then Return kv.Value
@@ -642,9 +581,6 @@ Namespace CadStandIn
             Entries.Add(New KeyValuePair(Of String, AcadObject)(Keyword, o))
             Return o
         End Function
-        Public Sub Remove(Name As String)
-            Entries.RemoveAll(Function(kv) String.Equals(kv.Key, Name, StringComparison.OrdinalIgnoreCase))
-        End Sub
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Dim l As New List(Of Object)
             For Each kv In Entries : l.Add(kv.Value) : Next
@@ -673,7 +609,7 @@ Namespace CadStandIn
                 Return Dicts(Convert.ToInt32(Index))
             End Get
         End Property
-        Public Function Add(Name As String) As AcadDictionary
+        Friend Function Add(Name As String) As AcadDictionary
             For Each d In Dicts
                 If String.Equals(d.Name, Name, StringComparison.OrdinalIgnoreCase) Then Return d
             Next
@@ -688,16 +624,8 @@ Namespace CadStandIn
         End Function
     End Class
 
-    ''' <summary>Drawing properties with the custom (key, value) list.</summary>
+    ''' <summary>Drawing properties: the custom (key, value) list.</summary>
     Public Class AcadSummaryInfo
-        Public Author As String = ""
-        Public Comments As String = ""
-        Public HyperlinkBase As String = ""
-        Public Keywords As String = ""
-        Public LastSavedBy As String = ""
-        Public RevisionNumber As String = ""
-        Public Subject As String = ""
-        Public Title As String = ""
         Friend Custom As New List(Of KeyValuePair(Of String, String))
 
         Public ReadOnly Property NumCustomInfo As Integer
@@ -714,26 +642,8 @@ Namespace CadStandIn
         Public Sub GetCustomByIndex(Index As Integer, ByRef pKey As Object, ByRef pValue As Object)
             pKey = Custom(Index).Key : pValue = Custom(Index).Value
         End Sub
-        Public Sub GetCustomByKey(key As String, ByRef pValue As Object)
-            For Each kv In Custom
-                If String.Equals(kv.Key, key, StringComparison.OrdinalIgnoreCase) Then pValue = kv.Value : Return
-            Next
-            Throw New COMException("Key not found", -2145386476)
-        End Sub
-        Public Sub SetCustomByIndex(Index As Integer, key As String, Value As String)
-            Custom(Index) = New KeyValuePair(Of String, String)(key, Value)
-        End Sub
-        Public Sub SetCustomByKey(key As String, Value As String)
-            For i As Integer = 0 To Custom.Count - 1
-                If String.Equals(Custom(i).Key, key, StringComparison.OrdinalIgnoreCase) Then Custom(i) = New KeyValuePair(Of String, String)(Custom(i).Key, Value) : Return
-            Next
-            Throw New COMException("Key not found", -2145386476)
-        End Sub
         Public Sub RemoveCustomByIndex(Index As Integer)
             Custom.RemoveAt(Index)
-        End Sub
-        Public Sub RemoveCustomByKey(key As String)
-            Custom.RemoveAll(Function(kv) String.Equals(kv.Key, key, StringComparison.OrdinalIgnoreCase))
         End Sub
     End Class
 
@@ -741,15 +651,12 @@ Namespace CadStandIn
     Public Class AcadUtility
         Friend Doc As AcadDocument
         ''' <summary>Messages given to Prompt.</summary>
-        Public Shared Prompts As New List(Of String)
+        Friend Shared Prompts As New List(Of String)
 
         Public Function GetPoint(Optional Point As Object = Nothing, Optional Prompt As Object = Nothing) As Object
             Dim p = AcadApplication.NextPick()
             If TypeOf p Is String Then Throw New COMException("Point expected", -2147352567)
             Return Pt3(p)
-        End Function
-        Public Function GetCorner(Point As Object, Optional Prompt As Object = Nothing) As Object
-            Return GetPoint(Point, Prompt)
         End Function
         ''' <summary>GetDistance([base], [prompt]): a queued number, or the distance from base (or the next queued point) to a queued point.</summary>
         Public Function GetDistance(Optional Point As Object = Nothing, Optional Prompt As Object = Nothing) As Double
@@ -770,10 +677,6 @@ Namespace CadStandIn
             Dim ex = Extents(e.Shapes())
             PickedPoint = If(ex Is Nothing, P3(0, 0), P3(ex(0), ex(1)))
         End Sub
-        Public Function GetString(HasSpaces As Integer, Optional Prompt As Object = Nothing) As String
-            Dim p = AcadApplication.NextPick()
-            Return Convert.ToString(p, Globalization.CultureInfo.InvariantCulture)
-        End Function
         Public Sub Prompt(Message As String)
             Prompts.Add(Message)
         End Sub
@@ -782,13 +685,6 @@ Namespace CadStandIn
         End Function
         Public Function CreateTypedArrayFromJSArray(Type As Integer, JSArray As Object) As Object
             Return Dbl(JSArray)
-        End Function
-        Public Function AngleToReal(Angle As String, Unit As Integer) As Double
-            Return ParseD(Angle) * If(Unit = 0, Math.PI / 180, 1)
-        End Function
-        Public Function PolarPoint(Point As Object, Angle As Double, Distance As Double) As Object
-            Dim p = Pt3(Point)
-            Return P3(p(0) + Distance * Math.Cos(Angle), p(1) + Distance * Math.Sin(Angle))
         End Function
     End Class
 End Namespace

@@ -44,22 +44,6 @@ Namespace CadStandIn
             End Get
         End Property
         Public MustOverride ReadOnly Property ObjectName As String
-        Public ReadOnly Property Document As Object
-            Get
-                Return Doc
-            End Get
-        End Property
-        Public ReadOnly Property Application As Object
-            Get
-                If Doc Is Nothing Then Return Nothing
-                Return Doc.App
-            End Get
-        End Property
-        Public ReadOnly Property HasExtensionDictionary As Boolean
-            Get
-                Return False
-            End Get
-        End Property
 
         Public Overridable Sub Delete()
             If Doc IsNot Nothing Then Doc.Unregister(Me)
@@ -174,13 +158,12 @@ Namespace CadStandIn
         Public LinetypeScale As Double = 1.0
         Public Lineweight As Integer = -1
         Public Visible As Boolean = True
-        Public Material As String = "ByLayer"
         Friend Highlighted As Boolean
         ''' <summary>Extra DXF group values given in the file (e.g. 301 for outside objects).</summary>
-        Public ExtraDxf As New Dictionary(Of Integer, Object)
+        Friend ExtraDxf As New Dictionary(Of Integer, Object)
 
         ''' <summary>DXF type name used by selection filters (group 0).</summary>
-        Public MustOverride ReadOnly Property EntityDxfName As String
+        Friend MustOverride ReadOnly Property EntityDxfName As String
         ''' <summary>Outline in the owner's coordinates.</summary>
         Friend MustOverride Function Shapes() As List(Of Shape)
         ''' <summary>Moves/rotates/scales the defining points.</summary>
@@ -208,16 +191,6 @@ Namespace CadStandIn
                 Case Else : Return 256
             End Select
         End Function
-        Public ReadOnly Property EntityName As String
-            Get
-                Return ObjectName
-            End Get
-        End Property
-        Public ReadOnly Property EntityType As Integer
-            Get
-                Return 0
-            End Get
-        End Property
 
         Public Sub Update()
         End Sub
@@ -232,10 +205,6 @@ Namespace CadStandIn
             MinPoint = P3(e(0), e(1)) : MaxPoint = P3(e(2), e(3))
         End Sub
 
-        Public Sub Move(FromPoint As Object, ToPoint As Object)
-            Dim a = Pt3(FromPoint), b = Pt3(ToPoint)
-            Transform(New Xform With {.BaseX = a(0), .BaseY = a(1), .InsX = b(0), .InsY = b(1)})
-        End Sub
         Public Sub Rotate(BasePoint As Object, RotationAngle As Double)
             Dim a = Pt3(BasePoint)
             Transform(New Xform With {.BaseX = a(0), .BaseY = a(1), .InsX = a(0), .InsY = a(1), .Rot = RotationAngle})
@@ -253,7 +222,7 @@ Namespace CadStandIn
         End Function
 
         ''' <summary>Copy() puts a copy beside the original in the same block.</summary>
-        Public Function Copy() As Object
+        Friend Function Copy() As Object
             Dim blk = TryCast(OwnerObj, AcadBlock)
             Dim c = CloneEntity()
             If blk IsNot Nothing Then blk.AddEntity(c) Else Doc.Register(c)
@@ -350,17 +319,14 @@ Namespace CadStandIn
     Public Class AcadLWPolyline
         Inherits AcadPolylineBase
         Friend Bulges As New List(Of Double)
-        Public LinetypeGeneration As Boolean
-        Public ConstantWidth As Double
-        Public Elevation As Double
-        Public Thickness As Double
+        Friend LinetypeGeneration As Boolean
 
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbPolyline"
             End Get
         End Property
-        Public Overrides ReadOnly Property EntityDxfName As String
+        Friend Overrides ReadOnly Property EntityDxfName As String
             Get
                 Return "LWPOLYLINE"
             End Get
@@ -395,25 +361,11 @@ Namespace CadStandIn
                 Verts(Index) = New Double() {p(0), p(1)}
             End Set
         End Property
-        Public ReadOnly Property Area As Double
-            Get
-                Dim s As Double = 0
-                For i As Integer = 0 To Verts.Count - 1
-                    Dim j = (i + 1) Mod Verts.Count
-                    s += Verts(i)(0) * Verts(j)(1) - Verts(j)(0) * Verts(i)(1)
-                Next
-                Return Math.Abs(s) / 2
-            End Get
-        End Property
         Public Function GetBulge(Index As Integer) As Double
             Return Bulges(Index)
         End Function
         Public Sub SetBulge(Index As Integer, bulge As Double)
             Bulges(Index) = bulge
-        End Sub
-        Public Sub AddVertex(Index As Integer, Point As Object)
-            Dim p = Dbl(Point)
-            Verts.Insert(Index, New Double() {p(0), p(1)}) : Bulges.Insert(Index, 0)
         End Sub
 
         Friend Overrides Function Shapes() As List(Of Shape)
@@ -441,14 +393,14 @@ Namespace CadStandIn
     ''' <summary>Old-style POLYLINE: AcDb2dPolyline, or AcDb3dPolyline when Is3D. Coordinates are x,y,z triples.</summary>
     Public Class AcadPolyline
         Inherits AcadPolylineBase
-        Public Is3D As Boolean
+        Friend Is3D As Boolean
 
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return If(Is3D, "AcDb3dPolyline", "AcDb2dPolyline")
             End Get
         End Property
-        Public Overrides ReadOnly Property EntityDxfName As String
+        Friend Overrides ReadOnly Property EntityDxfName As String
             Get
                 Return "POLYLINE"
             End Get
@@ -505,7 +457,7 @@ Namespace CadStandIn
                 Return "AcDbLine"
             End Get
         End Property
-        Public Overrides ReadOnly Property EntityDxfName As String
+        Friend Overrides ReadOnly Property EntityDxfName As String
             Get
                 Return "LINE"
             End Get
@@ -526,18 +478,6 @@ Namespace CadStandIn
                 EP = Pt3(value)
             End Set
         End Property
-        Public ReadOnly Property Length As Double
-            Get
-                Return AcadPolylineBase.Dist(SP, EP)
-            End Get
-        End Property
-        Public ReadOnly Property Angle As Double
-            Get
-                Dim a = Math.Atan2(EP(1) - SP(1), EP(0) - SP(0))
-                If a < 0 Then a += 2 * Math.PI
-                Return a
-            End Get
-        End Property
         Friend Overrides Function Shapes() As List(Of Shape)
             Return New List(Of Shape) From {New Shape(False, False, SP(0), SP(1), EP(0), EP(1))}
         End Function
@@ -550,24 +490,16 @@ Namespace CadStandIn
     Public Class AcadCircle
         Inherits AcadEntity
         Friend C As Double() = P3(0, 0)
-        Public Radius As Double
+        Friend Radius As Double
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbCircle"
             End Get
         End Property
-        Public Overrides ReadOnly Property EntityDxfName As String
+        Friend Overrides ReadOnly Property EntityDxfName As String
             Get
                 Return "CIRCLE"
             End Get
-        End Property
-        Public Property Center As Object
-            Get
-                Return CType(C.Clone(), Double())
-            End Get
-            Set(value As Object)
-                C = Pt3(value)
-            End Set
         End Property
         Friend Overrides Function Shapes() As List(Of Shape)
             Dim sh As New Shape With {.Closed = True}
@@ -590,28 +522,19 @@ Namespace CadStandIn
         Public Height As Double = 2.5
         Public Rotation As Double
         Public StyleName As String = "Standard"
-        Public Alignment As Integer
-        Public ScaleFactor As Double = 1
-        Public ObliqueAngle As Double
+        Friend Alignment As Integer
+        Friend ScaleFactor As Double = 1
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbText"
             End Get
         End Property
-        Public Overrides ReadOnly Property EntityDxfName As String
+        Friend Overrides ReadOnly Property EntityDxfName As String
             Get
                 Return "TEXT"
             End Get
         End Property
         Public Property InsertionPoint As Object
-            Get
-                Return CType(Ins.Clone(), Double())
-            End Get
-            Set(value As Object)
-                Ins = Pt3(value)
-            End Set
-        End Property
-        Public Property TextAlignmentPoint As Object
             Get
                 Return CType(Ins.Clone(), Double())
             End Get
@@ -642,15 +565,14 @@ Namespace CadStandIn
     Public Class AcadAttribute
         Inherits AcadText
         Public TagString As String = ""
-        Public PromptString As String = ""
-        Public Constant As Boolean
-        Public Invisible As Boolean
+        Friend Constant As Boolean
+        Friend Invisible As Boolean
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbAttributeDefinition"
             End Get
         End Property
-        Public Overrides ReadOnly Property EntityDxfName As String
+        Friend Overrides ReadOnly Property EntityDxfName As String
             Get
                 Return "ATTDEF"
             End Get
@@ -661,13 +583,13 @@ Namespace CadStandIn
     Public Class AcadAttributeReference
         Inherits AcadText
         Public TagString As String = ""
-        Public Invisible As Boolean
+        Friend Invisible As Boolean
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbAttribute"
             End Get
         End Property
-        Public Overrides ReadOnly Property EntityDxfName As String
+        Friend Overrides ReadOnly Property EntityDxfName As String
             Get
                 Return "ATTRIB"
             End Get
@@ -679,19 +601,18 @@ Namespace CadStandIn
         Inherits AcadEntity
         Public TextString As String = ""
         Friend Ins As Double() = P3(0, 0)
-        Public Width As Double
+        Friend Width As Double
         Public Height As Double = 2.5
         Public Rotation As Double
         Public StyleName As String = "Standard"
         Public AttachmentPoint As Integer = 1
-        Public LineSpacingFactor As Double = 1
-        Public DrawingDirection As Integer = 1
+        Friend LineSpacingFactor As Double = 1
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbMText"
             End Get
         End Property
-        Public Overrides ReadOnly Property EntityDxfName As String
+        Friend Overrides ReadOnly Property EntityDxfName As String
             Get
                 Return "MTEXT"
             End Get
@@ -725,10 +646,11 @@ Namespace CadStandIn
         Inherits AcadEntity
         Friend BlockName As String = ""
         ''' <summary>Real name of a dynamic block whose Name is anonymous (*U..); empty = Name.</summary>
-        Public EffectiveNameValue As String = ""
+        Friend EffectiveNameValue As String = ""
         Public IsDynamicBlock As Boolean
         Friend Ins As Double() = P3(0, 0)
-        Public XScaleFactor As Double = 1, YScaleFactor As Double = 1, ZScaleFactor As Double = 1
+        Public XScaleFactor As Double = 1
+        Friend YScaleFactor As Double = 1, ZScaleFactor As Double = 1
         Public Rotation As Double
         Friend Attrs As New List(Of AcadAttributeReference)
 
@@ -737,7 +659,7 @@ Namespace CadStandIn
                 Return "AcDbBlockReference"
             End Get
         End Property
-        Public Overrides ReadOnly Property EntityDxfName As String
+        Friend Overrides ReadOnly Property EntityDxfName As String
             Get
                 Return "INSERT"
             End Get
@@ -771,7 +693,7 @@ Namespace CadStandIn
                 Return Attrs.Count > 0
             End Get
         End Property
-        Public ReadOnly Property Definition As AcadBlock
+        Friend ReadOnly Property Definition As AcadBlock
             Get
                 If Doc Is Nothing Then Return Nothing
                 Return Doc.BlocksColl.Find(BlockName)
@@ -801,9 +723,6 @@ Namespace CadStandIn
                 Next
             End If
             Return r.ToArray()
-        End Function
-        Public Function GetDynamicBlockProperties() As Object
-            Return New Object() {}
         End Function
 
         ''' <summary>Explode: world copies of the definition's entities (not attribute definitions), added beside it.</summary>
@@ -885,14 +804,14 @@ Namespace CadStandIn
         Public BreaksEnabled As Boolean
         Public RepeatTopLabels As Boolean
         Public TableBreakHeight As Double
-        Public Rotation As Double
+        Friend Rotation As Double
 
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbTable"
             End Get
         End Property
-        Public Overrides ReadOnly Property EntityDxfName As String
+        Friend Overrides ReadOnly Property EntityDxfName As String
             Get
                 Return "ACAD_TABLE"
             End Get
@@ -925,14 +844,14 @@ Namespace CadStandIn
                 While ColW.Count > value : ColW.RemoveAt(ColW.Count - 1) : End While
             End Set
         End Property
-        Public ReadOnly Property Width As Double
+        Friend ReadOnly Property Width As Double
             Get
                 Dim s As Double = 0
                 For Each w In ColW : s += w : Next
                 Return s
             End Get
         End Property
-        Public ReadOnly Property Height As Double
+        Friend ReadOnly Property Height As Double
             Get
                 Dim s As Double = 0
                 For Each h In RowH : s += h : Next
@@ -953,17 +872,9 @@ Namespace CadStandIn
         Public Sub SetRowHeight(row As Integer, Height As Double)
             RowH(row) = Height
         End Sub
-        Public Function GetColumnWidth(col As Integer) As Double
-            Return ColW(col)
-        End Function
-        Public Function GetRowHeight(row As Integer) As Double
-            Return RowH(row)
-        End Function
         Public Sub SetTextHeight(rowTypes As Integer, TextHeight As Double)
         End Sub
         Public Sub SetCellAlignment(row As Integer, col As Integer, cellAlignment As Integer)
-        End Sub
-        Public Sub SetCellTextHeight(row As Integer, col As Integer, TextHeight As Double)
         End Sub
         Public Sub InsertRows(row As Integer, Height As Double, Rows As Integer)
             Dim moved As New Dictionary(Of String, String)
@@ -1013,32 +924,23 @@ Namespace CadStandIn
     Public Class AcadPViewport
         Inherits AcadEntity
         Friend C As Double() = P3(0, 0)
-        Public Width As Double = 100, Height As Double = 100
+        Friend Width As Double = 100, Height As Double = 100
         Public ViewportOn As Boolean = True
         Public StandardScale As Integer
         Public CustomScale As Double = 1
         Public Target As Object = P3(0, 0)
         Public Direction As Object = P3(0, 0, 1)
         Public DisplayLocked As Boolean
-        Public ViewCenter As Object = P3(0, 0)
         Friend AnnoScales As Object = New Object() {}
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbViewport"
             End Get
         End Property
-        Public Overrides ReadOnly Property EntityDxfName As String
+        Friend Overrides ReadOnly Property EntityDxfName As String
             Get
                 Return "VIEWPORT"
             End Get
-        End Property
-        Public Property Center As Object
-            Get
-                Return CType(C.Clone(), Double())
-            End Get
-            Set(value As Object)
-                C = Pt3(value)
-            End Set
         End Property
         Public Sub Display(bStatus As Boolean)
             ViewportOn = bStatus
@@ -1066,29 +968,20 @@ Namespace CadStandIn
     ''' <summary>Raster image (IMAGE, AcDbRasterImage).</summary>
     Public Class AcadRasterImage
         Inherits AcadEntity
-        Public ImageFile As String = ""
         Friend Org As Double() = P3(0, 0)
-        Public ImageWidth As Double = 100, ImageHeight As Double = 100
-        Public Rotation As Double
+        Friend ImageWidth As Double = 100, ImageHeight As Double = 100
+        Friend Rotation As Double
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return "AcDbRasterImage"
             End Get
         End Property
-        Public Overrides ReadOnly Property EntityDxfName As String
+        Friend Overrides ReadOnly Property EntityDxfName As String
             Get
                 Return "IMAGE"
             End Get
         End Property
-        Public Property Origin As Object
-            Get
-                Return CType(Org.Clone(), Double())
-            End Get
-            Set(value As Object)
-                Org = Pt3(value)
-            End Set
-        End Property
-        Public Property ScaleFactor As Double
+        Friend Property ScaleFactor As Double
             Get
                 Return ImageWidth / 100
             End Get
@@ -1109,15 +1002,15 @@ Namespace CadStandIn
     ''' <summary>Any other entity kind (regions, proxies, OLE frames, outside objects): a type name, an ObjectName and an outline.</summary>
     Public Class AcadGenericEntity
         Inherits AcadEntity
-        Public DxfName As String = "REGION"
-        Public ObjName As String = "AcDbRegion"
+        Friend DxfName As String = "REGION"
+        Friend ObjName As String = "AcDbRegion"
         Friend Outline As New Shape With {.Closed = True}
         Public Overrides ReadOnly Property ObjectName As String
             Get
                 Return ObjName
             End Get
         End Property
-        Public Overrides ReadOnly Property EntityDxfName As String
+        Friend Overrides ReadOnly Property EntityDxfName As String
             Get
                 Return DxfName
             End Get

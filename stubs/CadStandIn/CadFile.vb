@@ -12,7 +12,6 @@
 '   LAYER name=Frames color=7 on=1 freeze=0 lock=0 plot=1 ltype=Continuous lw=-3
 '   STYLE name=GOST font=isocpeur.ttf height=0 width=1
 '   PROP key=Developer value="Ivanov"              custom property (SummaryInfo)
-'   SUMMARY title=.. author=.. subject=.. comments=.. keywords=..
 '   VAR name=LTSCALE value=1                       system variable
 '   PAGESETUP name=A3 model=0 <plot settings>      named page setup (PlotConfiguration)
 ' Layouts and spaces
@@ -32,13 +31,13 @@
 '   CIRCLE center=0,0 r=5
 '   TEXT pt=10,10 h=2.5 [rot=0] [align=0] [style=Standard] [width=1] text="Sheet 1"
 '   MTEXT pt=10,10 h=2.5 [w=50] [attach=1] [rot=0] [style=..] text="first\Psecond"
-'   ATTDEF tag=NAME pt=.. h=.. [prompt=..] [constant=1] [invisible=1] [align=0] text=default
+'   ATTDEF tag=NAME pt=.. h=.. [constant=1] [invisible=1] [align=0] text=default
 '   INSERT name=STAMP pt=235,0 [sx=1] [sy=1] [sz=1] [rot=0] [effname=..] [dynamic=1]
 '   ATTRIB tag=NAME pt=.. h=.. [invisible=1] [align=0] text=value      attribute of the INSERT above
 '   TABLE pt=x,y rowh=8;8;8 colw=30;40 [style=Standard]                pt = top-left corner
 '   CELL row=0 col=1 text=...                                          cell of the TABLE above
 '   VIEWPORT center=x,y w=.. h=.. [on=1] [scale=1]
-'   IMAGE file=.. pt=x,y w=.. h=.. [rot=0]
+'   IMAGE pt=x,y w=.. h=.. [rot=0]
 '   ENTITY type=ACAD_PROXY_ENTITY objectname=AcDbProxyEntity [closed=1] pts=..   any other kind
 '   XDATA app=REVERSFORMAT 1000=text 1070=5        extended data of the entity or page setup above
 '   DXF code=301 value=Sheet                        extra group value of the entity above (filters)
@@ -61,7 +60,7 @@ Imports System.Text
 
 Namespace CadStandIn
 
-    Public Module CadFile
+    Friend Module CadFile
 
         ''' <summary>key=value pairs of one line, in order (keys lower-case).</summary>
         Friend Function Tokens(line As String, ByRef keyword As String) As List(Of KeyValuePair(Of String, String))
@@ -134,7 +133,7 @@ Namespace CadStandIn
         End Function
 
         ''' <summary>Reads a drawing file into a new document (not added to Documents).</summary>
-        Public Function Load(app As AcadApplication, path As String) As AcadDocument
+        Friend Function Load(app As AcadApplication, path As String) As AcadDocument
             Dim full = IO.Path.GetFullPath(path)
             If Not IO.File.Exists(full) Then Throw New Runtime.InteropServices.COMException("File not found: " & path, -2145386390)
             Dim d As New AcadDocument(app)
@@ -171,10 +170,6 @@ Namespace CadStandIn
                         If handle <> 0 Then d.Register(s, handle)
                     Case "PROP"
                         d.Summary.Custom.Add(New KeyValuePair(Of String, String)(g("key", ""), g("value", "")))
-                    Case "SUMMARY"
-                        d.Summary.Title = g("title", d.Summary.Title) : d.Summary.Author = g("author", d.Summary.Author)
-                        d.Summary.Subject = g("subject", d.Summary.Subject) : d.Summary.Comments = g("comments", d.Summary.Comments)
-                        d.Summary.Keywords = g("keywords", d.Summary.Keywords)
                     Case "VAR"
                         Dim v = g("value", "")
                         Dim num As Double
@@ -233,7 +228,7 @@ Namespace CadStandIn
                         If kw = "TEXT" Then
                             tx = New AcadText
                         ElseIf kw = "ATTDEF" Then
-                            tx = New AcadAttribute With {.TagString = g("tag", ""), .PromptString = g("prompt", ""), .Constant = Flag(g("constant", "0")), .Invisible = Flag(g("invisible", "0"))}
+                            tx = New AcadAttribute With {.TagString = g("tag", ""), .Constant = Flag(g("constant", "0")), .Invisible = Flag(g("invisible", "0"))}
                         Else
                             tx = New AcadAttributeReference With {.TagString = g("tag", ""), .Invisible = Flag(g("invisible", "0"))}
                         End If
@@ -271,7 +266,7 @@ Namespace CadStandIn
                         ent = New AcadPViewport With {.C = Pt(g("center", "0,0")), .Width = ParseD(g("w", "100")), .Height = ParseD(g("h", "100")),
                             .ViewportOn = Flag(g("on", "1")), .CustomScale = ParseD(g("scale", "1"))}
                     Case "IMAGE"
-                        ent = New AcadRasterImage With {.ImageFile = g("file", ""), .Org = Pt(g("pt", "0,0")), .ImageWidth = ParseD(g("w", "100")),
+                        ent = New AcadRasterImage With {.Org = Pt(g("pt", "0,0")), .ImageWidth = ParseD(g("w", "100")),
                             .ImageHeight = ParseD(g("h", "100")), .Rotation = ParseD(g("rot", "0"))}
                     Case "ENTITY"
                         Dim ge As New AcadGenericEntity With {.DxfName = g("type", "REGION"), .ObjName = g("objectname", "AcDbRegion")}
@@ -406,7 +401,7 @@ Namespace CadStandIn
                     sb.AppendLine("CIRCLE " & c & " center=" & PtStr(ci.C) & " r=" & Inv(ci.Radius))
                 Case TypeOf e Is AcadAttribute
                     Dim a = CType(e, AcadAttribute)
-                    sb.AppendLine("ATTDEF " & c & " tag=" & Q(a.TagString) & If(a.PromptString <> "", " prompt=" & Q(a.PromptString), "") & If(a.Constant, " constant=1", "") & If(a.Invisible, " invisible=1", "") & TextKeys(a))
+                    sb.AppendLine("ATTDEF " & c & " tag=" & Q(a.TagString) & If(a.Constant, " constant=1", "") & If(a.Invisible, " invisible=1", "") & TextKeys(a))
                 Case TypeOf e Is AcadAttributeReference
                     Dim a = CType(e, AcadAttributeReference)
                     sb.AppendLine("ATTRIB " & c & " tag=" & Q(a.TagString) & If(a.Invisible, " invisible=1", "") & TextKeys(a))
@@ -438,7 +433,7 @@ Namespace CadStandIn
                     sb.AppendLine("VIEWPORT " & c & " center=" & PtStr(v.C) & " w=" & Inv(v.Width) & " h=" & Inv(v.Height) & " on=" & If(v.ViewportOn, 1, 0) & " scale=" & Inv(v.CustomScale))
                 Case TypeOf e Is AcadRasterImage
                     Dim r = CType(e, AcadRasterImage)
-                    sb.AppendLine("IMAGE " & c & " file=" & Q(r.ImageFile) & " pt=" & PtStr(r.Org) & " w=" & Inv(r.ImageWidth) & " h=" & Inv(r.ImageHeight) & If(r.Rotation <> 0, " rot=" & Inv(r.Rotation), ""))
+                    sb.AppendLine("IMAGE " & c & " pt=" & PtStr(r.Org) & " w=" & Inv(r.ImageWidth) & " h=" & Inv(r.ImageHeight) & If(r.Rotation <> 0, " rot=" & Inv(r.Rotation), ""))
                 Case TypeOf e Is AcadGenericEntity
                     Dim ge = CType(e, AcadGenericEntity)
                     Dim ps As New List(Of String)
@@ -456,7 +451,7 @@ Namespace CadStandIn
         End Sub
 
         ''' <summary>Writes the whole drawing in the stand-in's format.</summary>
-        Public Sub Save(d As AcadDocument, path As String)
+        Friend Sub Save(d As AcadDocument, path As String)
             Dim sb As New StringBuilder
             sb.AppendLine("# CadStandIn drawing")
             For Each l In d.LayersColl.List
@@ -465,9 +460,7 @@ Namespace CadStandIn
             For Each s In d.StylesColl.List
                 sb.AppendLine("STYLE handle=" & s.Handle & " name=" & Q(s.Name) & " font=" & Q(s.FontFile) & " height=" & Inv(s.Height) & " width=" & Inv(s.Width))
             Next
-            Dim si = d.Summary
-            sb.AppendLine("SUMMARY title=" & Q(si.Title) & " author=" & Q(si.Author) & " subject=" & Q(si.Subject) & " comments=" & Q(si.Comments) & " keywords=" & Q(si.Keywords))
-            For Each kv In si.Custom
+            For Each kv In d.Summary.Custom
                 sb.AppendLine("PROP key=" & Q(kv.Key) & " value=" & Q(kv.Value))
             Next
             For Each pc In d.PlotConfigsColl.List

@@ -5,13 +5,13 @@ Imports System.Collections.Generic
 Namespace CadStandIn
 
     ''' <summary>An outline of an entity in world (or block) coordinates. Filled = text-like area.</summary>
-    Public Class Shape
-        Public Pts As New List(Of Double())
-        Public Closed As Boolean
-        Public Filled As Boolean
-        Public Sub New()
+    Friend Class Shape
+        Friend Pts As New List(Of Double())
+        Friend Closed As Boolean
+        Friend Filled As Boolean
+        Friend Sub New()
         End Sub
-        Public Sub New(closed As Boolean, filled As Boolean, ParamArray xy() As Double)
+        Friend Sub New(closed As Boolean, filled As Boolean, ParamArray xy() As Double)
             Me.Closed = closed : Me.Filled = filled
             For i As Integer = 0 To xy.Length - 2 Step 2
                 Pts.Add(New Double() {xy(i), xy(i + 1)})
@@ -20,15 +20,15 @@ Namespace CadStandIn
     End Class
 
     ''' <summary>Insertion transform of a block reference: world = ins + R(rot)·(S·(p − base)).</summary>
-    Public Class Xform
-        Public InsX, InsY, BaseX, BaseY As Double
-        Public SX As Double = 1, SY As Double = 1, Rot As Double
-        Public Function Apply(p As Double()) As Double()
+    Friend Class Xform
+        Friend InsX, InsY, BaseX, BaseY As Double
+        Friend SX As Double = 1, SY As Double = 1, Rot As Double
+        Friend Function Apply(p As Double()) As Double()
             Dim x As Double = (p(0) - BaseX) * SX, y As Double = (p(1) - BaseY) * SY
             Dim c As Double = Math.Cos(Rot), s As Double = Math.Sin(Rot)
             Return New Double() {InsX + x * c - y * s, InsY + x * s + y * c}
         End Function
-        Public Function ApplyShapes(list As List(Of Shape)) As List(Of Shape)
+        Friend Function ApplyShapes(list As List(Of Shape)) As List(Of Shape)
             Dim res As New List(Of Shape)
             For Each sh In list
                 Dim n As New Shape With {.Closed = sh.Closed, .Filled = sh.Filled}
@@ -39,9 +39,9 @@ Namespace CadStandIn
         End Function
     End Class
 
-    Public Module Geo
+    Friend Module Geo
         ''' <summary>Any late-bound point/array (Double(), Object(), Single()...) as Double().</summary>
-        Public Function Dbl(o As Object) As Double()
+        Friend Function Dbl(o As Object) As Double()
             If o Is Nothing OrElse TypeOf o Is System.Reflection.Missing Then Return Nothing
             If TypeOf o Is Double() Then Return CType(CType(o, Double()).Clone(), Double())
             If TypeOf o Is Array Then
@@ -56,22 +56,22 @@ Namespace CadStandIn
             Return Nothing
         End Function
 
-        Public Function P3(x As Double, y As Double, Optional z As Double = 0) As Double()
+        Friend Function P3(x As Double, y As Double, Optional z As Double = 0) As Double()
             Return New Double() {x, y, z}
         End Function
 
-        Public Function Pt3(o As Object) As Double()
+        Friend Function Pt3(o As Object) As Double()
             Dim a = Dbl(o)
             If a Is Nothing Then Return P3(0, 0)
             Return P3(If(a.Length > 0, a(0), 0), If(a.Length > 1, a(1), 0), If(a.Length > 2, a(2), 0))
         End Function
 
-        Public Function IsMissing(o As Object) As Boolean
+        Friend Function IsMissing(o As Object) As Boolean
             Return o Is Nothing OrElse TypeOf o Is System.Reflection.Missing
         End Function
 
         ''' <summary>Extents of shapes: {minX, minY, maxX, maxY} or Nothing.</summary>
-        Public Function Extents(list As List(Of Shape)) As Double()
+        Friend Function Extents(list As List(Of Shape)) As Double()
             Dim r As Double() = Nothing
             For Each sh In list
                 For Each p In sh.Pts
@@ -86,12 +86,12 @@ Namespace CadStandIn
             Return r
         End Function
 
-        Public Function RectShape(x1 As Double, y1 As Double, x2 As Double, y2 As Double, filled As Boolean) As Shape
+        Friend Function RectShape(x1 As Double, y1 As Double, x2 As Double, y2 As Double, filled As Boolean) As Shape
             Return New Shape(True, filled, x1, y1, x2, y1, x2, y2, x1, y2)
         End Function
 
         ''' <summary>A rectangle of w×h whose corner (ax, ay) in fractions 0..1 lies on (x, y), rotated about (x, y).</summary>
-        Public Function TextBox(x As Double, y As Double, w As Double, h As Double, ax As Double, ay As Double, rot As Double) As Shape
+        Friend Function TextBox(x As Double, y As Double, w As Double, h As Double, ax As Double, ay As Double, rot As Double) As Shape
             Dim sh As New Shape With {.Closed = True, .Filled = True}
             Dim c = Math.Cos(rot), s = Math.Sin(rot)
             For Each q In New Double()() {New Double() {0, 0}, New Double() {w, 0}, New Double() {w, h}, New Double() {0, h}}
@@ -106,7 +106,7 @@ Namespace CadStandIn
         End Function
 
         ''' <summary>Liang–Barsky: does segment a-b touch rectangle r {minX,minY,maxX,maxY}?</summary>
-        Public Function SegHitsRect(a As Double(), b As Double(), r As Double()) As Boolean
+        Friend Function SegHitsRect(a As Double(), b As Double(), r As Double()) As Boolean
             Dim t0 As Double = 0, t1 As Double = 1
             Dim dx = b(0) - a(0), dy = b(1) - a(1)
             Dim p() As Double = {-dx, dx, -dy, dy}
@@ -140,7 +140,7 @@ Namespace CadStandIn
         End Function
 
         ''' <summary>Crossing test: an outline edge touches the window, or the window lies in a filled area.</summary>
-        Public Function ShapesCross(list As List(Of Shape), r As Double()) As Boolean
+        Friend Function ShapesCross(list As List(Of Shape), r As Double()) As Boolean
             For Each sh In list
                 If sh.Pts.Count = 1 Then
                     If Inside(sh.Pts(0), r) Then Return True
@@ -157,7 +157,7 @@ Namespace CadStandIn
         End Function
 
         ''' <summary>Window test: every outline point lies inside the window.</summary>
-        Public Function ShapesInside(list As List(Of Shape), r As Double()) As Boolean
+        Friend Function ShapesInside(list As List(Of Shape), r As Double()) As Boolean
             Dim any As Boolean = False
             For Each sh In list
                 For Each p In sh.Pts
@@ -168,16 +168,16 @@ Namespace CadStandIn
             Return any
         End Function
 
-        Public Function Rect(p1 As Object, p2 As Object) As Double()
+        Friend Function Rect(p1 As Object, p2 As Object) As Double()
             Dim a = Pt3(p1), b = Pt3(p2)
             Return New Double() {Math.Min(a(0), b(0)), Math.Min(a(1), b(1)), Math.Max(a(0), b(0)), Math.Max(a(1), b(1))}
         End Function
 
-        Public Function Inv(v As Double) As String
+        Friend Function Inv(v As Double) As String
             Return v.ToString("R", Globalization.CultureInfo.InvariantCulture)
         End Function
 
-        Public Function ParseD(s As String) As Double
+        Friend Function ParseD(s As String) As Double
             If String.IsNullOrEmpty(s) Then Return 0
             Return Double.Parse(s.Trim(), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture)
         End Function

@@ -60,8 +60,6 @@ Namespace CadStandIn
         Public PlotWithLineweights As Boolean = True
         Public UseStandardScale As Boolean = True
         Public StandardScale As Integer
-        Public ShowPlotStyles As Boolean
-        Public ViewToPlot As String = ""
         Friend WinMin As Double() = {0, 0}, WinMax As Double() = {0, 0}
         Friend ScaleNum As Double = 1, ScaleDen As Double = 1
         Friend IsModelType As Boolean
@@ -80,8 +78,7 @@ Namespace CadStandIn
             PlotWithPlotStyles = s.PlotWithPlotStyles : PlotHidden = s.PlotHidden : CenterPlot = s.CenterPlot
             StyleSheet = s.StyleSheet : PlotViewportsFirst = s.PlotViewportsFirst : ScaleLineweights = s.ScaleLineweights
             PlotViewportBorders = s.PlotViewportBorders : PlotWithLineweights = s.PlotWithLineweights
-            UseStandardScale = s.UseStandardScale : StandardScale = s.StandardScale : ShowPlotStyles = s.ShowPlotStyles
-            ViewToPlot = s.ViewToPlot
+            UseStandardScale = s.UseStandardScale : StandardScale = s.StandardScale
             WinMin = CType(s.WinMin.Clone(), Double()) : WinMax = CType(s.WinMax.Clone(), Double())
             ScaleNum = s.ScaleNum : ScaleDen = s.ScaleDen
         End Sub
@@ -144,14 +141,8 @@ Namespace CadStandIn
             Dim a = Dbl(LowerLeft), b = Dbl(UpperRight)
             WinMin = New Double() {a(0), a(1)} : WinMax = New Double() {b(0), b(1)}
         End Sub
-        Public Sub GetWindowToPlot(ByRef LowerLeft As Object, ByRef UpperRight As Object)
-            LowerLeft = CType(WinMin.Clone(), Double()) : UpperRight = CType(WinMax.Clone(), Double())
-        End Sub
         Public Sub SetCustomScale(Numerator As Double, Denominator As Double)
             ScaleNum = Numerator : ScaleDen = Denominator
-        End Sub
-        Public Sub GetCustomScale(ByRef Numerator As Object, ByRef Denominator As Object)
-            Numerator = ScaleNum : Denominator = ScaleDen
         End Sub
     End Class
 
@@ -294,26 +285,26 @@ Namespace CadStandIn
     ''' <summary>One plot done by the stand-in: what was plotted and with which settings.</summary>
     Public Class PlotRecord
         Public Document As String = ""
-        Public Layout As String = ""
+        Friend Layout As String = ""
         Public Device As String = ""
         Public Media As String = ""
-        Public StyleSheet As String = ""
-        Public PlotType As Integer
+        Friend StyleSheet As String = ""
+        Friend PlotType As Integer
         ''' <summary>Window corners {x, y} (meaningful when PlotType = 4, acWindow).</summary>
         Public WindowMin As Double() = {0, 0}
         Public WindowMax As Double() = {0, 0}
-        Public Rotation As Integer
-        Public UseStandardScale As Boolean
-        Public StandardScale As Integer
-        Public ScaleNumerator As Double = 1
-        Public ScaleDenominator As Double = 1
-        Public CenterPlot As Boolean
-        Public PaperUnits As Integer
-        Public Copies As Integer = 1
+        Friend Rotation As Integer
+        Friend UseStandardScale As Boolean
+        Friend StandardScale As Integer
+        Friend ScaleNumerator As Double = 1
+        Friend ScaleDenominator As Double = 1
+        Friend CenterPlot As Boolean
+        Friend PaperUnits As Integer
+        Friend Copies As Integer = 1
         ''' <summary>File written by PlotToFile or -PUBLISH; empty for PlotToDevice.</summary>
         Public FileName As String = ""
         ''' <summary>"PlotToFile", "PlotToDevice", "PUBLISH" or "PrintDrawing".</summary>
-        Public Kind As String = ""
+        Friend Kind As String = ""
         Public Overrides Function ToString() As String
             Return String.Format(Globalization.CultureInfo.InvariantCulture,
                 "{0} doc={1} layout={2} device={3} media={4} style={5} type={6} window={7},{8};{9},{10} rotation={11} scale={12}:{13} std={14}/{15} file={16}",
@@ -325,25 +316,13 @@ Namespace CadStandIn
     Public Class AcadPlot
         Friend Doc As AcadDocument
         Public NumberOfCopies As Integer = 1
-        Public QuietErrorMode As Boolean
-        Public BatchPlotProgress As Boolean
         Friend LayoutsToPlot As List(Of String)
         Private ReadOnly Custom As New Dictionary(Of String, CustomPlotSettings)(StringComparer.OrdinalIgnoreCase)
 
-        Public ReadOnly Property Application As Object
-            Get
-                Return Doc.App
-            End Get
-        End Property
         Public Sub SetLayoutsToPlot(layoutList As Object)
             LayoutsToPlot = New List(Of String)
             For Each o In CType(layoutList, Array) : LayoutsToPlot.Add(CStr(o)) : Next
         End Sub
-        Public Sub StartBatchMode(entryCount As Integer)
-        End Sub
-        Public Function DisplayPlotPreview(Preview As Integer) As Object
-            Return Nothing
-        End Function
         ''' <summary>CustomPlotSettings(layout): the publish options object of that layout (RunPDFApp, IfFileExist).</summary>
         Public ReadOnly Property CustomPlotSettings(Optional layout As Object = Nothing) As Object
             Get
@@ -415,25 +394,25 @@ Namespace CadStandIn
     End Class
 
     ''' <summary>A medium of an installed plotter; sizes in millimetres.</summary>
-    Public Class MediaInfo
-        Public Canonical As String
-        Public Locale As String
-        Public Width As Double
-        Public Height As Double
-        Public Margin As Double
+    Friend Class MediaInfo
+        Friend Canonical As String
+        Friend Locale As String
+        Friend Width As Double
+        Friend Height As Double
+        Friend Margin As Double
     End Class
 
     ''' <summary>An installed plotter (pc3) of the stand-in, with its media.</summary>
-    Public Class PlotterInfo
-        Public Name As String
-        Public Media As New List(Of MediaInfo)
-        Public Function FindMedia(name As String) As MediaInfo
+    Friend Class PlotterInfo
+        Friend Name As String
+        Friend Media As New List(Of MediaInfo)
+        Friend Function FindMedia(name As String) As MediaInfo
             For Each m In Media
                 If String.Equals(m.Canonical, name, StringComparison.OrdinalIgnoreCase) OrElse String.Equals(m.Locale, name, StringComparison.OrdinalIgnoreCase) Then Return m
             Next
             Return Nothing
         End Function
-        Public Shared Function Find(name As String) As PlotterInfo
+        Friend Shared Function Find(name As String) As PlotterInfo
             For Each p In AcadApplication.Plotters
                 If String.Equals(p.Name, name, StringComparison.OrdinalIgnoreCase) Then Return p
             Next

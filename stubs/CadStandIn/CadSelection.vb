@@ -10,7 +10,7 @@ Imports System.Text.RegularExpressions
 
 Namespace CadStandIn
 
-    Public Module DxfFilter
+    Friend Module DxfFilter
         Private Class Node
             Public Kind As String = "AND"   ' AND, OR, NOT, XOR, TEST
             Public Children As New List(Of Node)
@@ -20,7 +20,7 @@ Namespace CadStandIn
         End Class
 
         ''' <summary>True when the entity passes the filter (no filter = every entity).</summary>
-        Public Function Matches(e As AcadEntity, types As Object, values As Object) As Boolean
+        Friend Function Matches(e As AcadEntity, types As Object, values As Object) As Boolean
             If IsMissing(types) OrElse IsMissing(values) Then Return True
             Dim t As Array = CType(types, Array), v As Array = CType(values, Array)
             If t.Length = 0 Then Return True
@@ -121,7 +121,7 @@ Namespace CadStandIn
         End Function
 
         ''' <summary>wcmatch: comma-separated patterns, ~ negates, # digit, @ letter, . other, * ? [..] and ` escape; case-insensitive.</summary>
-        Public Function WcMatch(s As String, pattern As String) As Boolean
+        Friend Function WcMatch(s As String, pattern As String) As Boolean
             For Each p In SplitPatterns(pattern)
                 Dim neg = p.StartsWith("~") AndAlso p.Length > 1
                 Dim body = If(neg, p.Substring(1), p)
@@ -200,11 +200,6 @@ Namespace CadStandIn
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return Items.ToArray().GetEnumerator()
         End Function
-        Public ReadOnly Property Application As Object
-            Get
-                Return Doc.App
-            End Get
-        End Property
 
         Private Sub AddUnique(list As IEnumerable(Of AcadEntity))
             For Each e In list
@@ -254,20 +249,6 @@ Namespace CadStandIn
             End If
         End Sub
 
-        Public Sub SelectAtPoint(Point As Object, Optional FilterType As Object = Nothing, Optional FilterData As Object = Nothing)
-            Dim p = Pt3(Point)
-            [Select](1, P3(p(0) - 0.01, p(1) - 0.01), P3(p(0) + 0.01, p(1) + 0.01), FilterType, FilterData)
-        End Sub
-
-        Public Sub AddItems(pSelSet As Object)
-            For Each o In CType(pSelSet, Array)
-                Dim e = TryCast(o, AcadEntity)
-                If e IsNot Nothing AndAlso Not Items.Contains(e) Then Items.Add(e)
-            Next
-        End Sub
-        Public Sub RemoveItems(Objects As Object)
-            For Each o In CType(Objects, Array) : Items.Remove(TryCast(o, AcadEntity)) : Next
-        End Sub
         Public Sub Clear()
             Items.Clear()
         End Sub
@@ -278,11 +259,6 @@ Namespace CadStandIn
         Public Sub [Erase]()
             For Each e In Items.ToArray() : e.Delete() : Next
             Items.Clear()
-        End Sub
-        Public Sub Highlight(bFlag As Boolean)
-            For Each e In Items : e.Highlight(bFlag) : Next
-        End Sub
-        Public Sub Update()
         End Sub
     End Class
 
