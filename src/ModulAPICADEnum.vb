@@ -15,7 +15,6 @@ Public Module ModulAPICADEnum
     Public Enum AcPlotPaperUnits
         acInches = 0
         acMillimeters = 1
-        acPixels = 2
     End Enum
 
     Public Enum AcPlotScale
@@ -23,12 +22,10 @@ Public Module ModulAPICADEnum
     End Enum
 
     Public Enum AcViewportScale
-        acVpScaleToFit = 0
         acVpCustomScale = 1
     End Enum
 
     Public Enum AcGridLineType
-        acInvalidGridLine = 0
         acHorzTop = 1
         acHorzInside = 2
         acHorzBottom = 4
@@ -42,8 +39,6 @@ Public Module ModulAPICADEnum
     ''' restored (normal) window that follows acMax.
     ''' </summary>
     Public Enum CADEnum
-        acNorm = 1
-        acMin = 2
         acMax = 3
         acComp = 1
     End Enum

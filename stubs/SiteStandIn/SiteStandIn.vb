@@ -25,9 +25,9 @@ Namespace SiteStandIn
         Private ReadOnly Cert As X509Certificate2 = Certificate
 
         ''' <summary>Serves the files under root (a request for /a/b.txt reads root/a/b.txt).</summary>
-        Public Sub New(ByVal root As String, Optional ByVal port As Integer = 443)
+        Public Sub New(ByVal root As String)
             Me.Root = root
-            Listener = New TcpListener(IPAddress.Loopback, port)
+            Listener = New TcpListener(IPAddress.Loopback, 443)
             Listener.Start()
             Dim t As New Thread(AddressOf Serve) With {.IsBackground = True}
             t.Start()

@@ -47,31 +47,27 @@ Namespace WindowsApi
 
         ''' <summary>
         ''' Copies the value of Key in Section (or Default) into Result, at most Size - 1 characters, and
-        ''' returns their count. A Nothing Key gives the section's key names, a Nothing Section the
-        ''' section names, each ended by a null character.
+        ''' returns their count. A Nothing Key gives the section's key names, each ended by a null
+        ''' character.
         ''' </summary>
         Public Function GetPrivateProfileString(ByVal Section As String, ByVal Key As String, ByVal [Default] As String, ByVal Result As StringBuilder, ByVal Size As Integer, ByVal FileName As String) As Integer
             Dim Text As String
             SyncLock Gate
                 Dim Lines As List(Of String) = ReadLines(FileName, Nothing)
-                If Section Is Nothing Then
-                    Text = String.Concat(From l In Lines Where IsSection(l) Select l.Trim().Trim("["c, "]"c) & ChrW(0))
+                Dim Start As Integer = FindSection(Lines, Section)
+                Dim Finish As Integer = If(Start < 0, -1, SectionEnd(Lines, Start))
+                If Key Is Nothing Then
+                    Text = ""
+                    For i As Integer = Start + 1 To Finish - 1
+                        If Lines(i).Contains("=") Then Text &= Lines(i).Substring(0, Lines(i).IndexOf("="c)).Trim() & ChrW(0)
+                    Next
                 Else
-                    Dim Start As Integer = FindSection(Lines, Section)
-                    Dim Finish As Integer = If(Start < 0, -1, SectionEnd(Lines, Start))
-                    If Key Is Nothing Then
-                        Text = ""
-                        For i As Integer = Start + 1 To Finish - 1
-                            If Lines(i).Contains("=") Then Text &= Lines(i).Substring(0, Lines(i).IndexOf("="c)).Trim() & ChrW(0)
-                        Next
+                    Dim At As Integer = If(Start < 0, -1, FindKey(Lines, Start, Finish, Key))
+                    If At < 0 Then
+                        Text = If([Default], "").TrimEnd()
                     Else
-                        Dim At As Integer = If(Start < 0, -1, FindKey(Lines, Start, Finish, Key))
-                        If At < 0 Then
-                            Text = If([Default], "").TrimEnd()
-                        Else
-                            Text = Lines(At).Substring(Lines(At).IndexOf("="c) + 1).Trim()
-                            If Text.Length > 1 AndAlso Text.StartsWith("""") AndAlso Text.EndsWith("""") Then Text = Text.Substring(1, Text.Length - 2)
-                        End If
+                        Text = Lines(At).Substring(Lines(At).IndexOf("="c) + 1).Trim()
+                        If Text.Length > 1 AndAlso Text.StartsWith("""") AndAlso Text.EndsWith("""") Then Text = Text.Substring(1, Text.Length - 2)
                     End If
                 End If
             End SyncLock
