@@ -190,14 +190,6 @@ Namespace CadStandIn
                 MyBase.Name = value
             End Set
         End Property
-        Public Property LayoutName As String
-            Get
-                Return Name
-            End Get
-            Set(value As String)
-                Name = value
-            End Set
-        End Property
         Public Overrides Sub Delete()
             If IsModel Then Throw New COMException("Model layout can not be deleted", -2145386420)
             Dim wasActive = (Doc.ActiveLayoutObj Is Me)
