@@ -285,19 +285,24 @@ Public Class SettingsTests
         FormNastr.Close()
     End Sub
 
+    ''' <summary>Connects the CAD stand-in and opens a drawing of the given text; returns its path.</summary>
+    Private Shared Function OpenDrawing(name As String, text As String) As String
+        AcadApplication.Reset()
+        If DLLKDM.GetObjectCAD("AutoCAD.Application") Is Nothing Then DLLKDM.CreateObjectCAD("AutoCAD.Application")
+        Assert.True(GetCADPodklusen(False))
+        Dim f = Path.Combine(Path.GetTempPath(), "tsettings", name)
+        Directory.CreateDirectory(Path.GetDirectoryName(f))
+        File.WriteAllText(f, text)
+        AppCAD.Documents.Open(f)
+        Return f
+    End Function
+
     ' Job 71: the REVERSFORMAT entry highlights the blocks marked REVERSFORMAT in the drawing.
     <Fact>
     Public Sub ReversFormatBlocksCounted()
         OpenNastr()
-        AcadApplication.Reset()
-        If DLLKDM.GetObjectCAD("AutoCAD.Application") Is Nothing Then DLLKDM.CreateObjectCAD("AutoCAD.Application")
-        Assert.True(GetCADPodklusen(False))
-        Dim dir = Path.Combine(Path.GetTempPath(), "tsettings")
-        Directory.CreateDirectory(dir)
-        Dim f = Path.Combine(dir, "revers71.dwg")
-        File.WriteAllText(f, "BLOCK name=F base=0,0" & vbLf & "LWPOLYLINE closed=1 pts=0,0;420,0;420,297;0,297" & vbLf & "ENDBLOCK" & vbLf &
+        Dim f = OpenDrawing("revers71.dwg", "BLOCK name=F base=0,0" & vbLf & "LWPOLYLINE closed=1 pts=0,0;420,0;420,297;0,297" & vbLf & "ENDBLOCK" & vbLf &
             "INSERT name=F pt=0,0" & vbLf & "XDATA app=REVERSFORMAT 1000=REVERSFORMAT" & vbLf & "INSERT name=F pt=500,0" & vbLf)
-        AppCAD.Documents.Open(f)
         Page("StripButton_PoiskREVERSFORMAT")
         Assert.EndsWith("Ok. Count Object = 1", Messages.Last())
         ' A drawing with no marked block: nothing to process.
@@ -327,13 +332,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub NotificationSwitchSilencesMessage()
         StartProgram()
-        AcadApplication.Reset()
-        If DLLKDM.GetObjectCAD("AutoCAD.Application") Is Nothing Then DLLKDM.CreateObjectCAD("AutoCAD.Application")
-        Assert.True(GetCADPodklusen(False))
-        Dim f = Path.Combine(Path.GetTempPath(), "tsettings", "viewports73.dwg")
-        Directory.CreateDirectory(Path.GetDirectoryName(f))
-        File.WriteAllText(f, "LAYOUT name=Sheet1 tab=1" & vbLf)
-        AppCAD.Documents.Open(f)
+        OpenDrawing("viewports73.dwg", "LAYOUT name=Sheet1 tab=1" & vbLf)
         Dim s = ParamFormNastrUvedomlenie.Settings.Check_UvedomlenieViewportOnOff
         s.Value = False
         Assert.Empty(Dialogs(AddressOf FormPrint.Button_VieportOFF.PerformClick))
