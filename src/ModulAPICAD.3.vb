@@ -138,10 +138,11 @@ Partial Module ModulAPICAD
         Select Case AppMarkaCAD
             Case Else
                 Dim Lay = ThisDrawing.Layouts(OldLayoutName)
-                ' A failed lookup leaves Lay as Nothing, because errors are resumed. A failed
-                ' rename still returns True.
+                ' A failed lookup leaves Lay as Nothing, because errors are resumed. A refused
+                ' rename (e.g. a name another layout has) leaves the old name and returns False.
                 If Lay Is Nothing = False Then
                     Lay.Name = NewName
+                    If Lay.Name <> NewName Then Return False
                     NewLayoutName = NewName
                     Return True
                 End If

@@ -242,9 +242,13 @@ Public Class SheetToolsTests
         Dim Rename = OpenTool(Of FormTempPereimenovatLeyout)("Button_RenameTab")
         Click(Rename, "Button_Update_Click")
         Assert.Equal(3, Rename.Tablica.RowCount)
-        ' The name of a layout not yet renamed is refused, as in the CAD: the first keeps its name.
+        ' The name of a layout not yet renamed is refused, as in the CAD: the first keeps its name,
+        ' and neither the old-name column nor the sheet table (a frame on it) takes the refused name.
         Rename.Tablica(PereimLeyoutColNewName, 0).Value = Created(1)
+        FormPrint.Print1Tablica(StolbecNameVkladka, 0).Value = Created(0)
         Click(Rename, "Button_Start_Click")
+        Assert.Equal(Created(0), Rename.Tablica(PereimLeyoutColOldName, 0).Value)
+        Assert.Equal(Created(0), FormPrint.Print1Tablica(StolbecNameVkladka, 0).Value)
         Rename.Close()
         Dim Renamed = LayoutNames()
         Assert.Equal(3, Renamed.Count)
