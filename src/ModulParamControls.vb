@@ -206,8 +206,8 @@ Module ModulParamControls
 
     ''' <summary>
     ''' Copies control states back into the settings. The field type must match what the control
-    ''' gives: Boolean for check and radio buttons, String for combo and list boxes, Decimal for
-    ''' NumericUpDown, DateTime for DateTimePicker and Integer for TrackBar; a TextBox's text is
+    ''' gives: Boolean for check and radio buttons, String for list boxes, Decimal for NumericUpDown,
+    ''' DateTime for DateTimePicker and Integer for TrackBar; a TextBox's or ComboBox's text is
     ''' converted to the field's type. Otherwise SetValue throws, and the setting keeps its old value.
     ''' </summary>
     Public Sub SetFormControlsToNastr(Of T As New)(ByVal Container As SettingsContainer(Of T), TargetForm As Form)
@@ -236,7 +236,7 @@ Module ModulParamControls
             ElseIf TypeOf (FormControl) Is TextBox Then
                 ValueField.SetValue(ControlValueObject, Convert.ChangeType(DirectCast(FormControl, TextBox).Text, ValueField.FieldType))
             ElseIf TypeOf (FormControl) Is ComboBox Then
-                ValueField.SetValue(ControlValueObject, DirectCast(FormControl, ComboBox).Text)
+                ValueField.SetValue(ControlValueObject, Convert.ChangeType(DirectCast(FormControl, ComboBox).Text, ValueField.FieldType))
             ElseIf TypeOf (FormControl) Is NumericUpDown Then
                 ValueField.SetValue(ControlValueObject, DirectCast(FormControl, NumericUpDown).Value)
             ElseIf TypeOf (FormControl) Is DateTimePicker Then

@@ -73,17 +73,22 @@ Public Class PrintPublishTests
     End Sub
 
     ' Jobs 30, 57 (issue 16): a start number typed on the Print-to-PDF page is saved, and each print run names its first PDF with it.
+    ' Job 40: so is the attribute number chosen in the attribute window's combo box.
     <Fact>
     Public Sub PdfPrintRunsStartFromTheStartNumber()
         FindInNewDrawing("start.dwg")
         Dim Setting = ParamFormNastrPrintPDF.Settings.Text_StartNomer, Old = Setting.Value
-        Dim Frm As New FormTempNastrPrintPDF
+        Dim Atr = ParamFormAtributIzmenit.Settings.Combo_NomerAtributa, OldAtr = Atr.Value
+        Dim Frm As New FormTempNastrPrintPDF, AtrFrm As New FormTempAtributIzmenit
         Try
             Frm.Show(FormPrint)
             Frm.Control_NomerName.Text_StartNomer.Text = "5"
             ' Save stops at the licence library check; this is what it does after it.
             SetFormControlsToNastr(ParamFormNastrPrintPDF, Frm)
             Assert.Equal(5, Setting.Value)
+            AtrFrm.Combo_NomerAtributa.Text = "3"
+            SetFormControlsToNastr(ParamFormAtributIzmenit, AtrFrm)
+            Assert.Equal(3, Atr.Value)
             For RunNo = 1 To 2
                 FormPrint.Mnu_Print.PerformClick()
                 Dim Pdfs = AcadApplication.Plots.Select(Function(p) p.FileName).ToList()
@@ -94,7 +99,9 @@ Public Class PrintPublishTests
             Next
         Finally
             Setting.Value = Old
+            Atr.Value = OldAtr
             Frm.Dispose()
+            AtrFrm.Dispose()
             RestoreTemplates()
         End Try
     End Sub
