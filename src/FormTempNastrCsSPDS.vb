@@ -35,10 +35,7 @@ Public Class FormTempNastrCsSPDS
 
     Private Sub Button_ProveritSPDS_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button_ProveritSPDS.Click
         On Error Resume Next
-        ' The same check as the SPDS button of the main window, which shows the result in that
-        ' button's colour.
-        If Not GetCADPodklusen(True) Then Exit Sub
-        GetSPDSCSOFT()
+        Call FOknoNastrCsSPDSModul.SubProveritSPDS()
     End Sub
 
     Private Sub Button_HelpSPDS_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button_HelpSPDS.Click

@@ -210,6 +210,12 @@ Public Class SettingsTests
             WalkPage(ParamFormNastrAutoFolderPrint, "StripButton_AutoFolderPrint", "Text_PeriodProverka", "30", "45")
             WalkPage(ParamFormNastrPoiskFormat, "StripButton_PoiskFormat", "Text_ProverkaMashtabX", "6", "8")
             WalkPage(ParamFormNastrShtampSPDS, "StripButton_PoiskSPDS", "Text_Shifr1", "Oboznach", "Code1")
+            ' Job 61: Check of this page reports the add-on and its Enabler not connected (no server here).
+            Dim check = Find(Of Button)(Page("StripButton_PoiskSPDS"), "Button_ProveritSPDS")
+            OpenDrawing("spds61.dwg", "LAYOUT name=Sheet1 tab=1" & vbLf)
+            Dim shown = Dialogs(AddressOf check.PerformClick)
+            AppCAD.Documents.Close()
+            Assert.Contains("Enabler - НЕ ПОДКЛЮЧЕН.", Assert.Single(shown))
             WalkPage(ParamFormNastrOtrezkiVRamki, "StripButton_OtrezkiVRamki", "Text_DopuskDlini", "0.7", "0.9")
             WalkPage(ParamFormNastrShtamp, "StripButton_PoiskStamp", "Text_ShtampShirina", "180", "190")
             WalkPage(ParamFormNastrShtampBlock, "StripButton_PoiskStampBlockAtribut", "Text_ShifrAtribut2", "Kod", "Kod2")
