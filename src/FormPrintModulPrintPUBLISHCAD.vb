@@ -884,15 +884,16 @@ Module FormPrintModulPrintPUBLISHCAD
         End If
         ZagruzkaFormShow = False
 
-        ' The publish command is sent before FILEDIA and transparency are restored.
+        ' The publish command is sent before FILEDIA and transparency are restored; a cancel at its
+        ' save question restores them too.
         SubStartPUBLISH(ProverkaDoc, ProverkaEstNetNPL)
-        If Prervat = True Then Exit Sub
-        SubSohranitLogPUBLISH(IsRowInventor)
+        If Prervat = False Then SubSohranitLogPUBLISH(IsRowInventor)
 
         SetVariableFILEDIA(1)
         If FormPrint.Check_UshotProzrachnost.Checked = True Then
             SetVariableProzrachnostTemp(TempProzrachnost)
         End If
+        If Prervat = True Then Exit Sub
 
         ZagruzkaFormShow = False
         ' The check dialog is shown for manual runs. In automatic folder printing it is shown only

@@ -136,7 +136,7 @@ Public Class PrintPublishTests
         End Try
     End Sub
 
-    ' Job 32 (issue 16): Cancel at the question to save the open drawings stops the publishing: no count, no check window, no completion message.
+    ' Job 32 (issue 16): Cancel at the question to save the open drawings stops the publishing: no count, no check window, no completion message; the file dialogs are back on (issue 22).
     <Fact>
     Public Sub PublishToPdfCancelAtTheSaveQuestionStops()
         Dim App = StartCad()
@@ -148,10 +148,12 @@ Public Class PrintPublishTests
             FormPrint.Radio_DokumentAll.Checked = True
             SubSelectAll()
             Dim All = torvolio.INI.IniGetString(Ini, "PUBLISH", "All", "0")
+            Assert.Equal(1, App.ActiveDocument.GetVariable("FILEDIA"))
             Dim Seen = Dialogs(AddressOf FormPrint.Mnu_PublishPDF.PerformClick)
             ' The question is the last window: neither the check window nor the completion message follows.
             Assert.Equal(NamePrograma & ": " & MSGOkSaveFile, Seen.Last())
             Assert.Equal(All, torvolio.INI.IniGetString(Ini, "PUBLISH", "All", "0"))
+            Assert.Equal(1, App.ActiveDocument.GetVariable("FILEDIA"))
         Finally
             If WasActiv Then FormPrint.Radio_DokumentActiv.Checked = True
             RestoreTemplates()
