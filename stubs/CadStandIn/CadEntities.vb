@@ -478,6 +478,11 @@ Namespace CadStandIn
                 EP = Pt3(value)
             End Set
         End Property
+        Public ReadOnly Property Length As Double
+            Get
+                Return AcadPolylineBase.Dist(SP, EP)
+            End Get
+        End Property
         Friend Overrides Function Shapes() As List(Of Shape)
             Return New List(Of Shape) From {New Shape(False, False, SP(0), SP(1), EP(0), EP(1))}
         End Function
@@ -844,7 +849,7 @@ Namespace CadStandIn
                 While ColW.Count > value : ColW.RemoveAt(ColW.Count - 1) : End While
             End Set
         End Property
-        Friend ReadOnly Property Width As Double
+        Public ReadOnly Property Width As Double
             Get
                 Dim s As Double = 0
                 For Each w In ColW : s += w : Next

@@ -6,13 +6,14 @@ Imports Xunit
 Public Class FindFramesTests
 
     ' Two A3 frames in model space on two layers, each with a title block (form 3, 185 x 55: a
-    ' polyline in the first, the block STAMP in the second) holding the title and the sheet number
-    ' where the form-3 settings look for them; 9A is an open outline around the first frame.
+    ' LINE on its top edge in the first, the block STAMP in the second) holding the title and the
+    ' sheet number where the form-3 settings look for them; 9A is an open outline around the first
+    ' frame.
     Private Shared ReadOnly TwoFrames As String() = {
         "LAYER name=Frames", "LAYER name=Sheets",
         "BLOCK name=STAMP base=0,0", "LWPOLYLINE closed=1 pts=0,0;185,0;185,55;0,55", "ENDBLOCK",
         "LWPOLYLINE handle=1A layer=Frames closed=1 pts=0,0;420,0;420,297;0,297",
-        "LWPOLYLINE handle=1B closed=1 pts=230,5;415,5;415,60;230,60",
+        "LINE handle=1B p1=230,60 p2=415,60",
         "TEXT pt=320,10 h=5 text=""Plan of floor 1""", "TEXT pt=386,23 h=3 text=""1""",
         "LWPOLYLINE handle=2A layer=Sheets closed=1 pts=500,0;920,0;920,297;500,297",
         "INSERT handle=2B name=STAMP pt=730,5",
