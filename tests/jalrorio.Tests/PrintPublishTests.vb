@@ -21,8 +21,10 @@ Public Class PrintPublishTests
         StartProgram()
         Dim App As Object = DLLKDM.GetObjectCAD("AutoCAD.Application")
         If App Is Nothing Then App = DLLKDM.CreateObjectCAD("AutoCAD.Application")
-        App.Documents.Close()
+        ' The printer lists load with a drawing open, so a first search keeps the templates set here.
+        App.Documents.Add()
         GetAllParamPrinterPerviZapusk()
+        App.Documents.Close()
         FormShablonModul.SetTablicaAutoCAD()
         AcadApplication.Reset()
         FormPrint.Check_DobavitVtablicu.Checked = False

@@ -100,6 +100,7 @@ Public Class SettingsTests
     Public Sub MainWindowOptionsSave()
         StartProgram()
         Dim ini = IniPath(ParamFormPrint), was = FormPrint.Text_Mashtab1.Text
+        Directory.CreateDirectory(Path.GetDirectoryName(ini))
         File.Delete(ini)
         FormPrint.Text_Mashtab1.Text = "7"
         FormPrint.Button_Save.PerformClick()
