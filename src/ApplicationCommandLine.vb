@@ -8,7 +8,7 @@ Module ApplicationCommandLine
     ''' ignored.
     ''' </summary>
     Public Sub SubCommandLine(ByVal Start As Boolean, ByVal CommandLine As String)
-        On Error Resume Next
+        On Error GoTo Failed
         If Start Then
             If CommandLine = "" Then FormPrint.Visible = True
         End If
@@ -40,6 +40,10 @@ Module ApplicationCommandLine
 
             StartAutoPrint = False
         End If
+        Exit Sub
+Failed:
+        StartAutoPrint = False
+        torvolio.TopMostMessageBox.Show(Err.Description, NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Warning)
     End Sub
 
 End Module
