@@ -192,7 +192,9 @@ Public Class TableGridClass
         If Not TableObj.Enabled Then Exit Sub
         If e.KeyData = Keys.Delete Then
             If Not TableObj.CurrentRow Is Nothing Then
-                TableObj.SelectedCells(0).Value = ""
+                For Each SelCell As DataGridViewCell In TableObj.SelectedCells
+                    SelCell.Value = ""
+                Next
             End If
         End If
     End Sub

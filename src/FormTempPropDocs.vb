@@ -386,8 +386,10 @@ Public Class FormTempPropDocs
         If e.KeyData = Keys.Delete Then
 
             If TablicaShablon.CurrentRow Is Nothing Then Return
-            ' Only the value of one selected cell is cleared; the row itself stays.
-            TablicaShablon.SelectedCells(0).Value = ""
+            ' The values of the selected cells are cleared; the rows themselves stay.
+            For Each SelCell As DataGridViewCell In TablicaShablon.SelectedCells
+                SelCell.Value = ""
+            Next
             UpdateFormulaStrelki()
 
         End If
