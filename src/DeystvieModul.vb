@@ -263,8 +263,8 @@ Module DeystvieModul
         Next
         SetVariableFILEDIA(1)
 
-        ' This reads the same setting as the pre-print text creation.
-        If ParamFormDeystvie.Settings.Check_PeredPrintCreateNewString.Value = True Then
+        ' This reads the post-print text creation setting.
+        If ParamFormDeystvie.Settings.Check_PoslePrintCreateNewString.Value = True Then
             Dim formCreateText As New FormTempSozdatText
             formCreateText.Hide()
             SubStartSozdatText(formCreateText, True)
