@@ -106,7 +106,7 @@ Module EditFilePMPV2
                     Dim tmpDESCRIPTION = strLineDESCRIPTION.Split(New String() {"="}, StringSplitOptions.RemoveEmptyEntries)
 
                     Dim valDESCRIPTION As String = tmpDESCRIPTION(0).Trim(" "c)
-                    Dim valDESCRIPTION1 As String = tmpDESCRIPTION(1).Trim(" "c).TrimStart(""""c)
+                    Dim valDESCRIPTION1 As String = tmpDESCRIPTION(1).Trim(" "c).Trim(""""c)
 
                     MediaDescriptionName = valDESCRIPTION1
                 End If
@@ -298,7 +298,7 @@ Module EditFilePMPV2
     ''' the zlib-compressed content.
     ''' </summary>
     Sub SaveFilePmp(ByVal FullPathFile As String)
-        On Error Resume Next
+        On Error GoTo 0
 
         Dim File_Length As Long
         Dim File_Length_Before As Long
@@ -308,7 +308,8 @@ Module EditFilePMPV2
         ' text written at the end.
         File_Length = System.Text.Encoding.Default.GetByteCount(NewStrContent)
         File_Length_Before = File_Length
-        File_Length_After = File_Length
+        Dim Compressed As Byte() = CompressBytes(System.Text.Encoding.Default.GetBytes(NewStrContent))
+        File_Length_After = Compressed.Length
 
         Dim NewStrContent2 As String = NewStrContent
 
@@ -325,8 +326,8 @@ Module EditFilePMPV2
                 NewFileStream.Write(System.Text.Encoding.Default.GetBytes(Header), 0, System.Text.Encoding.Default.GetBytes(Header).Length)
 
                 Dim Codec As New ZlibCodec(CompressionMode.Compress)
-                ' The checksum field comes from a new ZlibCodec that has processed no data.
-                NewFileStream.Write(BitConverter.GetBytes(Codec.Adler32), 0, 4)
+                ' The checksum field is the Adler-32 of the compressed data that follows the header.
+                NewFileStream.Write(BitConverter.GetBytes(Adler.Adler32(1UI, Compressed, 0, Compressed.Length)), 0, 4)
 
                 ' BitConverter gives 8 bytes for a Long. Only the first 4 are written, which is
                 ' the low 32 bits on little-endian machines.
@@ -339,5 +340,14 @@ Module EditFilePMPV2
         End Using
 
     End Sub
+
+    Private Function CompressBytes(ByVal Data As Byte()) As Byte()
+        Using Buffer As New MemoryStream()
+            Using Compressor As New ZlibStream(Buffer, CompressionMode.Compress, CompressionLevel.BestCompression, True)
+                Compressor.Write(Data, 0, Data.Length)
+            End Using
+            Return Buffer.ToArray()
+        End Using
+    End Function
 
 End Module

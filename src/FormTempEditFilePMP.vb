@@ -162,6 +162,7 @@ Public Class FormTempEditFilePMP
             EditFilePMPV3.ReplaseParam(Me, OrigStrContent)
             EditFilePMPV3.SaveFilePmp(FullPathFile)
         End If
+        If Err.Number <> 0 Then TopMostMessageBox.Show(Err.Description, NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Warning)
     End Sub
 #End Region
 

@@ -310,6 +310,10 @@ Public Class SheetToolsTests
             Assert.Equal(3, Reread.Tablica.RowCount)
             Assert.Contains("A3 test", CStr(Reread.Tablica(0, 1).Value))
             Assert.Contains("A2 test", CStr(Reread.Tablica(0, 2).Value))
+            ' After the 48-byte header: the Adler-32 of the zlib data, the text length, the zlib data length.
+            Dim Bytes = File.ReadAllBytes(Path.Combine(Dir, "out.pmp")), Body = Bytes.Skip(60).ToArray()
+            Assert.Equal(Body.Length, BitConverter.ToInt32(Bytes, 56))
+            Assert.Equal(Ionic.Zlib.Adler.Adler32(1UI, Body, 0, Body.Length), BitConverter.ToUInt32(Bytes, 48))
         Finally
             Frm.Close()
             Reread.Dispose()
