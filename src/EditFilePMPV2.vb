@@ -132,7 +132,7 @@ Module EditFilePMPV2
             ' Every size row with this media description name gets the same block, width and
             ' height. A name that matches no row changes nothing.
             For ii As Integer = 0 To FormEditFilePMP.Tablica.RowCount - 1 Step 1
-                If FormEditFilePMP.Tablica.Item(ColMediaDescriptionNamePMP, ii).Value = MediaDescriptionName Then
+                If MediaDescriptionName <> "" AndAlso FormEditFilePMP.Tablica.Item(ColMediaDescriptionNamePMP, ii).Value = MediaDescriptionName Then
                     FormEditFilePMP.Tablica.Item(ColBlockDescriptionPMP, ii).Value = MatchDESCRIPTION.ToString
                     FormEditFilePMP.Tablica.Item(ColFormatWidthPMP, ii).Value = UrxMM
                     FormEditFilePMP.Tablica.Item(ColFormatHeightPMP, ii).Value = UryMM
@@ -193,6 +193,7 @@ Module EditFilePMPV2
         On Error Resume Next
 
         Dim NameSectionStart As Integer = Str.IndexOf(NameSection)
+        If NameSectionStart < 0 Then Return Nothing
         ' NameSection ends with "{", so this index points at that brace. The scan then starts at
         ' depth 1.
         NameSectionStart = NameSectionStart + (NameSection.Length - 1)
@@ -266,7 +267,7 @@ Module EditFilePMPV2
             NewSectionDescription = NewSectionDescription & vbLf & "   " & DescriptionPMP
         Next
 
-        NewStrContent = ""
+        NewStrContent = OrigStrContent
         NewSectionSize = NewSectionSize & vbLf + "  "
         ' SectionSize includes its own braces, so the replacement adds them back. String.Replace
         ' substitutes every occurrence of the old section text.

@@ -92,7 +92,7 @@ Module EditFilePMPV3
             ' Descriptions are joined to size rows by name. Every row with that name gets the
             ' values, and rows with no matching description keep these cells empty.
             For x As Integer = 0 To FormEditFilePMP.Tablica.RowCount - 1
-                If FormEditFilePMP.Tablica(ColMediaDescriptionNamePMP, x).Value = MediaDescriptionName Then
+                If MediaDescriptionName <> "" AndAlso FormEditFilePMP.Tablica(ColMediaDescriptionNamePMP, x).Value = MediaDescriptionName Then
                     FormEditFilePMP.Tablica(ColBlockDescriptionPMP, x).Value = blockMatch.ToString
                     FormEditFilePMP.Tablica(ColFormatWidthPMP, x).Value = MediaDescriptionWidth
                     FormEditFilePMP.Tablica(ColFormatHeightPMP, x).Value = MediaDescriptionHeigth
@@ -139,6 +139,7 @@ Module EditFilePMPV3
     Private Function GetSection(ByVal Str As String, ByVal NameSection As String)
         On Error Resume Next
         Dim StartIndex As Integer = Str.IndexOf(NameSection)
+        If StartIndex < 0 Then Return Nothing
         StartIndex = StartIndex + (NameSection.Length - 1)
         StartIndex = Str.IndexOf("{", StartIndex)
         Dim EndIndex As Integer = StartIndex
@@ -202,7 +203,7 @@ Module EditFilePMPV3
             End If
         Next
 
-        NewStrContent = ""
+        NewStrContent = OrigStrContent
         NewParamBlockSize += vbLf + "    "
         ' SectionSize and SectionDescription hold what the last GetSizeParam or
         ' GetDescriptionParam call found, so one of them must run on this same content first.
@@ -232,7 +233,7 @@ Module EditFilePMPV3
     ''' without a byte order mark.
     ''' </summary>
     Sub SaveFilePmp(ByVal FullPathFile As String)
-        On Error Resume Next
+        On Error GoTo 0
         IO.File.WriteAllText(FullPathFile, NewStrContent)
     End Sub
 
