@@ -196,6 +196,7 @@ Module FormAtributIzmenitModul
         ' Any earlier stop is cleared. The flag is checked before each row, so a row already
         ' started is finished.
         Prervat = False
+        Dim OshibkiCount As Integer = 0
 
         With FormAtributIzmenit
 
@@ -227,15 +228,23 @@ Module FormAtributIzmenitModul
 
                 ' The steps run in order: the row's drawing is activated, then its layout by name,
                 ' and then the attribute is written to the block by handle.
-                DocActivate(DrawingFullPut)
+                Dim Zapisano As Boolean = DocActivate(DrawingFullPut)
                 LayoutActivateByName(NameVkladka)
                 AtributIzmenitByHWND(Blok, NameAtribut, NewName)
                 ' The write-back uses the same row index i, so the print table must keep its row
                 ' order between filling this table and running the change. The print table is
-                ' updated even if the attribute write above failed.
-                FormPrint.Print1Tablica.Item(name_Str, i).Value = NewName
+                ' updated only if the drawing was activated and the block found by its handle,
+                ' as the steps above report no failure of their own.
+                If Zapisano AndAlso GetObjectHWNDToObject(Blok) IsNot Nothing Then
+                    FormPrint.Print1Tablica.Item(name_Str, i).Value = NewName
+                Else
+                    OshibkiCount = OshibkiCount + 1
+                End If
 
             Next i
+            If OshibkiCount > 0 Then
+                MsgBox("Attribute was not changed in " & OshibkiCount & " row(s).", MsgBoxStyle.Exclamation)
+            End If
             ' This message is also shown after a stop, because Exit For falls through to it.
             MessageProcessCompleted()
         End With

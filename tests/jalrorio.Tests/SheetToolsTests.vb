@@ -194,6 +194,8 @@ Public Class SheetToolsTests
             Click(Frm, "Button_Start_Click")
             Assert.Equal(NewValue, ThisDrawing.HandleToObject("2B").GetAttributes()(0).TextString)
             Assert.Equal(NewValue, FormPrint.Print1Tablica(StolbecAtribut1, 1).Value)
+            ' The first frame has no block: no attribute is written, so its cell keeps its value.
+            Assert.NotEqual(CStr(Frm.Tablica(AtrIzmColumnNew, 0).Value), CStr(FormPrint.Print1Tablica(StolbecAtribut1, 0).Value))
         Finally
             ParamFormNastrShtampBlock.Settings.Text_ImiaAtribut0.Value = OldTag
             Frm.Close()
