@@ -112,10 +112,16 @@ Module FormAutoPrintModul
             ' Directory.GetFiles takes a single pattern, so each pattern is searched separately
             ' and the results are appended in pattern order.
             For Each Filter2 In MultiFilter
+                FileListTemp = New String() {}
+                Err.Clear()
                 If VlozeniiPapki = True Then
                     FileListTemp = Directory.GetFiles(PathFolder, Filter2, SearchOption.AllDirectories)
                 Else
                     FileListTemp = Directory.GetFiles(PathFolder, Filter2, SearchOption.TopDirectoryOnly)
+                End If
+                If Err.Number <> 0 Then
+                    torvolio.TopMostMessageBox.Show(Err.Description, NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Err.Clear()
                 End If
                 For FileIndex As Integer = 0 To FileListTemp.Length - 1
                     Dim name = IO.Path.GetFileName(FileListTemp(FileIndex))
@@ -155,10 +161,16 @@ Module FormAutoPrintModul
                 ' Dropped folders always search both patterns, whatever Check_GetDXFfile says.
                 Dim MultiFilter() As String = Filter.Split(New String() {"|"}, StringSplitOptions.None)
                 For Each Filter2 In MultiFilter
+                    FileListTemp = New String() {}
+                    Err.Clear()
                     If Podpapki = True Then
                         FileListTemp = Directory.GetFiles(PathFolder, Filter2, SearchOption.AllDirectories)
                     Else
                         FileListTemp = Directory.GetFiles(PathFolder, Filter2, SearchOption.TopDirectoryOnly)
+                    End If
+                    If Err.Number <> 0 Then
+                        torvolio.TopMostMessageBox.Show(Err.Description, NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        Err.Clear()
                     End If
 
                     For Each FoundFile In FileListTemp
