@@ -48,7 +48,10 @@ Module FormAutoPrintModulSpisok
                 ' and the cell writes rely on.
                 .Tablica.Rows.Clear()
 
+                ModulAPIPublic.Prervat = False
                 For rw As Integer = 0 To rws
+                    System.Windows.Forms.Application.DoEvents()
+                    If ModulAPIPublic.Prervat Then Exit For
                     .Tablica.Rows.Add("")
                     ProgressBar.Value = rw
                     For clmInt As Integer = 0 To .Tablica.ColumnCount - 1
@@ -132,7 +135,10 @@ Module FormAutoPrintModulSpisok
                 torvolio.FormControl.FormTopMostPoverhVsehProgram(NewForm, True)
 
 
+                ModulAPIPublic.Prervat = False
                 For rw As Integer = 0 To rws
+                    System.Windows.Forms.Application.DoEvents()
+                    If ModulAPIPublic.Prervat Then Exit For
 
                     ' Rewritten every pass, so it ends as the last index, e.g. 3 rows store "2",
                     ' which the load loop reads back as rows 0 to 2.
