@@ -24,6 +24,7 @@ Module FormExportFormatovModul
         On Error Resume Next
 
         Dim StrokaCount As Integer = 0
+        Dim StrokiPrint As New System.Collections.Generic.List(Of Integer)
 
 
         Dim gridPrint = FormPrint.Print1Tablica ' Ссылка на внешний DataGridView
@@ -52,6 +53,7 @@ Module FormExportFormatovModul
             End If
 
             FormExportFormatov.Tablica.Rows.Add("")
+            StrokiPrint.Add(i)
 
             FormExportFormatov.Tablica(ExportFormatColumnNameDrawing, StrokaCount).Value = gridPrint(StolbecDrawingName, i).Value
             FormExportFormatov.Tablica(ExportFormatColumnFolderSave, StrokaCount).Value = FolderSave
@@ -90,7 +92,7 @@ Module FormExportFormatovModul
             Dim NomerOK As Boolean = True
 
             'Создаем имя
-            Dim StrokaSost As String = FormExportFormatov.Control_NomerName.GetName(FormPrint.Print1Tablica, StrokaNameFile, i, M, SimvolesLine, NomerOK, "", "")
+            Dim StrokaSost As String = FormExportFormatov.Control_NomerName.GetName(FormPrint.Print1Tablica, StrokaNameFile, StrokiPrint(i), M, SimvolesLine, NomerOK, "", "")
 
             StrokaSost = API.CpecSimvolZamenaWindows(StrokaSost)
 

@@ -286,6 +286,21 @@ Public Class SheetToolsTests
         Assert.Contains("handle=2A", File.ReadAllText(Files(2)))
     End Sub
 
+    ' Job 46: only model frames reach the export table; each is named from its own row of the sheet
+    ' table (template "10-11-...": the tab name), also after a layout row.
+    <Fact>
+    Public Sub ExportedFramesAreNamedFromTheirOwnRows()
+        FindFrames()
+        FormPrint.Print1Tablica(StolbecNameVkladka, 0).Value = "Layout1"
+        Dim Frm = OpenTool(Of FormTempExportFormatov)("Button_ExportFormatov")
+        Try
+            Assert.Equal(1, Frm.Tablica.RowCount)
+            Assert.Contains("Model", CStr(Frm.Tablica(ExportFormatColumnNameFileSave, 0).Value))
+        Finally
+            Frm.Close()
+        End Try
+    End Sub
+
     ' Job 48: paper sizes added through the add dialog, with one margin or T:B:L:R margins, are
     ' saved into the .pmp and read back.
     <Fact>
