@@ -12,6 +12,7 @@ Module FormExportListovPoTablicaModul
         ' Row index e and TabNomer grow together, so TabNomer is always e + 1. It is the sheet's
         ' 1-based position among added rows, not its tab order in the drawing.
         Dim e = 0
+        Dim PrintIndex As New List(Of Integer)
         FormExportListov.Tablica.Rows.Clear()
         For i = 0 To FormPrint.Print1Tablica.RowCount - 1
             ' Model rows are dropped here, so no Model row reaches the export table from this
@@ -40,6 +41,7 @@ Module FormExportListovPoTablicaModul
             FormExportListov.Tablica.Item(ExpListColumnTabNomer, e).Value = CStr(TabNomer)
             FormExportListov.Tablica.Item(ExpListColumnDrawingFullPut, e).Value = FullputChertez
             'Суммируем строку таблицы
+            PrintIndex.Add(i)
             e += 1
             TabNomer += 1
         Next
@@ -57,7 +59,7 @@ Module FormExportListovPoTablicaModul
             NewName = FormExportListov.Control_NomerName.GetName(
                 FormPrint.Print1Tablica,
                 NameFile,
-                i, StartNumer,
+                PrintIndex(i), StartNumer,
                 Razdelitel,
                 rew, "", ""
             )

@@ -286,6 +286,23 @@ Public Class SheetToolsTests
         Assert.Contains("handle=2A", File.ReadAllText(Files(2)))
     End Sub
 
+    ' Job 45: exporting layouts by the sheet table names each layout row from its own row of the
+    ' sheet table (template "10-11-...": the tab name), also after a model row.
+    <Fact>
+    Public Sub ExportedLayoutsAreNamedFromTheirOwnRows()
+        FindFrames()
+        FormPrint.Print1Tablica(StolbecNameVkladka, 1).Value = "Layout1"
+        Dim Frm = OpenTool(Of FormTempExportListov)("Button_ExportListov")
+        Try
+            Frm.Radio_ExportPoTabl.Checked = True
+            Click(Frm, "Button_Update_Click")
+            Assert.Equal(1, Frm.Tablica.RowCount)
+            Assert.Contains("Layout1", CStr(Frm.Tablica(ExpListColumnDrawingNameSave, 0).Value))
+        Finally
+            Frm.Close()
+        End Try
+    End Sub
+
     ' Job 46: only model frames reach the export table; each is named from its own row of the sheet
     ' table (template "10-11-...": the tab name), also after a layout row.
     <Fact>
