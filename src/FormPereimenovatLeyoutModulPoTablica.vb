@@ -73,7 +73,7 @@ Module FormPereimenovatLeyoutModulPoTablica
                         NewNameCur = ModulAPICAD.CpecSimvolZamenaCAD(NewNameCur, "")
                 End Select
 
-                NewNameCur = Grid.ProverkaCopyItem(.Tablica, ii, PereimLeyoutColNewName, NewNameCur, "")
+                NewNameCur = Grid.ProverkaCopyItem(.Tablica, i, PereimLeyoutColNewName, NewNameCur, "")
 
                 .Tablica(PereimLeyoutColNewName, i).Value = NewNameCur
 
