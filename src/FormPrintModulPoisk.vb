@@ -1302,6 +1302,15 @@ Module FormPrintModulPoisk
                     SelectionSetPoiskFormata.Select(Mode, BBox, BBox1, FilterTipPoda, FilterZnach)
                 End If
 
+                ' An empty selection switches the viewports back on.
+                If SelectionSetPoiskFormata.Count = 0 Then
+                    If ViborPrastranstvaPoiskComboBox = 2 Or ViborPrastranstvaPoiskComboBox = 3 Then
+                        If ParamFormNastrObshii.Settings.Check_AutoViewportOffOn.Value = True Then
+                            ViewportAllOnOff(True)
+                        End If
+                    End If
+                End If
+
                 ' In interactive picking with nothing found, the message is shown and the whole
                 ' search ends. The remaining documents and the duplicate, sort and report steps
                 ' then do not run. This does not apply during auto-print.

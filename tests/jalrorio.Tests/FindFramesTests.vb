@@ -100,6 +100,22 @@ Public Class FindFramesTests
         End Try
     End Sub
 
+    ' Job 6 option: viewports switched off for the search come on again after a drawing with no frame.
+    <Fact>
+    Public Sub ViewportsComeBackOnAfterASearchThatFindsNothing()
+        Dim Doc = OpenDrawing("noframes.dwg", {"LAYOUT name=Sheet1 tab=1", "SPACE name=Sheet1", "VIEWPORT handle=5A center=100,100 w=150 h=100"})
+        Dim S = ParamFormNastrObshii.Settings, Was = {S.Check_AutoViewportOffOn.Value, FormPrint.Check_VListe.Checked}
+        Try
+            S.Check_AutoViewportOffOn.Value = True
+            FormPrint.Check_VListe.Checked = True
+            Dialogs(AddressOf SubSelectAll)
+            Assert.True(CBool(Doc.HandleToObject("5A").ViewportOn))
+        Finally
+            S.Check_AutoViewportOffOn.Value = Was(0)
+            FormPrint.Check_VListe.Checked = Was(1)
+        End Try
+    End Sub
+
     ' Job 7: find frames in a window picked on screen.
     <Fact>
     Public Sub FindInPickedWindowTakesTheFramesInsideIt()
