@@ -51,7 +51,7 @@ Module FormPrintModulPoiskDobavitBlock
         End If
 
         If BlockByGabarit = False Then
-            Call GetPolylineParamInBlock(DrawingFullPut, TolkoDinamicBlock, TolkoSAtributami, TolkoByNameBlock, MashtabByBlock, ObiektBlock, SpisokTolkoNameBlock, BlokiIgnorNameSloi, NameVkladkiObiekta, NomerVkladkiObiekta, TXTPoiskFormatovInBlock)
+            If TolkoVSloe = False OrElse SpisokTolkoSloi.Contains(CStr(ObiektBlock.Layer)) Then Call GetPolylineParamInBlock(DrawingFullPut, TolkoDinamicBlock, TolkoSAtributami, TolkoByNameBlock, MashtabByBlock, ObiektBlock, SpisokTolkoNameBlock, BlokiIgnorNameSloi, NameVkladkiObiekta, NomerVkladkiObiekta, TXTPoiskFormatovInBlock)
             If UchetVlojeniiBlock = True Then
                 Call GetBlockInBlockByPolyline(DrawingFullPut, TolkoVSloe, TolkoDinamicBlock, TolkoSAtributami, TolkoByNameBlock, MashtabByBlock, ObiektBlock, SpisokTolkoNameBlock, SpisokTolkoSloi, BlokiIgnorNameSloi, NameVkladkiObiekta, NomerVkladkiObiekta, TXTPoiskFormatovInBlock, TXTPoiskFormatovInBlockInBlock)
             End If
@@ -359,8 +359,8 @@ Module FormPrintModulPoiskDobavitBlock
         ' Skips blocks too small to hold the smallest template in either direction, allowing 2
         ' units of slack. Example: with MinRazmerVsehShablonov 210 and both scales 1, an extent
         ' under 208 is skipped.
-        If BlokinBlockBoundingBox.Width < (MinRazmerVsehShablonov - 2) * Object_XScaleFactor * MashtabBlokInBlock Then Exit Sub
-        If BlokinBlockBoundingBox.Height < (MinRazmerVsehShablonov - 2) * Object_XScaleFactor * MashtabBlokInBlock Then Exit Sub
+        If BlokinBlockBoundingBox.Width * MashtabBlokInBlock < (MinRazmerVsehShablonov - 2) * Object_XScaleFactor * MashtabBlokInBlock Then Exit Sub
+        If BlokinBlockBoundingBox.Height * MashtabBlokInBlock < (MinRazmerVsehShablonov - 2) * Object_XScaleFactor * MashtabBlokInBlock Then Exit Sub
 
         Dim BlocNameU As String = ObiektBlock.Name
         If TolkoByNameBlock = False Then BlocName = ObiektBlock.EffectiveName
@@ -376,8 +376,8 @@ Module FormPrintModulPoiskDobavitBlock
         End If
 
         Dim BlockinBlockInserPoint As Object = ObiektBlock.insertionPoint
-        Dim BlockinBlockInserPointX As Double = BlockinBlockInserPoint(0)
-        Dim BlockinBlockInserPointY As Double = BlockinBlockInserPoint(1)
+        Dim BlockinBlockInserPointX As Double = BlockinBlockInserPoint(0) * MashtabBlokInBlock + BlokInBlockInserPointX
+        Dim BlockinBlockInserPointY As Double = BlockinBlockInserPoint(1) * MashtabBlokInBlock + BlokInBlockInserPointY
 
         ZagruzkaBlockNomer = 0
         Dim ZagruzkaBlockVseo As Integer = ReturnAttributes.Count - 1
@@ -401,6 +401,8 @@ Module FormPrintModulPoiskDobavitBlock
                     ' 4. "/" yields a Double, and assigning it to Integer rounds half to even: 9
                     ' values give 4 and 11 give 6.
                     Dim ObiektPolyline_CoordinatesLen As Integer = ObiektPolylineBlockinBlock.Coordinates.Length / 2
+                    ' Heavy 2D and 3D polylines store x,y,z per vertex, so they are counted by threes.
+                    If CStr(ObiektPolylineBlockinBlock.ObjectName) = "AcDb3dPolyline" Or CStr(ObiektPolylineBlockinBlock.ObjectName) = "AcDb2dPolyline" Then ObiektPolyline_CoordinatesLen = ObiektPolylineBlockinBlock.Coordinates.Length \ 3
                     ' Only polylines with 4 to 7 counted points can become frames.
                     If ObiektPolyline_CoordinatesLen < 4 Or ObiektPolyline_CoordinatesLen > 7 Then Continue For
                     Dim PolylineBoundingBox As BoundingBox = GetBoundingBox(ObiektPolylineBlockinBlock)
@@ -409,14 +411,14 @@ Module FormPrintModulPoiskDobavitBlock
                     ' scaled by this block's X scale and the nesting scale, then shifted by both
                     ' insertion points. Example: X1 = 5, X scale 2, nesting 1, insertion X 100,
                     ' outer insertion 0 gives 110.
-                    PolylineBoundingBox.PointX1 = PolylineBoundingBox.PointX1 * Object_XScaleFactor * MashtabBlokInBlock + BlockinBlockInserPointX + BlokInBlockInserPointX
-                    PolylineBoundingBox.PointY1 = PolylineBoundingBox.PointY1 * Object_XScaleFactor * MashtabBlokInBlock + BlockinBlockInserPointY + BlokInBlockInserPointY
-                    PolylineBoundingBox.PointX2 = PolylineBoundingBox.PointX2 * Object_XScaleFactor * MashtabBlokInBlock + BlockinBlockInserPointX + BlokInBlockInserPointX
-                    PolylineBoundingBox.PointY2 = PolylineBoundingBox.PointY2 * Object_XScaleFactor * MashtabBlokInBlock + BlockinBlockInserPointY + BlokInBlockInserPointY
-                    PolylineBoundingBox.PointX3 = PolylineBoundingBox.PointX3 * Object_XScaleFactor * MashtabBlokInBlock + BlockinBlockInserPointX + BlokInBlockInserPointX
-                    PolylineBoundingBox.PointY3 = PolylineBoundingBox.PointY3 * Object_XScaleFactor * MashtabBlokInBlock + BlockinBlockInserPointY + BlokInBlockInserPointY
-                    PolylineBoundingBox.PointX4 = PolylineBoundingBox.PointX4 * Object_XScaleFactor * MashtabBlokInBlock + BlockinBlockInserPointX + BlokInBlockInserPointX
-                    PolylineBoundingBox.PointY4 = PolylineBoundingBox.PointY4 * Object_XScaleFactor * MashtabBlokInBlock + BlockinBlockInserPointY + BlokInBlockInserPointY
+                    PolylineBoundingBox.PointX1 = PolylineBoundingBox.PointX1 * Object_XScaleFactor * MashtabBlokInBlock + BlockinBlockInserPointX
+                    PolylineBoundingBox.PointY1 = PolylineBoundingBox.PointY1 * Object_XScaleFactor * MashtabBlokInBlock + BlockinBlockInserPointY
+                    PolylineBoundingBox.PointX2 = PolylineBoundingBox.PointX2 * Object_XScaleFactor * MashtabBlokInBlock + BlockinBlockInserPointX
+                    PolylineBoundingBox.PointY2 = PolylineBoundingBox.PointY2 * Object_XScaleFactor * MashtabBlokInBlock + BlockinBlockInserPointY
+                    PolylineBoundingBox.PointX3 = PolylineBoundingBox.PointX3 * Object_XScaleFactor * MashtabBlokInBlock + BlockinBlockInserPointX
+                    PolylineBoundingBox.PointY3 = PolylineBoundingBox.PointY3 * Object_XScaleFactor * MashtabBlokInBlock + BlockinBlockInserPointY
+                    PolylineBoundingBox.PointX4 = PolylineBoundingBox.PointX4 * Object_XScaleFactor * MashtabBlokInBlock + BlockinBlockInserPointX
+                    PolylineBoundingBox.PointY4 = PolylineBoundingBox.PointY4 * Object_XScaleFactor * MashtabBlokInBlock + BlockinBlockInserPointY
                     PolylineBoundingBox.Width = PolylineBoundingBox.Width * Object_XScaleFactor * MashtabBlokInBlock
                     PolylineBoundingBox.Height = PolylineBoundingBox.Height * Object_XScaleFactor * MashtabBlokInBlock
 

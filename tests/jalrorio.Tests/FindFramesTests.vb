@@ -116,6 +116,36 @@ Public Class FindFramesTests
         End Try
     End Sub
 
+    ' Job 6 in blocks: a frame in a block nested in a block drawn at scale 3 is found where the drawing
+    ' shows it, and an old-style polyline frame with a repeated closing vertex in a block is found.
+    <Fact>
+    Public Sub FramesInBlocksAreFound()
+        OpenDrawing("blocks.dwg", {"BLOCK name=IN base=0,0", "LWPOLYLINE closed=1 pts=0,0;297,0;297,210;0,210", "ENDBLOCK",
+                                   "BLOCK name=OUT base=0,0", "INSERT name=IN pt=10,10", "ENDBLOCK",
+                                   "BLOCK name=HEAVY base=0,0", "POLYLINE closed=1 pts=0,0,0;420,0,0;420,297,0;0,297,0;0,0,0", "ENDBLOCK",
+                                   "INSERT handle=6A name=OUT pt=1000,0 sx=3 sy=3", "INSERT handle=7A name=HEAVY pt=0,0"})
+        Dim Was = {FormPrint.Check_UchetBloki.Checked, FormPrint.Check_BlockPoGabaritu.Checked, FormPrint.Check_UchetVlojeniiBloki.Checked, FormPrint.Check_Mashtab1.Checked}
+        Dim Old = FormPrint.Text_Mashtab1.Text
+        Try
+            FormPrint.Check_UchetBloki.Checked = True
+            FormPrint.Check_BlockPoGabaritu.Checked = False
+            FormPrint.Check_UchetVlojeniiBloki.Checked = True
+            FormPrint.Check_Mashtab1.Checked = True
+            FormPrint.Text_Mashtab1.Text = "3"
+            SubSelectAll()
+            Assert.Equal(2, FormPrint.Print1Tablica.RowCount)
+            Dim Nested = If(Cell(0, StolbecRamkaHWND) = "7A", 1, 0)
+            Assert.Equal("7A", Cell(1 - Nested, StolbecRamkaHWND))
+            Assert.Equal({"A4", "3", "1030", "30"}, {Cell(Nested, StolbecFormatLista), Cell(Nested, StolbecMashtabRamki), Cell(Nested, StolbecTochnoMinUgolTochkaX), Cell(Nested, StolbecTochnoMinUgolTochkaY)})
+        Finally
+            FormPrint.Check_UchetBloki.Checked = Was(0)
+            FormPrint.Check_BlockPoGabaritu.Checked = Was(1)
+            FormPrint.Check_UchetVlojeniiBloki.Checked = Was(2)
+            FormPrint.Check_Mashtab1.Checked = Was(3)
+            FormPrint.Text_Mashtab1.Text = Old
+        End Try
+    End Sub
+
     ' Job 7: find frames in a window picked on screen.
     <Fact>
     Public Sub FindInPickedWindowTakesTheFramesInsideIt()
