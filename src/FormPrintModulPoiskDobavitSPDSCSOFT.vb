@@ -68,10 +68,10 @@ Module FormPrintModulPoiskDobavitSPDSCSOFT
                         ' match 100, and -0.5 matches 0.5. When several frames match, the last one
                         ' wins because later items overwrite the earlier ones.
                         If Math.Truncate(xx1) = Math.Truncate(BoundingBox.PointX1) And Math.Truncate(yy1) = Math.Truncate(BoundingBox.PointY1) Then
-                            X1 = BoundsColection(1)
-                            Y1 = BoundsColection(2)
-                            X3 = BoundsColection(4)
-                            Y3 = BoundsColection(5)
+                            X1 = xx1
+                            Y1 = yy1
+                            X3 = Math.Max(CDbl(BoundsColection(1)), CDbl(BoundsColection(4)))
+                            Y3 = Math.Max(CDbl(BoundsColection(2)), CDbl(BoundsColection(5)))
                             MinX = X3 - X1
                             MinY = Y3 - Y1
                             ' This is a 1-based position in the collection. It stays 1 if nothing
@@ -113,7 +113,7 @@ Module FormPrintModulPoiskDobavitSPDSCSOFT
             If PropValueFirstSheet = False Then
                 FormaStamp = "Forma 6"
             Else
-                If PropValueShifr IsNot Nothing Then
+                If PropValueShifr <> "" Then
                     FormaStamp = "Forma 3"
                 End If
             End If

@@ -80,10 +80,10 @@ Module FormPrintModulPoiskDobavitTableSPDSCSOFT
                         ' The loop does not stop at a match, so the last matching table wins. If
                         ' nothing matches, Indx stays 1.
                         If Math.Truncate(PointX0) = Math.Truncate(GBB.PointX1) And Math.Truncate(PointY0) = Math.Truncate(GBB.PointY1) Then
-                            X0 = MassivPoint(1)
-                            Y0 = MassivPoint(2)
-                            X1 = MassivPoint(4)
-                            Y1 = MassivPoint(5)
+                            X0 = PointX0
+                            Y0 = PointY0
+                            X1 = Math.Max(CDbl(MassivPoint(1)), CDbl(MassivPoint(4)))
+                            Y1 = Math.Max(CDbl(MassivPoint(2)), CDbl(MassivPoint(5)))
                             ShiftX = X1 - X0
                             ShiftY = Y1 - Y0
 
