@@ -63,6 +63,13 @@ Module FormPrintModulPoiskDobavitTableSPDSCSOFT
                 ' The query by origin returned all-zero bounds. Instead, every SymTable object is
                 ' scanned for one whose lower-left corner lines up with the frame's bounding box.
                 If X0 = 0 And Y0 = 0 And X1 = 0 And Y1 = 0 Then
+                    X0 = GBB.PointX1
+                    Y0 = GBB.PointY1
+                    X1 = GBB.PointX3
+                    Y1 = GBB.PointY3
+                    ShiftX = GBB.Width
+                    ShiftY = GBB.Height
+                    Indx = 0
                     Query = SPDSCSOFTGetQuery("SymTable")
                     Dim CountQuery As Integer = 1
                     For Each QueryItem In Query
@@ -78,7 +85,7 @@ Module FormPrintModulPoiskDobavitTableSPDSCSOFT
                         ' Both values are cut to whole units before comparing, so corners that
                         ' differ only in the fraction still match: 100.7 and 100.2 both give 100.
                         ' The loop does not stop at a match, so the last matching table wins. If
-                        ' nothing matches, Indx stays 1.
+                        ' nothing matches, Indx stays 0.
                         If Math.Truncate(PointX0) = Math.Truncate(GBB.PointX1) And Math.Truncate(PointY0) = Math.Truncate(GBB.PointY1) Then
                             X0 = PointX0
                             Y0 = PointY0
@@ -92,8 +99,8 @@ Module FormPrintModulPoiskDobavitTableSPDSCSOFT
                         CountQuery += 1
                     Next
                 End If
-                ' Indx is 1 unless the scan above found a later match.
-                CS = Query.Item(Indx)
+                ' Indx is 1 for the origin query, or the match from the scan above (0 if none).
+                If Indx > 0 Then CS = Query.Item(Indx)
             End If
 
             ' With auto scale on, the scale is taken from the table object's Scale property.
@@ -252,8 +259,8 @@ Module FormPrintModulPoiskDobavitTableSPDSCSOFT
                         SpisokLWPOLYLINE(NomerLWPOLYLINE).ReviziaObj = TypObjInStamp.SPDSFormatTable
                         SpisokLWPOLYLINE(NomerLWPOLYLINE).ReviziaObjHWND = ShifrObjHWND
                         SpisokLWPOLYLINE(NomerLWPOLYLINE).ShtampTablNaprav = 1
-                        SpisokLWPOLYLINE(NomerLWPOLYLINE).ReviziaTablX = NomerStranici1Col
-                        SpisokLWPOLYLINE(NomerLWPOLYLINE).ReviziaTablY = NomerStranici1Row
+                        SpisokLWPOLYLINE(NomerLWPOLYLINE).ReviziaTablX = Revizia1Col
+                        SpisokLWPOLYLINE(NomerLWPOLYLINE).ReviziaTablY = Revizia1Row
                         '=================================================================================================
                         'Считаем признак того, что нашли рамку
                         SpisokLWPOLYLINE(NomerLWPOLYLINE).RamkaObject = 5
