@@ -146,10 +146,9 @@ Module FormPrintModulPoiskDublicatTablePrint
                     ' Otherwise the current row is removed instead.
                     PrintTable.Rows.RemoveAt(PrintCount)
 
-                    PrintCount -= 1
-
                     PrintZapisEtoDublikat += 1
                     CountIntFindBlocks += 1
+                    Exit For
                 End If
             Next
         Next
