@@ -122,6 +122,7 @@ Module FormPrintModulPoiskObrabotkaGetTeksti
                             If SpisokLWPOLYLINE(ItemLW).ShtampHWND = "" Then SpisokLWPOLYLINE(ItemLW).ShtampHWND = TablHWND
                             SpisokLWPOLYLINE(ItemLW).NomerListaObj = TypObjInStamp.Tabl
                             SpisokLWPOLYLINE(ItemLW).NomerListaObjHWND = TablHWND
+                            SpisokLWPOLYLINE(ItemLW).ShtampTablNaprav = ShtampTablNaprav
                             ' After a table hit the style and height fields are not written; only
                             ' the loose-text hit fills them.
                             SpisokLWPOLYLINE(ItemLW).NomerListaTablX = CoordXTabl
@@ -601,7 +602,7 @@ Module FormPrintModulPoiskObrabotkaGetTeksti
                             SpisokLWPOLYLINE(ItemLW).ShtampObject = TypObjStamp.Table
                         End If
                         If SpisokLWPOLYLINE(ItemLW).ShtampHWND = "" Then SpisokLWPOLYLINE(ItemLW).ShtampHWND = TablHWND
-                        SpisokLWPOLYLINE(ItemLW).NomerStraniciObj = TypObjInStamp.Text
+                        SpisokLWPOLYLINE(ItemLW).NomerStraniciObj = TypObjInStamp.Tabl
                         SpisokLWPOLYLINE(ItemLW).NomerStraniciObjHWND = TablHWND
 
                         SpisokLWPOLYLINE(ItemLW).NomerStraniciTablX = CoordXTabl
@@ -681,7 +682,7 @@ Module FormPrintModulPoiskObrabotkaGetTeksti
                                 SpisokLWPOLYLINE(ItemLW).ShtampObject = TypObjStamp.Table
                             End If
                             If SpisokLWPOLYLINE(ItemLW).ShtampHWND = "" Then SpisokLWPOLYLINE(ItemLW).ShtampHWND = TablHWND
-                            SpisokLWPOLYLINE(ItemLW).ReviziaObj = TypObjInStamp.Text
+                            SpisokLWPOLYLINE(ItemLW).ReviziaObj = TypObjInStamp.Tabl
                             SpisokLWPOLYLINE(ItemLW).ReviziaObjHWND = TablHWND
                             ' The shared table direction is stored only after a hit in this
                             ' stamp-table search.
@@ -709,7 +710,7 @@ Module FormPrintModulPoiskObrabotkaGetTeksti
                             SpisokLWPOLYLINE(ItemLW).ShtampObject = TypObjStamp.Table
                         End If
                         If SpisokLWPOLYLINE(ItemLW).ShtampHWND = "" Then SpisokLWPOLYLINE(ItemLW).ShtampHWND = TablHWND
-                        SpisokLWPOLYLINE(ItemLW).ReviziaObj = TypObjInStamp.Text
+                        SpisokLWPOLYLINE(ItemLW).ReviziaObj = TypObjInStamp.Tabl
                         SpisokLWPOLYLINE(ItemLW).ReviziaObjHWND = TablHWND
 
                         SpisokLWPOLYLINE(ItemLW).ReviziaTablX = CoordXTabl
@@ -790,7 +791,7 @@ Module FormPrintModulPoiskObrabotkaGetTeksti
                                 SpisokLWPOLYLINE(ItemLW).ShtampObject = TypObjStamp.Table
                             End If
                             If SpisokLWPOLYLINE(ItemLW).ShtampHWND = "" Then SpisokLWPOLYLINE(ItemLW).ShtampHWND = TablHWND
-                            SpisokLWPOLYLINE(ItemLW).IzmObj = TypObjInStamp.Text
+                            SpisokLWPOLYLINE(ItemLW).IzmObj = TypObjInStamp.Tabl
                             SpisokLWPOLYLINE(ItemLW).IzmObjHWND = TablHWND
                             ' The shared table direction is stored only after a hit in this
                             ' stamp-table search.
@@ -818,7 +819,7 @@ Module FormPrintModulPoiskObrabotkaGetTeksti
                             SpisokLWPOLYLINE(ItemLW).ShtampObject = TypObjStamp.Table
                         End If
                         If SpisokLWPOLYLINE(ItemLW).ShtampHWND = "" Then SpisokLWPOLYLINE(ItemLW).ShtampHWND = TablHWND
-                        SpisokLWPOLYLINE(ItemLW).IzmObj = TypObjInStamp.Text
+                        SpisokLWPOLYLINE(ItemLW).IzmObj = TypObjInStamp.Tabl
                         SpisokLWPOLYLINE(ItemLW).IzmObjHWND = TablHWND
 
                         SpisokLWPOLYLINE(ItemLW).IzmTablX = CoordXTabl
