@@ -24,9 +24,9 @@ Module FormPrintModulPoiskTextAtribut
     ''' </summary>
     Public Sub SubGetAllAttribut(ByVal ObiektBlock As Object)
         On Error Resume Next
-        ' Erase sets the list to Nothing, so a block with no attributes of either kind leaves no
+        ' ReDim to -1 leaves an empty list, so a block with no attributes of either kind leaves no
         ' entries from the previous block.
-        Erase ParamAllAttribut
+        ReDim ParamAllAttribut(-1)
         Dim AllAttribut = ObiektBlock.GetAttributes
         ' An empty array gives -1, which skips the copy.
         Dim KolvoAtributAll As Integer = AllAttribut.Length - 1
@@ -386,10 +386,10 @@ Module FormPrintModulPoiskTextAtribut
                     If ParamAtribut.AtrDop(e).AtrName <> "" And ParamAtribut.AtrDop(e).AtrName <> "-" Then
                         If ParamAtribut.AtrDop(e).AtrName = TemTagString Then
                             ParamAtribut.AtrDop(e).AtrZnachenie = TemTextString
-                            ' StringText is overwritten by extra attributes too. After the call it
-                            ' holds the text of the last match in attribute order, whether that
-                            ' was the requested field or an extra attribute. With no match it
-                            ' keeps the value the caller passed in.
+                            ' StringText carries the extra attribute's text only here and is
+                            ' restored afterwards, so after the call it holds the text of the
+                            ' requested field. With no match it keeps the value the caller passed in.
+                            Dim StringTextZapros As String = StringText
                             StringText = RegexCAD.UnformatText(TemTextString, True)
                             Select Case e
                                 Case 0
@@ -413,6 +413,7 @@ Module FormPrintModulPoiskTextAtribut
                                 Case 9
                                     SpisokLWPOLYLINE(NomerLWPOLYLINE).Atribut10 = StringText
                             End Select
+                            StringText = StringTextZapros
                             TablBlockHWND(e) = TablObjectHWND
                             TablImiaBlok(e) = TablImiaBlokaU
                             TablImiaAtribut(e) = TemTagString
