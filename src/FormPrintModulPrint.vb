@@ -49,6 +49,11 @@ Module FormPrintModulPrint
     ''' </summary>
     Dim PrintOldNameFormatVivoda As String = ""
     ''' <summary>
+    ''' True while TempProzrachnost already holds the value saved before the plot configuration
+    ''' step switched transparency on, so PrintStringFormat keeps it instead of reading it again.
+    ''' </summary>
+    Private ProzrachnostSohranena As Boolean = False
+    ''' <summary>
     ''' Процедура Начало печати
     ''' </summary>
     Sub SubStartPrint()
@@ -332,6 +337,7 @@ Module FormPrintModulPrint
                         ' PrintStringFormat and SubPrintIntelliCAD restore it from
                         ' TempProzrachnost after plotting.
                         TempProzrachnost = GetVariableProzrachnost()
+                        ProzrachnostSohranena = True
                         SetVariableVklusitProzrachnost()
                         '--пространство модели
                         PostCommand("PLOT")
@@ -349,6 +355,7 @@ Module FormPrintModulPrint
 
                     If FormPrint.Check_UshotProzrachnost.Checked = True Then
                         TempProzrachnost = GetVariableProzrachnost()
+                        ProzrachnostSohranena = True
                         SetVariableVklusitProzrachnost()
                         '--листы
                         PostCommand("PLOT")
@@ -1670,7 +1677,8 @@ Module FormPrintModulPrint
         System.Windows.Forms.Application.DoEvents()
         If NePechatatEtuRamku = False Then
             If FormPrint.Check_UshotProzrachnost.Checked = True Then
-                TempProzrachnost = GetVariableProzrachnost()
+                If ProzrachnostSohranena = False Then TempProzrachnost = GetVariableProzrachnost()
+                ProzrachnostSohranena = False
                 SetVariableVklusitProzrachnost()
             End If
 
