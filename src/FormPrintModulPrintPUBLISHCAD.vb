@@ -117,7 +117,7 @@ Module FormPrintModulPrintPUBLISHCAD
                     PutPapki = CStr(FormPrint.Print1Tablica.Item(StolbecDrawingFolder, IsRow).Value)
                 End If
 
-                NameFPU = FunctionUznatNameFilePUBLISH(PutPapki, StartRows, NomerPoPoradkuFile, NomerZadLineByLine, NamsNPorNPL)
+                NameFPU = FunctionUznatNameFilePUBLISH(PutPapki, If(ParamFormNastrPrintPUBLISH.Settings.Check_MultiPageFile.Value = True, StartRows, IsRow), NomerPoPoradkuFile, NomerZadLineByLine, NamsNPorNPL)
 
                 'Проверка чтобы не было одинаковых названий файлов
                 If ParamFormNastrPrintPUBLISH.Settings.Check_MultiPageFile.Value = False Then
@@ -413,6 +413,10 @@ Module FormPrintModulPrintPUBLISHCAD
                 ZagruzkaItemProgressBar = ZagruzkaItemProgressBar + 1
 
                 If Prervat = True Then
+                    SetVariableFILEDIA(1)
+                    If FormPrint.Check_UshotProzrachnost.Checked = True Then
+                        SetVariableProzrachnostTemp(TempProzrachnost)
+                    End If
                     ZagruzkaFormShow = False
                     Exit Sub
                 End If
@@ -869,16 +873,20 @@ Module FormPrintModulPrintPUBLISHCAD
             End If
         Next
 
-        ' And binds tighter than Or here, so this reads as "by task, or by line". In either
-        ' grouped mode the output folder is taken from the group's first row; otherwise it comes
-        ' from row 0 of the whole table.
-        If FormPrint.Check_PublishByZadanie.Checked = True And FormPrint.Check_PublishByZadanie.Enabled = True Or FormPrint.Check_PublishByLine.Checked = True And FormPrint.Check_PublishByLine.Enabled = True Then
+        ' And binds tighter than Or here, so this reads as "by task, or by line, or by file". In
+        ' any grouped mode the output folder is taken from the group's first row; otherwise it
+        ' comes from row 0 of the whole table.
+        If FormPrint.Check_PublishByZadanie.Checked = True And FormPrint.Check_PublishByZadanie.Enabled = True Or FormPrint.Check_PublishByLine.Checked = True And FormPrint.Check_PublishByLine.Enabled = True Or FormPrint.Check_PublishByFile.Checked = True Then
             SozdatNizFailDSD(FullPathFileDSD, CStr(FormPrint.Print1Tablica.Item(StolbecDrawingFolder, StartRows).Value), StartRows, NomerPoPoradkuFile, NomerZadLineByLine, NomerZadachi)
         Else
             SozdatNizFailDSD(FullPathFileDSD, CStr(FormPrint.Print1Tablica.Item(StolbecDrawingFolder, 0).Value), StartRows, NomerPoPoradkuFile, NomerZadLineByLine, NomerZadachi)
         End If
         ' A cancel during the loop or the footer leaves before the publish command is sent.
         If Prervat = True Then
+            SetVariableFILEDIA(1)
+            If FormPrint.Check_UshotProzrachnost.Checked = True Then
+                SetVariableProzrachnostTemp(TempProzrachnost)
+            End If
             ZagruzkaFormShow = False
             Exit Sub
         End If

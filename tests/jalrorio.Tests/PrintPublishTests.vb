@@ -162,6 +162,56 @@ Public Class PrintPublishTests
         End Try
     End Sub
 
+    ' Job 32: with one PDF a sheet, the name the table shows for each sheet comes from its own row, as its file's does.
+    <Fact>
+    Public Sub PdfNamePerSheetComesFromItsOwnRow()
+        Dim App = StartCad()
+        Dim WasActiv = FormPrint.Radio_DokumentActiv.Checked
+        Dim Multi = ParamFormNastrPrintPUBLISH.Settings.Check_MultiPageFile, OldMulti = Multi.Value
+        Try
+            App.Documents.Open(MakeDrawing(Folder, "names1.dwg"))
+            App.Documents.Open(MakeDrawing(Folder, "names2.dwg"))
+            FormPrint.Radio_DokumentAll.Checked = True
+            Multi.Value = False
+            SubSelectAll()
+            Assert.Equal(4, FormPrint.Print1Tablica.RowCount)
+            For Row = 0 To 3
+                Dim Doc = Path.GetFileNameWithoutExtension(CStr(FormPrint.Print1Tablica.Item(StolbecNameDoc, Row).Value))
+                Assert.StartsWith(Doc & "-", CStr(FormPrint.Print1Tablica.Item(StolbecNamePDF, Row).Value))
+            Next
+        Finally
+            Multi.Value = OldMulti
+            If WasActiv Then FormPrint.Radio_DokumentActiv.Checked = True
+            RestoreTemplates()
+        End Try
+    End Sub
+
+    ' Job 32: publishing by file puts each drawing's PDF in that drawing's own folder.
+    <Fact>
+    Public Sub PublishByFileWritesEachPdfBesideItsDrawing()
+        Dim App = StartCad()
+        Dim WasActiv = FormPrint.Radio_DokumentActiv.Checked
+        Dim Dirs = {Path.Combine(Folder, "byfile1"), Path.Combine(Folder, "byfile2")}
+        Try
+            For Each D In Dirs
+                App.Documents.Open(MakeDrawing(D, Path.GetFileName(D) & ".dwg"))
+            Next
+            FormPrint.Radio_DokumentAll.Checked = True
+            SubSelectAll()
+            FormPrint.Check_PublishByFile.Checked = True
+            Dialogs(0, 0, Sub(f)
+                              f.DialogResult = DialogResult.OK
+                              f.Close()
+                          End Sub, AddressOf FormPrint.Mnu_PublishPDF.PerformClick)
+            Assert.Equal(4, AcadApplication.Plots.Count)
+            Assert.All(AcadApplication.Plots, Sub(p) Assert.Equal(Path.GetFileNameWithoutExtension(p.Document), Path.GetFileName(Path.GetDirectoryName(p.FileName))))
+        Finally
+            FormPrint.Check_PublishByFile.Checked = False
+            If WasActiv Then FormPrint.Radio_DokumentActiv.Checked = True
+            RestoreTemplates()
+        End Try
+    End Sub
+
     ' Job 33: the quick settings window shows the PDF-publish settings and edits them.
     <Fact>
     Public Sub QuickPdfSettingsEditThePublishSettings()
