@@ -59,7 +59,7 @@ Module FormPrintModulPrintPUBLISHNano
         GetAllFormatPrinterPDF()
         Dim PrintKopii As Integer = CDbl_Text(FormPrint.Text_PrintCopy.Text)
         ' A copy count of 0 ends the command before anything is printed.
-        If PrintKopii = 0 Then Exit Sub 'если 0 то выходим 
+        If PrintKopii = 0 Then WindowState(3) : Exit Sub 'если 0 то выходим 
         Dim PrintTablicaKolvoKopii As Integer
         If PrintKopii = 1 Then
             PrintTablicaKolvoKopii = 1
@@ -223,6 +223,7 @@ Module FormPrintModulPrintPUBLISHNano
 
         ' Numbering restarts from the start number for every batch.
         NanoNomerPoPoradku = CDbl_Text(ParamFormNastrPrintPUBLISH.Settings.Text_StartNomer.Value)
+        MultiPageFileFullPathName = ""
 
         SetVariableAddSHX(ParamFormNastrPrintPUBLISH.Settings.Check_AddSHX.Value)
 
@@ -276,6 +277,7 @@ Module FormPrintModulPrintPUBLISHNano
         For NanoNomerStroki As Integer = StartRows To EndRows
             If Prervat = True Then
                 ZagruzkaFormShow = False 'если отмена то закрываем форму
+                If FormPrint.Check_UshotProzrachnost.Checked = True Then SetVariableProzrachnostTemp(TempProzrachnost)
                 Exit Sub
             End If
             If tablica_preobrazovaniya.Item(StolbecNameVkladka, NanoNomerStroki).Value <> "" Then
@@ -344,7 +346,7 @@ Module FormPrintModulPrintPUBLISHNano
         ZagruzkaFormShow = False
 
         'после печати открываем многостраничный файл пдф если он есть
-        If ParamFormNastrPrintPUBLISH.Settings.Check_MultiPageFile.Value = True Then
+        If ParamFormNastrPrintPUBLISH.Settings.Check_MultiPageFile.Value = True And MultiPageFileFullPathName <> "" Then
             ' The saved path has no extension, so ".pdf" is added before the file is opened.
             Dim TempFullPathName As String = MultiPageFileFullPathName & ".pdf"
             ProcessStartOpenFile(TempFullPathName)
@@ -581,7 +583,7 @@ Module FormPrintModulPrintPUBLISHNano
                 NastrPaperSize = (NanoW + NanoH) * 2
                 tempw = NanoW
                 temph = NanoH
-                newstr = ListNANOformatPDF(i).MediaNames
+                If MinPaperSize = 1000000 Then newstr = ListNANOformatPDF(i).MediaNames
                 ' An entry counts only when its perimeter is at least the target and not above the
                 ' smallest counted so far; perimeters above 1000000 never count.
                 If NastrPaperSize <= MinPaperSize Then 'поиск минимального формата
@@ -863,9 +865,9 @@ Module FormPrintModulPrintPUBLISHNano
             Dim PlotSetting = ThisDrawing.Plot.CustomPlotSettings(ThisDrawingActiveLayout)
             If MultiPagePDF = True Then
                 ' In multi-page mode the name is built only for the first sheet of a batch, using
-                ' row 0; the other sheets of the batch reuse it.
+                ' that sheet's row; the other sheets of the batch reuse it.
                 If NanoNewKomandaPrint = True Then
-                    NanoNameFilePDF = GetNameFilePUBLISHNano(StrokaNameFile, 0, NanoNomerPoPoradku, DrawingFolder, Razdelitel, NomerZadLineByLine, StrokaNomerovListovPrint)
+                    NanoNameFilePDF = GetNameFilePUBLISHNano(StrokaNameFile, ActivStroka, NanoNomerPoPoradku, DrawingFolder, Razdelitel, NomerZadLineByLine, StrokaNomerovListovPrint)
                 End If
                 If AppCADVersia >= 2021 Then
                     PlotSetting.IfFileExist = 3 'перезаписываем файл
@@ -895,7 +897,7 @@ Module FormPrintModulPrintPUBLISHNano
                     ' The name is built again for the target folder, so the existence check and
                     ' any "(n)" suffix refer to where the file is written.
                     If NanoNewKomandaPrint = True Then
-                        NanoNameFilePDF = GetNameFilePUBLISHNano(StrokaNameFile, 0, NanoNomerPoPoradku, DrawingFolder, Razdelitel, NomerZadLineByLine, StrokaNomerovListovPrint)
+                        NanoNameFilePDF = GetNameFilePUBLISHNano(StrokaNameFile, ActivStroka, NanoNomerPoPoradku, DrawingFolder, Razdelitel, NomerZadLineByLine, StrokaNomerovListovPrint)
                     End If
                     PlotSetting.RunPDFApp = False
                 Else 'если файлы одностраничные то оставляем настройки
@@ -917,7 +919,7 @@ Module FormPrintModulPrintPUBLISHNano
                 DrawingFolder = NanoPutSaveFilePDF
                 If MultiPagePDF = True Then
                     If NanoNewKomandaPrint = True Then
-                        NanoNameFilePDF = GetNameFilePUBLISHNano(StrokaNameFile, 0, NanoNomerPoPoradku, DrawingFolder, Razdelitel, NomerZadLineByLine, StrokaNomerovListovPrint)
+                        NanoNameFilePDF = GetNameFilePUBLISHNano(StrokaNameFile, ActivStroka, NanoNomerPoPoradku, DrawingFolder, Razdelitel, NomerZadLineByLine, StrokaNomerovListovPrint)
                     End If
                     PlotSetting.RunPDFApp = False
                 Else 'если файлы одностраничные то оставляем настройки
