@@ -41,8 +41,6 @@ Module FormPrintModulPrintPUBLISHPrinter
         If FormPrint.Check_DeystvieStart.Checked Then Call SubStartDeystviePeredPrint()
 
         OldNameDukument = "0"
-        Call SubPublishPrinterSozdatNPL()
-        If AppMarkaCAD = 5 Then Call SubPublishPrinterSozdatNPL()
         If AppMarkaCAD = 2 Then 'NANO
             torvoLio.TopMostMessageBox.Show(MSGErrorPublishNotNanoCAD, NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
@@ -50,7 +48,7 @@ Module FormPrintModulPrintPUBLISHPrinter
             torvoLio.TopMostMessageBox.Show(MSGErrorPublishNotBricsCAD, NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
-        If AppMarkaCAD = 4 Then Call SubPublishPrinterSozdatNPL()
+        Call SubPublishPrinterSozdatNPL()
 
         If FormPrint.Check_DeystvieStart.Checked Then Call SubStartDeystviePoslePrint()
 
