@@ -45,7 +45,7 @@ Module FormPrintModulSortTablPrint
                     End If
                     ' Y is negated so an ascending sort puts higher frames first. For example, Y
                     ' 100 becomes -100 and Y 20 becomes -20, so the frame at 100 comes out ahead.
-                    .Print1Tablica.Item(.Print1Tablica.ColumnCount - 2, i3).Value = CStr(torvolio.API.CDbl_Text(.Print1Tablica.Item(StolbecSortMinCoordY, i3).Value * -1))
+                    .Print1Tablica.Item(.Print1Tablica.ColumnCount - 2, i3).Value = CStr(torvolio.API.CDbl_Text(.Print1Tablica.Item(StolbecSortMinCoordY, i3).Value) * -1)
                     .Print1Tablica.Item(.Print1Tablica.ColumnCount - 1, i3).Value = .Print1Tablica.Item(StolbecSortMinCoordX, i3).Value
                 Next
                 ' The keys are compared in this order: task, document, layout, Y, X.
@@ -166,7 +166,7 @@ Module FormPrintModulSortTablPrint
                             .Print1Tablica.Item(.Print1Tablica.ColumnCount - 3, i3).Value = .Print1Tablica.Item(StolbecNameVkladka, i3).Value
                         End If
                         .Print1Tablica.Item(.Print1Tablica.ColumnCount - 2, i3).Value = .Print1Tablica.Item(StolbecSortMinCoordX, i3).Value
-                        .Print1Tablica.Item(.Print1Tablica.ColumnCount - 1, i3).Value = CStr(torvolio.API.CDbl_Text(.Print1Tablica.Item(StolbecSortMinCoordY, i3).Value * -1))
+                        .Print1Tablica.Item(.Print1Tablica.ColumnCount - 1, i3).Value = CStr(torvolio.API.CDbl_Text(.Print1Tablica.Item(StolbecSortMinCoordY, i3).Value) * -1)
                     Next
                     ' This first sort puts frames in X order within each document and layout,
                     ' which the line pass below depends on.
@@ -234,7 +234,7 @@ Module FormPrintModulSortTablPrint
 
                     ' The helper columns still exist at this point, so ColumnCount - 1 is the
                     ' negated Y column. That is why they are removed only after this sort.
-                    .Print1Tablica.Sort(New torvolio.GridRowComparer4YXXY(1, StolbecNameDoc, StolbecNameVkladka, StolbecByLine, .Print1Tablica.ColumnCount - 1))
+                    .Print1Tablica.Sort(New torvolio.GridRowComparer4YXXY(1, StolbecNameDoc, .Print1Tablica.ColumnCount - 3, StolbecByLine, .Print1Tablica.ColumnCount - 1))
                     .Print1Tablica.ColumnCount = .Print1Tablica.ColumnCount - 4
 
                 End If
@@ -253,7 +253,7 @@ Module FormPrintModulSortTablPrint
                         Else
                             .Print1Tablica.Item(.Print1Tablica.ColumnCount - 3, i3).Value = .Print1Tablica.Item(StolbecNameVkladka, i3).Value
                         End If
-                        .Print1Tablica.Item(.Print1Tablica.ColumnCount - 2, i3).Value = CStr(torvolio.API.CDbl_Text(.Print1Tablica.Item(StolbecSortMinCoordY, i3).Value * -1))
+                        .Print1Tablica.Item(.Print1Tablica.ColumnCount - 2, i3).Value = CStr(torvolio.API.CDbl_Text(.Print1Tablica.Item(StolbecSortMinCoordY, i3).Value) * -1)
                         .Print1Tablica.Item(.Print1Tablica.ColumnCount - 1, i3).Value = .Print1Tablica.Item(StolbecSortMinCoordX, i3).Value
                     Next
 
@@ -322,7 +322,7 @@ Module FormPrintModulSortTablPrint
                     Next
 
                     ' Within a row, frames end up ordered by X, left to right.
-                    .Print1Tablica.Sort(New torvolio.GridRowComparer4YXXY(1, StolbecNameDoc, StolbecNameVkladka, StolbecByLine, StolbecSortMinCoordX))
+                    .Print1Tablica.Sort(New torvolio.GridRowComparer4YXXY(1, StolbecNameDoc, If(.Radio_SortirovkaLayoutByOrder.Checked = True, StolbecNomerVkladka, StolbecNameVkladka), StolbecByLine, StolbecSortMinCoordX))
 
                 End If
 

@@ -230,6 +230,32 @@ Public Class SheetTableTests
         FormPrint.Check_Zadanie.Checked = ByTask
     End Sub
 
+    ' Job 22: sort by lines, both ways, keeps the layouts in their tab order when that is chosen.
+    <Fact>
+    Public Sub SortByLinesKeepsLayoutsInTabOrder()
+        Fill("LAYOUT name=B tab=2" & vbLf & "SPACE name=B" & vbLf & "LWPOLYLINE handle=1A closed=1 pts=0,0;297,0;297,210;0,210" & vbLf &
+             "LAYOUT name=A tab=3" & vbLf & "SPACE name=A" & vbLf & "LWPOLYLINE handle=2A closed=1 pts=0,0;297,0;297,210;0,210" & vbLf &
+             "LAYOUT name=C tab=1" & vbLf & "SPACE name=C" & vbLf & "LWPOLYLINE handle=3A closed=1 pts=0,0;297,0;297,210;0,210" & vbLf)
+        Dim Was = {FormPrint.Radio_SortirovkaList, FormPrint.Radio_SortirovkaXY, FormPrint.Radio_SortirovkaYX, FormPrint.Radio_SortirovkaXY2,
+                   FormPrint.Radio_SortirovkaYX2, FormPrint.Radio_SortirovkaFormat, FormPrint.Radio_SortirovkaStranica,
+                   FormPrint.Radio_SortirovkaVkladka, FormPrint.Radio_SortirovkaByLine}.FirstOrDefault(Function(R) R.Checked)
+        Dim WasName = FormPrint.Radio_SortirovkaLayoutByName.Checked, WasVert = FormPrint.Radio_SortirovkaByLineVertVniz.Checked
+        Try
+            FormPrint.Radio_SortirovkaLayoutByOrder.Checked = True
+            FormPrint.Radio_SortirovkaByLineGorVprav.Checked = True
+            FormPrint.Radio_SortirovkaByLine.PerformClick()
+            Assert.Equal("3A,1A,2A", Handles_())
+            FormPrint.Radio_SortirovkaByLineVertVniz.PerformClick()
+            Assert.Equal("3A,1A,2A", Handles_())
+        Finally
+            If Was IsNot Nothing Then Was.Checked = True
+            FormPrint.Radio_SortirovkaLayoutByName.Checked = WasName
+            FormPrint.Radio_SortirovkaLayoutByOrder.Checked = Not WasName
+            FormPrint.Radio_SortirovkaByLineVertVniz.Checked = WasVert
+            FormPrint.Radio_SortirovkaByLineGorVprav.Checked = Not WasVert
+        End Try
+    End Sub
+
     ' Job 22: sort by sheet number in natural order (1, 2, 10, not the text order 1, 10, 2) and renumber the rows.
     <Fact>
     Public Sub SortBySheetNumberIsNatural()
