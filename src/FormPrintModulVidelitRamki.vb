@@ -43,10 +43,10 @@ Module FormPrintModulVidelitRamki
             End If
         End If
 
-        ' Either option of each pair brings that window to the front.
-        If ParamFormNastrObshii.Settings.Radio_VidelitActiveRevers.Value = True Or ParamFormNastrObshii.Settings.Radio_NeVidelitActiveRevers.Value = True Then API.SubActivationProgram(FormPrint)
+        ' The option chosen for the current action (show or hide) brings that window to the front.
+        If (Pokazat = True And ParamFormNastrObshii.Settings.Radio_VidelitActiveRevers.Value = True) Or (Pokazat = False And ParamFormNastrObshii.Settings.Radio_NeVidelitActiveRevers.Value = True) Then API.SubActivationProgram(FormPrint)
 
-        If ParamFormNastrObshii.Settings.Radio_VidelitActiveCAD.Value = True Or ParamFormNastrObshii.Settings.Radio_NeVidelitActiveCAD.Value = True Then SubActivateCAD()
+        If (Pokazat = True And ParamFormNastrObshii.Settings.Radio_VidelitActiveCAD.Value = True) Or (Pokazat = False And ParamFormNastrObshii.Settings.Radio_NeVidelitActiveCAD.Value = True) Then SubActivateCAD()
     End Sub
 
     Private Sub PokazatRamki(LayerName As String)
