@@ -29,6 +29,7 @@ Module FormPrintModulZWDynamicBlock
         For Each ob In ss
             ob.Layer = "ReversZWDynamicBlock"
             Dim obXP = ob.Explode
+            ob.Erase()
 
             For Each xxxObjekt In obXP
                 Select Case xxxObjekt.ObjectName
