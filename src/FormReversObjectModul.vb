@@ -23,12 +23,14 @@ Module FormReversObjectModul
             Exit Sub
         End If
 
-        ' The count is the size of the selection taken before the loop, so it also counts entries
-        ' that are skipped as Nothing or whose marking fails.
-        Dim CountObject% = SS1.Count
+        ' The count includes only objects whose marking succeeded; entries that are Nothing or
+        ' whose marking fails are not counted.
+        Dim CountObject% = 0
         For Each acEnt As Object In SS1
             If acEnt Is Nothing Then Continue For
+            Err.Clear()
             XDataSetParam(acEnt, "REVERSOBJECT", "REVERSOBJECT")
+            If Err.Number = 0 Then CountObject += 1
         Next
         TopMostMessageBox.Show("Ok. Count Object = " & CountObject, NamePrograma, Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information)
 
