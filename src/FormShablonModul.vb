@@ -454,6 +454,7 @@ P1:
         ' ReDim with that bound gives one spare slot. The array is trimmed below.
         ReDim RazmerDlinaVsehShablonov(ListStrok.Length)
         DopuskShablonov = CDbl_Text(FormShablon.Text_DopuskRazmerovRamok.Text)
+        MinRazmerVsehShablonov = 1000000.0
         ListAllRazmerovVsehShablonov.Clear()
         ListAllRazmerovVsehShablonovInt.Clear()
         For i As Integer = 0 To FormShablon.Combo_Shabloni.Items.Count - 1
@@ -466,11 +467,11 @@ P1:
                     Dim ShablonLine() = Shablon.Split({";:;"}, StringSplitOptions.None)
                     Dim RamkaDlina = CDbl_Text(ShablonLine(ShabColumnSirina))
                     Dim RamkaVisota = CDbl_Text(ShablonLine(ShabColumnVisota))
-                    ' MinRazmerVsehShablonov is module-level and is not reset here, so it only
-                    ' ever goes down across calls. It stores the size minus the tolerance. For A4
-                    ' with Dop 5: 297 gives 292, then 210 < 292 gives 205.
-                    If RamkaDlina < MinRazmerVsehShablonov Then MinRazmerVsehShablonov = RamkaDlina - DopuskShablonov
-                    If RamkaVisota < MinRazmerVsehShablonov Then MinRazmerVsehShablonov = RamkaVisota - DopuskShablonov
+                    ' MinRazmerVsehShablonov is module-level and is reset at the start of each
+                    ' call. It stores the size minus the tolerance. For A4
+                    ' with Dop 5: 297 gives 292, then 205 < 292 gives 205.
+                    If RamkaDlina - DopuskShablonov < MinRazmerVsehShablonov Then MinRazmerVsehShablonov = RamkaDlina - DopuskShablonov
+                    If RamkaVisota - DopuskShablonov < MinRazmerVsehShablonov Then MinRazmerVsehShablonov = RamkaVisota - DopuskShablonov
                     ' Each entry is width plus height of one row. A4 gives 297 + 210 = 507.
                     RazmerDlinaVsehShablonov(Nomerzapisi) = (RamkaDlina + RamkaVisota)
                     Nomerzapisi += 1

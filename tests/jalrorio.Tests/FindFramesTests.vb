@@ -294,6 +294,28 @@ Public Class FindFramesTests
         End Try
     End Sub
 
+    ' Job 15: a raised size tolerance reaches the search: a frame that much below the smallest size is then found.
+    <Fact>
+    Public Sub RaisedToleranceFindsASmallerFrame()
+        OpenDrawing("tolerance.dwg", {"LWPOLYLINE handle=1A closed=1 pts=0,0;290,0;290,200;0,200"})
+        OpenTemplateEditor()
+        FormShablon.Button_SbrosAutoCAD.PerformClick()
+        CloseTemplateEditor()
+        Dim Old = FormShablon.Text_DopuskRazmerovRamok.Text
+        Try
+            FormShablon.Text_DopuskRazmerovRamok.Text = "1"
+            SubSelectAll()
+            Assert.Equal(0, FormPrint.Print1Tablica.RowCount)
+            FormShablon.Text_DopuskRazmerovRamok.Text = "12"
+            SubSelectAll()
+            Assert.Equal(1, FormPrint.Print1Tablica.RowCount)
+            Assert.Equal("A4", Cell(0, StolbecFormatLista))
+        Finally
+            FormShablon.Text_DopuskRazmerovRamok.Text = Old
+            RestoreTemplates()
+        End Try
+    End Sub
+
     ' Job 16: the printer list is read again from the CAD.
     <Fact>
     Public Sub RefreshPrinterListReadsThePlottersOfTheCad()
