@@ -96,8 +96,13 @@ Module FormSozdatTextModul
                 ' sheet should therefore stay adjacent.
                 If StarNameDoc = StarNameCadS And StarNameCad = StarNameDocS And StarNameVkladka = StarNameVkladkaS Then
                 Else
-                    ModulAPICAD.DocActivate(StarNameDocS)
-                    ModulAPICAD.LayoutActivateByName(StarNameVkladkaS)
+                    If ModulAPICAD.DocActivate(StarNameDocS) = False OrElse ModulAPICAD.LayoutActivateByName(StarNameVkladkaS) = False Then
+                        StarNameDoc = ""
+                        StarNameCad = ""
+                        StarNameVkladka = ""
+                        NomerNameVVodi += 1
+                        Continue For
+                    End If
                 End If
                 ' StarStilText holds the last layer name used. The layer is added again only when
                 ' the document or that layer changes.
@@ -118,10 +123,10 @@ Module FormSozdatTextModul
                     ModulAPICAD.TextStylesActivate(TextStilImia)
                     SrokaText = FormSozdatText.Control_NomerName.GetName(FormPrint.Print1Tablica, NameShablonFile, j, NomerNameVVodi, NazvanieRazdelitel, True, "", "")
                 End If
-                ' For example, 5 characters, height 2.5 and frame scale 10 give 5 * 2 * 10 = 100,
-                ' because CInt rounds 2.5 to the even 2. In block mode SrokaText stays empty, so
+                ' For example, 5 characters, height 2.5 and frame scale 10 give 5 * 2.5 * 10 = 125.
+                ' In block mode SrokaText stays empty, so
                 ' the value is 0.
-                mTextLineHeight = SrokaText.Length * CInt(TextVisota) * StarMashtabRamki
+                mTextLineHeight = SrokaText.Length * TextVisota * StarMashtabRamki
                 ' The default is the lower-right frame corner (max X, min Y). The offset is in
                 ' sheet units and is multiplied by the frame scale: max X 420, CoordX -10 and
                 ' scale 2 give 400.

@@ -84,8 +84,11 @@ Module FormTempVernutInDrawingModul
                 ' each other, or the drawing is reactivated on every change. The match is made on
                 ' the name, but the document is opened by its full path. On the first row the
                 ' stored names are empty, so activation happens unless both cells are blank.
-                DocActivate(ShtampFullPath)
-                LayoutActivateByName(LayoutName)
+                If DocActivate(ShtampFullPath) = False OrElse LayoutActivateByName(LayoutName) = False Then
+                    DocNameOld = ""
+                    LayoutNameOld = ""
+                    Continue For
+                End If
             End If
             DocNameOld = DocName
             LayoutNameOld = LayoutName

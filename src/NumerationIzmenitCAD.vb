@@ -113,11 +113,13 @@ Module NumerationIzmenitCAD
                     ' Consecutive rows with the same document name and layout reuse what is
                     ' already active. The comparison uses NamePrintDoc, while activation opens
                     ' DrawingFullPut.
-                    DocActivate(DrawingFullPut)
-                    LayoutActivateByName(NamePrintVkladka)
+                    If DocActivate(DrawingFullPut) = False OrElse LayoutActivateByName(NamePrintVkladka) = False Then
+                        LayoutFirst = ""
+                        LayoutSecond = ""
+                        Continue For
+                    End If
                 End If
 
-                ' The cache is updated even if activation failed, because errors are skipped.
                 LayoutFirst = NamePrintDoc
                 LayoutSecond = NamePrintVkladka
 

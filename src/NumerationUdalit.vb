@@ -72,8 +72,11 @@ Module NumerationUdalit
             ''6
             If NameDocumentPerem = NameDocument And NameVkladkaPerem = NameVkladka Then
             Else
-                Call ModulAPICAD.DocActivate(NameDocumentAPI_FileName)
-                Call ModulAPICAD.LayoutActivateByName(NameVkladka)
+                If ModulAPICAD.DocActivate(NameDocumentAPI_FileName) = False OrElse ModulAPICAD.LayoutActivateByName(NameVkladka) = False Then
+                    NameDocumentPerem = ""
+                    NameVkladkaPerem = ""
+                    Continue For
+                End If
                 Call ModulAPICAD.ZoomExtents()
             End If
             NameDocumentPerem = NameDocument

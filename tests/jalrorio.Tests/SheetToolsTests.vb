@@ -221,6 +221,66 @@ Public Class SheetToolsTests
         End Try
     End Sub
 
+    ' Job 41: a shape font given in capitals is set on the text style, and an empty font keeps it.
+    <Fact>
+    Public Sub TextStyleTakesAndKeepsAShapeFont()
+        FindFrames()
+        Dim Frm = OpenTool(Of FormTempSozdatText)("Button_PasteText"), Font = Frm.Text_StilSrift.Text
+        Try
+            Frm.Text_StilSrift.Text = "GOST.SHX"
+            Click(Frm, "Button_Start_Click")
+            Assert.Equal("GOST.SHX", ThisDrawing.TextStyles.Item(Frm.Text_StilImia.Text).FontFile)
+            Frm.Text_StilSrift.Text = ""
+            Click(Frm, "Button_Start_Click")
+            Assert.Equal("GOST.SHX", ThisDrawing.TextStyles.Item(Frm.Text_StilImia.Text).FontFile)
+        Finally
+            Frm.Text_StilSrift.Text = Font
+            Frm.Close()
+        End Try
+    End Sub
+
+    ' Job 41: rows of a drawing that was closed after the search get no text, and the drawing open
+    ' now gets none of theirs.
+    <Fact>
+    Public Sub TextOfAClosedDrawingGoesNowhere()
+        Dim Dir = FindFrames()
+        File.WriteAllText(Path.Combine(Dir, "other.dwg"), "LAYER name=Frames")
+        ThisDrawing.Close(False)
+        AcadApplication.Current.Documents.Open(Path.Combine(Dir, "other.dwg"))
+        Dim Frm = OpenTool(Of FormTempSozdatText)("Button_PasteText")
+        Try
+            Click(Frm, "Button_Start_Click")
+        Finally
+            Frm.Close()
+        End Try
+        Assert.Empty(ModelTexts())
+    End Sub
+
+    ' Job 41: the text box is as wide as the text at a fractional height (length x height x frame scale).
+    <Fact>
+    Public Sub TextWidthFollowsAFractionalHeight()
+        FindFrames()
+        Dim Frm = OpenTool(Of FormTempSozdatText)("Button_PasteText")
+        Dim Was = Frm.Text_TextVisota.Text
+        Try
+            Frm.Text_TextVisota.Text = "2.5"
+            Click(Frm, "Button_Start_Click")
+            Dim Count = 0
+            For Each e In ThisDrawing.ModelSpace
+                If TypeOf e Is AcadMText Then
+                    Dim MinP As Object = Nothing, MaxP As Object = Nothing
+                    e.GetBoundingBox(MinP, MaxP)
+                    Assert.Equal(e.TextString.Length * 2.5, MaxP(0) - MinP(0), 3)
+                    Count += 1
+                End If
+            Next
+            Assert.Equal(2, Count)
+        Finally
+            Frm.Text_TextVisota.Text = Was
+            Frm.Close()
+        End Try
+    End Sub
+
     ' Jobs 44, 42 and 45: layouts are created for the frames, renamed, then each written to its
     ' own drawing file.
     <Fact>
