@@ -473,7 +473,7 @@ Public Class FormTempEditFilePMPAdd
                 BlockDescriptionFile &= vbLf & "    printable_bounds_urx=" & rightX
                 BlockDescriptionFile &= vbLf & "    printable_bounds_ury=" & rightY
 
-                Dim area As String = GetFormatCifra((Width - IndexText3 - IndexText4) * (Height - IndexText1 - IndexText2) * Koeff)
+                Dim area As String = GetFormatCifra((Width - IndexText3 - IndexText4) * (Height - IndexText1 - IndexText2) * Koeff * Koeff)
 
                 BlockDescriptionFile &= vbLf & "    printable_area=" & area
 
@@ -497,7 +497,7 @@ Public Class FormTempEditFilePMPAdd
 
                 BlockDescriptionFile &= vbLf & "      " & Chr(34) & "name" & Chr(34) & " : " & Chr(34) & NameDescription & Chr(34) & ","
 
-                Dim area As String = GetFormatCifra((Width - IndexText3 - IndexText4) * (Height - IndexText1 - IndexText2) * Koeff)
+                Dim area As String = GetFormatCifra((Width - IndexText3 - IndexText4) * (Height - IndexText1 - IndexText2) * Koeff * Koeff)
 
                 BlockDescriptionFile &= vbLf & "      " & Chr(34) & "printable_area" & Chr(34) & " : " & area & ","
 
