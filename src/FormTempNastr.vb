@@ -262,9 +262,9 @@ Public Class FormTempNastr
 
     Private Sub SetFormParent(ByVal NewFormParent As Form)
         On Error Resume Next
-        ' A page already added to the panel is only brought to the front. Its size is not updated
-        ' on this path.
+        ' A page already added to the panel is brought to the front and sized to the panel again.
         If Panel_Parent.Controls.Contains(NewFormParent) Then
+            NewFormParent.Size = Panel_Parent.Size
             NewFormParent.BringToFront()
             NewFormParent.Show()
             MeParentForm = NewFormParent
