@@ -504,7 +504,7 @@ Public Class FormTempNastrLang
         ' cleared and not left unchanged.
         If Dictionary Is Nothing Then Return String.Empty
 
-        If Dictionary.ContainsKey(LangCode) Then
+        If LangCode IsNot Nothing AndAlso Dictionary.ContainsKey(LangCode) Then
             Return Dictionary(LangCode)
         ElseIf Dictionary.ContainsKey("ru") Then
             Return Dictionary("ru")
