@@ -74,7 +74,9 @@ Public Class FormTempNastrObshii
         On Error Resume Next
 
         ' Nothing is changed unless GetCADPodklusen reports a connection.
-        If Not GetCADPodklusen(True) Then Exit Sub
+        Dim podklusen As Boolean = False
+        podklusen = GetCADPodklusen(True)
+        If Not podklusen Then Exit Sub
 
         Call TARGETSetNul()
         torvolio.TopMostMessageBox.Show("Ok", Button_IspravitTARGET.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -93,7 +95,9 @@ Public Class FormTempNastrObshii
         On Error Resume Next
 
         ' The confirmation message appears only when SaveFormProfil returns True.
-        If ModulProfilINI.SaveFormProfil(ParamFormNastrObshii, Me) Then
+        Dim sohraneno As Boolean = False
+        sohraneno = ModulProfilINI.SaveFormProfil(ParamFormNastrObshii, Me)
+        If sohraneno Then
             MessageModul.MessageSetingsSave()
         End If
 
