@@ -123,6 +123,7 @@ Partial Public Class FormTempNastrPrintPDF
         If Unicode.UnicodeNaitiPapku(fff2) Then
             fff = fff2
             Text_PutSaveKuda.Text = fff2
+            Exit Sub
         Else
             TopMostMessageBox.Show(Lang_FolderNotFound, NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
