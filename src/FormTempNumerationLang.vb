@@ -374,7 +374,7 @@ Public Class FormTempNumerationLang
         {"it", "Colonne colorate"},
         {"hi", "रंगीन कॉलम"},
         {"pl", "Kolorowe kolumny"},
-        {"sr", "Obostrene kolone"},
+        {"sr", "Obojene kolone"},
         {"es", "Columnas de colores"},
         {"tr", "Renkli sütunlar"},
         {"vi", "Cột màu"}
