@@ -183,9 +183,12 @@ Public Class FormTempPereimenovatLeyout
                     Dim cellsData As String() = rowData.Split({ControlChars.Tab}, StringSplitOptions.None)
 
                     For Each cellData As String In cellsData
-                        ' Cells past the last column are dropped. The hidden ColNomerTab still
-                        ' counts as a column, so pasting "a<Tab>b" into ColNewName writes "b" into
-                        ' ColNomerTab.
+                        ' Cells past the last column are dropped. Hidden columns such as
+                        ' ColNomerTab are skipped and receive no pasted values.
+                        Do While columnIndex < totalColumns AndAlso Not Tablica.Columns(columnIndex).Visible
+                            columnIndex += 1
+                        Loop
+
                         If columnIndex >= totalColumns Then
                             Exit For
                         End If

@@ -322,12 +322,14 @@ Public Class FormTempPropLayouts
                 Dim maxRowCount As Integer = Tablica.Rows.Count
                 Dim rowsInClipboard As String() = data.Split(New String() {vbCrLf}, StringSplitOptions.None)
                 For Each rowInClipboard In rowsInClipboard
-                    ' Column indexes include hidden columns. Pasting "a<TAB>b" into
-                    ' ColLayoutNewName (index 4) writes "b" into the hidden ColErrorPrinter (index
-                    ' 5), a writable text column.
+                    ' Hidden columns such as ColErrorPrinter are skipped and receive no pasted
+                    ' values.
                     Dim columnIndex As Integer = firstColumn
                     Dim arrCellValues As String() = rowInClipboard.Split(New Char() {vbTab.Chars(0)}, StringSplitOptions.None)
                     For Each cellValue In arrCellValues
+                        Do While columnIndex < maxColCount AndAlso Not Tablica.Columns(columnIndex).Visible
+                            columnIndex += 1
+                        Loop
                         'start pastring if column not read only and pasting cell type is TextBox
                         If Not Tablica.Columns(columnIndex).ReadOnly AndAlso Tablica.Columns(columnIndex).CellType.Name = "DataGridViewTextBoxCell" Then
                             'double check if a selected cell is a last column, escape pasting operation
