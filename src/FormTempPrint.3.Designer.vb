@@ -2584,7 +2584,7 @@ Partial Class FormTempPrint
         Me.Controls.Add(Me.Menu_All)
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
-        Me.MainMenuStrip = Me.Menu_DopFunction
+        Me.MainMenuStrip = Me.Menu_All
         Me.MinimumSize = New System.Drawing.Size(1145, 725)
         Me.Name = "FormTempPrint"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
