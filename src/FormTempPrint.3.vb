@@ -347,7 +347,7 @@ Partial Public Class FormTempPrint
                 ZagruzkaMaximum = 2
                 ZagruzkaFormShow = True
                 
-                If GetCADPodklusen(True) = False Then Exit Sub
+                If GetCADPodklusen(True) = False Then ZagruzkaFormShow = False : Exit Sub
                 LayoutModelActivate()
                 ViewportAllOnOff(False)
                 ZagruzkaFormShow = False
@@ -361,7 +361,7 @@ Partial Public Class FormTempPrint
                 ZagruzkaMaximum = 2
                 ZagruzkaFormShow = True
                 
-                If GetCADPodklusen(True) = False Then Exit Sub
+                If GetCADPodklusen(True) = False Then ZagruzkaFormShow = False : Exit Sub
                 LayoutModelActivate()
                 ViewportAllOnOff(True)
                 ZagruzkaFormShow = False
