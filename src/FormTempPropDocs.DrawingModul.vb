@@ -169,7 +169,12 @@ Module FormTempPropDocsFileModul
                 End Select
 
                 If Temp1 = "" Then Continue For 'пустая строка пропускается
+                Err.Clear()
                 ThisDrawing.SummaryInfo.AddCustomInfo(Temp1, Temp2)
+                If Err.Number <> 0 Then
+                    torvolio.TopMostMessageBox.Show(Temp1 & ": " & Err.Description, NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
             Next s4
         End With
 
@@ -222,7 +227,12 @@ Module FormTempPropDocsFileModul
                     End Select
 
                     If Temp1 = "" Then Continue For 'пустая строка пропускается
+                    Err.Clear()
                     ThisDrawing.SummaryInfo.AddCustomInfo(Temp1, Temp2)
+                    If Err.Number <> 0 Then
+                        torvolio.TopMostMessageBox.Show(Temp1 & ": " & Err.Description, NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End If
                 Next s6
             End With
 
