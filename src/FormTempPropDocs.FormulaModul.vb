@@ -165,7 +165,7 @@ TTTT:
                 StrZnachRezult = FormulaStr.Substring(PosIndex, TIndex4 - PosIndex)
 
                 Dim RowIfNAM As Int32
-                Dim FindRowIfNam As Boolean
+                Dim FindRowIfNam As Boolean = False
                 Dim s1 As Integer
                 ' The first row with a matching id wins.
                 For s1 = 0 To Tabl.RowCount - 1
@@ -178,10 +178,10 @@ TTTT:
                     End If
                 Next s1
 
-                If FindRowIfNam = False Then Exit Sub
+                If FindRowIfNam = False Then Continue For
 
                 Dim RowOutput As Int32
-                Dim FindRowOutput As Boolean
+                Dim FindRowOutput As Boolean = False
                 Dim s2 As Int32
                 For s2 = 0 To Tabl.RowCount - 1
                     Dim Znach1 As String
@@ -193,7 +193,7 @@ TTTT:
                     End If
                 Next s2
 
-                If FindRowOutput = False Then Exit Sub
+                If FindRowOutput = False Then Continue For
 
                 Dim ColumnIfNAM As Int32
 

@@ -490,4 +490,27 @@ udm{
             Frm.Close()
         End Try
     End Sub
+
+    ' Job 50: a formula line naming an id that no row holds is passed over; the other lines of the
+    ' cell still run and write only into their own rows.
+    <Fact>
+    Public Sub PropertyFormulaSkipsALineWithAnUnknownId()
+        StartProgram()
+        Dim Frm = OpenTool(Of FormTempPropDocs)("Button_EditPropDocs")
+        Dim Was = Frm.Check_FormulaShablon.Checked
+        Try
+            Dim T = Frm.TablicaShablon
+            T.Rows.Clear()
+            T.Rows.Add("Stage", "P", "ifVAL(z99z)=""x""thenVAL(b22b)=""x""" & vbCrLf &
+                       "ifVAL(a11a)=""P""thenVAL(b22b)=""Project""" & vbCrLf &
+                       "ifVAL(z98z)=""P""thenVAL(b22b)=""Wrong""", "(a11a)")
+            T.Rows.Add("Title", "", "", "(b22b)")
+            Frm.Check_FormulaShablon.Checked = True
+            Frm.UpdateFormulaStrelki()
+            Assert.Equal("Project", T(1, 1).Value)
+        Finally
+            Frm.Check_FormulaShablon.Checked = Was
+            Frm.Close()
+        End Try
+    End Sub
 End Class
