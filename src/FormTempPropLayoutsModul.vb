@@ -108,7 +108,11 @@ Module FormTempPropLayoutsModul
         FormPropLayouts.Progress_Table.NewValue(0)
 
         Dim CanonicalToWidthHeight As New Dictionary(Of String, List(Of String))
-        CanonicalToWidthHeight = PrinterCanonicalWidthHeight.Item(PrinterName)
+        If PrinterCanonicalWidthHeight.ContainsKey(PrinterName) Then
+            CanonicalToWidthHeight = PrinterCanonicalWidthHeight.Item(PrinterName)
+        Else
+            PrinterCanonicalWidthHeight.Add(PrinterName, CanonicalToWidthHeight)
+        End If
         For i = 0 To PaperNames.Length - 1
             FormPropLayouts.Progress_Table.NewValuePlusOdin()
             FormPropLayouts.Progress_Table.NewText(Lang_PoiskBlizkoSizeFormat)
@@ -128,7 +132,7 @@ Module FormTempPropLayoutsModul
                 VisotaCanon = PaperHeight
                 Dim List As New List(Of String) From {DlinaCanon, VisotaCanon}
                 CanonicalToWidthHeight.Add(Papername, List)
-                PrinterCanonicalWidthHeight.Add(PrinterName, CanonicalToWidthHeight)
+                PrinterCanonicalWidthHeight(PrinterName) = CanonicalToWidthHeight
             Else
                 DlinaCanon = PrinterCanonicalWidthHeight.Item(PrinterName).Item(Papername).Item(0)
                 VisotaCanon = PrinterCanonicalWidthHeight.Item(PrinterName).Item(Papername).Item(1)
@@ -147,10 +151,10 @@ Module FormTempPropLayoutsModul
                             End If
                         End If
                         MinRazmerVisota = VisotaCanon
+                        MinRazmerDlina = DlinaCanon
+                        MinRazmer = TekSumma
                     End If
-                    MinRazmerDlina = DlinaCanon
                 End If
-                MinRazmer = TekSumma
             End If
         Next
         PlotConfiguration.CanonicalMediaName = CanonicalName

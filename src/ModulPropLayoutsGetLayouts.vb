@@ -58,7 +58,11 @@ Module ModulPropLayoutsGetLayouts
         Dim PrinterSizeFormat As New Dictionary(Of String, List(Of String))
         ' This is a cache per printer name. Paper size is measured only for media names that are
         ' not cached yet.
-        PrinterSizeFormat = PrinterCanonicalWidthHeight.Item(NoNamePrinter)
+        If PrinterCanonicalWidthHeight.ContainsKey(NoNamePrinter) Then
+            PrinterSizeFormat = PrinterCanonicalWidthHeight.Item(NoNamePrinter)
+        Else
+            PrinterCanonicalWidthHeight.Add(NoNamePrinter, PrinterSizeFormat)
+        End If
         For j = 0 To tmpMedia.Length - 1
 
             FormPropLayouts.Progress_Table.NewValuePlusOdin()
@@ -78,7 +82,7 @@ Module ModulPropLayoutsGetLayouts
                 Dim listParam As New List(Of String)() From {PerformanceWidth, PerformanceHeight}
                 PrinterSizeFormat.Add(CanonicalMediaName, listParam)
 
-                PrinterCanonicalWidthHeight.Add(NoNamePrinter, PrinterSizeFormat)
+                PrinterCanonicalWidthHeight(NoNamePrinter) = PrinterSizeFormat
             Else
                 'заполняем переменные значениями из словаря
                 PerformanceWidth = PrinterCanonicalWidthHeight(NoNamePrinter)(CanonicalMediaName).Item(0)

@@ -41,7 +41,11 @@ Module ModulPropLayoutsGetPlotConfigurations
 		FormPropLayouts.Progress_Table.Maximum = Format2.Length - 1
 		FormPropLayouts.Progress_Table.NewValue(0)
 		Dim FormatCanonLocalDict1 As New Dictionary(Of String, List(Of String))
-		FormatCanonLocalDict1 = PrinterCanonicalWidthHeight.Item(ConfigName)
+		If PrinterCanonicalWidthHeight.ContainsKey(ConfigName) Then
+			FormatCanonLocalDict1 = PrinterCanonicalWidthHeight.Item(ConfigName)
+		Else
+			PrinterCanonicalWidthHeight.Add(ConfigName, FormatCanonLocalDict1)
+		End If
 		Dim FormatWidth As Integer
 		Dim FormatHeight As Integer
 		Dim FormatWidthD As Double
@@ -59,7 +63,7 @@ Module ModulPropLayoutsGetPlotConfigurations
 				FormatHeight = CInt(FormatHeightD)
 				Dim FormatCanonLocal = New List(Of String) From {FormatWidth, FormatHeight}
 				FormatCanonLocalDict1.Add(CanonicalMediaName, FormatCanonLocal)
-				PrinterCanonicalWidthHeight.Add(ConfigName, FormatCanonLocalDict1)
+				PrinterCanonicalWidthHeight(ConfigName) = FormatCanonLocalDict1
 			Else
 				FormatWidth = PrinterCanonicalWidthHeight(ConfigName).Item(CanonicalMediaName)(0)
 				FormatHeight = PrinterCanonicalWidthHeight(ConfigName).Item(CanonicalMediaName)(1)
