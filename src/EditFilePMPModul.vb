@@ -83,10 +83,10 @@ Module EditFilePMPModul
         If sourceGrid.GetCellCount(DataGridViewElementStates.Selected) > 0 Then
             If Clipboard.ContainsText Then
                 Dim CopyText As String = Clipboard.GetText
-                ' Line breaks are trimmed at both ends, so a trailing newline does not become an
+                ' Line breaks are trimmed at the end, so a trailing newline does not become an
                 ' extra empty row.
-                CopyText = CopyText.Trim(Environment.NewLine.ToCharArray)
-                CopyText = CopyText.Trim(vbCrLfChr.ToCharArray)
+                CopyText = CopyText.TrimEnd(Environment.NewLine.ToCharArray)
+                CopyText = CopyText.TrimEnd(vbCrLfChr.ToCharArray)
 
                 Dim ColumnStart As Integer = sourceGrid.CurrentCell.ColumnIndex
                 Dim RowsStart As Integer = sourceGrid.CurrentCell.RowIndex

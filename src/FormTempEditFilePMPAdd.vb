@@ -202,8 +202,8 @@ Public Class FormTempEditFilePMPAdd
             If .GetCellCount(DataGridViewElementStates.Selected) > 0 Then
                 If Clipboard.ContainsText Then
                     Dim CopyText As String = Clipboard.GetText
-                    CopyText = CopyText.Trim(Environment.NewLine.ToCharArray)
-                    CopyText = CopyText.Trim(vbCrLfChr.ToCharArray)
+                    CopyText = CopyText.TrimEnd(Environment.NewLine.ToCharArray)
+                    CopyText = CopyText.TrimEnd(vbCrLfChr.ToCharArray)
 
                     Dim ColumnStart As Integer = 0
                     Dim RowsStart As Integer = .CurrentCell.RowIndex

@@ -178,14 +178,14 @@ Public Class FormTempNumeration
         If MyDataGrid.GetCellCount(DataGridViewElementStates.Selected) > 0 Then
             If Clipboard.ContainsText() Then
                 Dim InputStr As String
-                'получаем строку из буфера обмена и убираем символы переноса строки в начале и в конце
-                'get a string from the clipboard and remove the newline characters at the beginning and end
+                'получаем строку из буфера обмена и убираем символы переноса строки в конце
+                'get a string from the clipboard and remove the newline characters at the end
                 InputStr = Clipboard.GetText()
                 ' A copied block usually ends with a line break. Trimming it stops the split below
                 ' from yielding a trailing empty row, which would blank the first cell of the next
                 ' table row.
-                InputStr = InputStr.Trim(Environment.NewLine.ToCharArray)
-                InputStr = InputStr.Trim(vbCrLfChr.ToCharArray)
+                InputStr = InputStr.TrimEnd(Environment.NewLine.ToCharArray)
+                InputStr = InputStr.TrimEnd(vbCrLfChr.ToCharArray)
                 'делим строку на массив строк
                 'splits the string into an array of strings
                 'делим каждую строку на массив значений столбцов

@@ -166,8 +166,8 @@ Public Class FormTempPereimenovatLeyout
 
                 ' Trailing line breaks are stripped so a final empty line does not overwrite one
                 ' more row with empty text.
-                clipboardText = clipboardText.Trim(Environment.NewLine.ToCharArray())
-                clipboardText = clipboardText.Trim(vbCrLfChr.ToCharArray())
+                clipboardText = clipboardText.TrimEnd(Environment.NewLine.ToCharArray())
+                clipboardText = clipboardText.TrimEnd(vbCrLfChr.ToCharArray())
 
                 Dim startColumn As Integer = Tablica.CurrentCell.ColumnIndex
                 Dim startRow As Integer = Tablica.CurrentCell.RowIndex

@@ -438,8 +438,8 @@ Public Class FormTempPropDocs
                 Dim clbddata As String = Clipboard.GetText()
                 ' Trailing line breaks are trimmed so a copied block's final newline does not
                 ' create an extra empty row that would blank out cells.
-                clbddata = clbddata.Trim(System.Environment.NewLine.ToCharArray)
-                clbddata = clbddata.Trim(vbCrLfChr.ToCharArray)
+                clbddata = clbddata.TrimEnd(System.Environment.NewLine.ToCharArray)
+                clbddata = clbddata.TrimEnd(vbCrLfChr.ToCharArray)
                 Dim r() As String
                 Dim v() As String
                 Dim startRow As Integer
@@ -521,8 +521,8 @@ Public Class FormTempPropDocs
             If Clipboard.ContainsText() Then
 
                 Dim clbddata As String = Clipboard.GetText()
-                clbddata = clbddata.Trim(System.Environment.NewLine.ToCharArray)
-                clbddata = clbddata.Trim(vbCrLfChr.ToCharArray)
+                clbddata = clbddata.TrimEnd(System.Environment.NewLine.ToCharArray)
+                clbddata = clbddata.TrimEnd(vbCrLfChr.ToCharArray)
                 Dim r() As String
                 Dim v() As String
                 Dim startRow As Integer

@@ -140,9 +140,9 @@ Public Class FormTempShablon
 
 	Private Sub Button_SozdatStroku_Click(sender As Object, e As EventArgs) Handles Button_SozdatStroku.Click
 		On Error Resume Next
-		' On an empty grid CurrentRow is Nothing. The error is skipped and the insert at index 1
-		' fails as well, so no row is added.
-		Dim I As Integer = Me.Tablica.CurrentRow.Index
+		' On an empty grid CurrentRow is Nothing, so the new row goes in at index 0.
+		Dim I As Integer = -1
+		If Me.Tablica.RowCount > 0 Then I = Me.Tablica.CurrentRow.Index
 		Me.Tablica.Rows.Insert(I + 1, 1)
 		torvolio.Grid.SubPereNumerovatStolbec(Me.Tablica, ShabColumnNomer)
 	End Sub
@@ -271,6 +271,7 @@ Public Class FormTempShablon
 			Dim FShablonViborParam As New FormTempShablonViborParam
 			FShablonViborParam.Znachenie_Poluchit(ShablonZnachPerevorot, ShablonZnachCentrirovat, ShablonZnachMashtab, ShablonZnachPrirost)
 			FShablonViborParam.ShowDialog(Me)
+			FShablonViborParam.Dispose()
 			' A returned "0" for scale or offset, or "777" for rotation or increment, leaves that
 			' cell as it was; any other value overwrites it.
 			If ShablonViborParamMashtab <> "0" Then Me.Tablica.Item(ShabColumnScale, I).Value = ShablonViborParamMashtab
@@ -375,8 +376,8 @@ Public Class FormTempShablon
 				Dim locClipboard = Clipboard.GetText()
 				' Trailing line breaks are removed so that a final empty line does not blank out
 				' an extra row.
-				locClipboard = locClipboard.Trim(Environment.NewLine.ToCharArray)
-				locClipboard = locClipboard.Trim(ModulAPIPublic.vbCrLfChr.ToCharArray)
+				locClipboard = locClipboard.TrimEnd(Environment.NewLine.ToCharArray)
+				locClipboard = locClipboard.TrimEnd(ModulAPIPublic.vbCrLfChr.ToCharArray)
 				Dim locCurrentColumn As Integer = Me.Tablica.CurrentCell.ColumnIndex
 				Dim locCurrentRow As Integer = Me.Tablica.CurrentCell.RowIndex
 				Dim locMaxColumn As Integer = Me.Tablica.Columns.Count
