@@ -106,6 +106,7 @@ Partial Friend Class FormTempStartHelp
 		Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
 		Me.BackColor = System.Drawing.SystemColors.Control
 		Me.ClientSize = New System.Drawing.Size(707, 418)
+		Me.Controls.Add(Me.LabelNumberVersions)
 		Me.Controls.Add(Me.PBDisclaimer)
 		Me.Controls.Add(Me.Button1)
 		Me.Controls.Add(Me.Label1)
