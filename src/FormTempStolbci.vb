@@ -1,5 +1,6 @@
 Public Class FormTempStolbci
     Private UserFormInitialize As Boolean = False
+    Private TableToStructFailed As Boolean = False
 
     Public Sub New()
         On Error Resume Next
@@ -78,12 +79,14 @@ Public Class FormTempStolbci
     End Sub
 
     Private Sub Button_Primenit_Click(sender As Object, e As EventArgs) Handles Button_Primenit.Click
-        ' The grid must be copied into StructStolbci before it is applied and saved. Errors are
-        ' ignored, so later steps and the message still run after a failure.
+        ' The grid must be copied into StructStolbci before it is applied and saved. If the copy
+        ' fails nothing is applied, and the message is shown only when every step succeeded.
         On Error Resume Next
         SetTableToStruct()
+        If TableToStructFailed Then Exit Sub
         FormStolbciModul.SetStolbciToPrintTablica()
         FormStolbciModul.SaveTableStolbci()
+        If Err.Number <> 0 Then Exit Sub
 
         torvolio.TopMostMessageBox.ShowOk(ModulAPIPublic.NamePrograma)
     End Sub
@@ -103,5 +106,6 @@ Public Class FormTempStolbci
             FormStolbciModul.StructStolbci(i).Sirina = Tablica.Item(FormStolbciModul.StolbciColumnSirina, i).Value
             FormStolbciModul.StructStolbci(i).ColIndex = Tablica.Item(FormStolbciModul.StolbciColumnIndex, i).Value
         Next i
+        TableToStructFailed = (Err.Number <> 0)
     End Sub
 End Class
