@@ -71,8 +71,9 @@ Module FormTempVernutInDrawingModul
             ShtampTablNaprav = CStr_IsNothingNullEmptyToStr(FormPrint.Print1Tablica(FormPrintModul.StolbecShtampTablNaprav, jj).Value)
 
             ' The stamp coordinates are worked out before the zoom and before any field is
-            ' written. CDbl raises an error when the frame scale cell is not a number, and this
+            ' written. A row whose frame scale cell is not a number is skipped, and this
             ' happens before any field of the row is touched.
+            If Not IsNumeric(MashtabRamki) Then Continue For
             FormPrintModulPoiskShtampParam.SubPoluchitKoordinatiShtamp(ShtampForma, MaxPointX, MaxPointY, MinPointY, OtstupSnizuRamki, CDbl(MashtabRamki))
             '***************
 

@@ -296,6 +296,24 @@ Public Class SheetTableTests
         Assert.Equal("9", String.Join("|", Texts.Select(Function(E) CStr(E.TextString))))
     End Sub
 
+    ' Job 23: a row without a frame scale is passed over, and the rows after it are still written.
+    <Fact>
+    Public Sub SheetNumbersGoBackPastARowWithoutFrameScale()
+        Fill()
+        Assert.True(RowOf("2A") < RowOf("3A"))
+        T(StolbecMashtabRamki, RowOf("2A")).Value = ""
+        T(StolbecNomerLista, RowOf("3A")).Value = "9"
+        Dialogs(AddressOf FormPrint.Button_VernutInDrawing.PerformClick,
+            Sub(F)
+                CType(F, FormTempVernutInDrawing).Check_NomerLista.Checked = True
+                CType(F, FormTempVernutInDrawing).Button_VernutInDrawing.PerformClick()
+            End Sub)
+        ParamFormVernutInDrawing.Settings.Check_NomerLista.Value = False
+        Dim Doc As AcadDocument = AcadApplication.Current.ActiveDocument
+        Dim Texts = CType(Doc.Layouts.Item("Sheet1").Block, IEnumerable).Cast(Of Object)().Where(Function(E) TypeOf E Is AcadText OrElse TypeOf E Is AcadMText)
+        Assert.Equal("9", String.Join("|", Texts.Select(Function(E) CStr(E.TextString))))
+    End Sub
+
     ' Job 24: highlight the found frames on the layer RevShowFormat, then remove the highlight.
     <Fact>
     Public Sub FramesAreHighlightedAndUnhighlighted()
