@@ -45,10 +45,11 @@ Module FormNewsModul
 
         ' The saved text is the one the window shows, so it is compared after the window took it.
         Dim INIFullName As String = Path.Combine(CStr(PutPapkaSaveOpenINI), FormNews.NameIniFileNewsIni)
-        If AutoStart = True AndAlso File.Exists(INIFullName) AndAlso File.ReadAllText(INIFullName, Encoding.Unicode) = FormNews.Rich_News.Text Then Exit Sub
+        If AutoStart = True AndAlso File.Exists(INIFullName) AndAlso File.ReadAllText(INIFullName, Encoding.Unicode) = FormNews.Rich_News.Text Then FormNews.Dispose() : Exit Sub
 
         FormNews.ShowInTaskbar = True
         FormNews.ShowDialog()
+        FormNews.Dispose()
 
     End Sub
 

@@ -135,6 +135,8 @@ Public Class FormUpdateClass
 
                 If AutoStartFormUpdate = True Then
 
+                    FormUpdate.Dispose()
+
                     StopThread()
 
                     Exit Sub
@@ -186,6 +188,8 @@ Public Class FormUpdateClass
             FormUpdate.ShowDialog()
 
         End If
+
+        FormUpdate.Dispose()
 
         StopThread()
 
