@@ -137,10 +137,13 @@ Module FormVsegoA4ExportExcelModul
         Progbar.Value = Progbar.Maximum / 2
         Progbar.Update()
 
-        EXCELTabl.SaveAs(FileName)
-
-        Form.Close()
-        Form.Dispose()
+        Try
+            EXCELTabl.SaveAs(FileName)
+        Finally
+            EXCELTabl.Dispose()
+            Form.Close()
+            Form.Dispose()
+        End Try
 
         Return FileName
     End Function
