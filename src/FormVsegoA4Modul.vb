@@ -31,6 +31,7 @@ Module FormVsegoA4Modul
                 ' The scale is read from the print table at the same row index. This only works
                 ' because the first loop copies rows one to one, in order.
                 Dim Mashtab As Double = torvolio.API.CDbl_Text(FormPrint.Print1Tablica(StolbecMashtabRamki, RowI).Value)
+                If Mashtab = 0 OrElse Double.IsNaN(Mashtab) Then Mashtab = 1
 
                 Dim Dlina As Double = torvolio.API.CDbl_Text(.Tablica(VsegoA4ColumnDlina, RowI).Value)
                 Dim Visota As Double = torvolio.API.CDbl_Text(.Tablica(VsegoA4ColumnVisota, RowI).Value)

@@ -412,6 +412,23 @@ Public Class SheetTableTests
         End Using
     End Sub
 
+    ' Job 28: a row whose frame scale is empty is counted at scale 1, not left out of the total.
+    <Fact>
+    Public Sub A4CountTakesARowWithoutScale()
+        Fill()
+        Dim R = RowOf("1A")
+        T(StolbecMashtabRamki, R).Value = ""
+        Dim Counts As New List(Of String)
+        Dialogs(AddressOf FormPrint.Button_CountA4.PerformClick,
+            Sub(F)
+                Dim Tab = CType(F, FormTempVsegoA4).Tablica
+                Counts.Add(CStr(Tab(VsegoA4ColumnA4, R).Value))
+                Counts.Add(CStr(Tab(VsegoA4ColumnA4, Tab.RowCount - 1).Value))
+                F.Close()
+            End Sub)
+        Assert.Equal({"2", "5"}, Counts)
+    End Sub
+
     ' Job 29: a DWG dropped onto the table is opened, searched and closed again when that setting is on.
     <Fact>
     Public Sub DroppedDrawingIsOpenedSearchedAndClosed()
