@@ -209,7 +209,7 @@ Partial Public Module LangAllModul
     ''' </summary>
     Private Sub GetCreateParamPublish()
         If ActivLang = "ru" Then Lang_CreateParamPublish = "Создание параметров публикации" : Exit Sub
-        If ActivLang = "en" Then Lang_CreateParamPublish = "Creating Publishing Radios" : Exit Sub
+        If ActivLang = "en" Then Lang_CreateParamPublish = "Creating Publishing Settings" : Exit Sub
         If ActivLang = "zh-TW" Then Lang_CreateParamPublish = "建立發佈設定" : Exit Sub
         If ActivLang = "cs" Then Lang_CreateParamPublish = "Vytváření nastavení publikování" : Exit Sub
         If ActivLang = "de" Then Lang_CreateParamPublish = "Erstellen von Veröffentlichungseinstellungen" : Exit Sub
