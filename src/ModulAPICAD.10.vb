@@ -39,6 +39,9 @@ Partial Module ModulAPICAD
         End Select
 
         BlockAddTextByParam = ObjBlock.AddMText(VstavkaTablTochka, DlinaX, TextStroka)
+        If TextStilName <> "" Then BlockAddTextByParam.StyleName = TextStilName
+        If Layer <> "" Then BlockAddTextByParam.Layer = Layer
+        If NameColor <> "" Then BlockAddTextByParam.Color = NameColor
         BlockAddTextByParam.Height = VisotaTeksta
         BlockAddTextByParam.AttachmentPoint = Viravnivanie
         If Povorot = 90 Then
