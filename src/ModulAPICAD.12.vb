@@ -179,6 +179,10 @@ tryerr:
             index += stepPoint
         Next i
         PolylineNew = ActiveSpace.AddLightWeightPolyline(temp)
+        PolylineNew.Closed = ObjPolyline.Closed
+        PolylineNew.Layer = ObjPolyline.Layer
+        PolylineNew.Color = ObjPolyline.Color
+        PolylineNew.Linetype = ObjPolyline.Linetype
         'Обратные выступы полилинии если они есть
         Dim lastBulge As Integer = (UBound(PointsPline) - 1) / 2 - 1
         For i = 0 To lastBulge
@@ -186,6 +190,7 @@ tryerr:
             ' order is also mirrored: new segment 0 takes old segment 1.
             PolylineNew.SetBulge(i, -ObjPolyline.GetBulge(lastBulge - i))
         Next i
+        If ObjPolyline.Closed Then PolylineNew.SetBulge(lastBulge + 1, -ObjPolyline.GetBulge(lastBulge + 1))
         ' The source is deleted only after the new polyline and its bulges exist; an earlier error
         ' leaves it in place.
         ObjPolyline.Delete()
