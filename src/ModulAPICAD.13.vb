@@ -611,7 +611,9 @@ Partial Module ModulAPICAD
 
                 PlotConfigurations = ThisDrawing.PlotConfigurations.Item(OldName)
                 If Not PlotConfigurations Is Nothing Then
+                    Err.Clear()
                     PlotConfigurations.Name = NewNamePlotConfigur
+                    If Err.Number <> 0 Then Return False
                     OldName = NewNamePlotConfigur
                     Return True
                 End If
@@ -621,7 +623,9 @@ Partial Module ModulAPICAD
 
                 PlotConfigurations = ThisDrawing.PlotConfigurations.Item(OldName)
                 If Not PlotConfigurations Is Nothing Then
+                    Err.Clear()
                     PlotConfigurations.Name = NewNamePlotConfigur
+                    If Err.Number <> 0 Then Return False
                     OldName = NewNamePlotConfigur
                     Return True
                 End If
@@ -631,7 +635,9 @@ Partial Module ModulAPICAD
 
                 PlotConfigurations = ThisDrawing.PlotConfigurations.Item(OldName)
                 If Not PlotConfigurations Is Nothing Then
+                    Err.Clear()
                     PlotConfigurations.Name = NewNamePlotConfigur
+                    If Err.Number <> 0 Then Return False
                     OldName = NewNamePlotConfigur
                     Return True
                 End If
