@@ -341,7 +341,7 @@ Friend Module FormVedomostModul
             Dim TmpPoint1 = GetPoint(TmpPoint1_X, TmpPoint1_Y, TmpPoint1_N)
             ' The pick was cancelled. The progress form has not been shown yet, so nothing needs
             ' to be hidden.
-            If TmpPoint1_N = True Then Exit Sub
+            If TmpPoint1_N = True OrElse TmpPoint1 Is Nothing Then Exit Sub
 
             PoiskZagruzkaModule.ZagruzkaNameProcess = Lang_Process
             PoiskZagruzkaModule.ZagruzkaItemProgressBar = 1

@@ -227,9 +227,11 @@ GetTochkaVsatvki:
             GetPoint = Nothing
             Exit Function
         End If
-        ' Any other error shows the prompt again. Only a picked point or a cancel leaves the loop.
+        ' Any other error returns Nothing with Otmena left False.
         If Err.Number Then
-            GoTo GetTochkaVsatvki
+            Err.Clear()
+            GetPoint = Nothing
+            Exit Function
         End If
         Err.Clear()
         TochkaVstavkiX = Tochka(0)
