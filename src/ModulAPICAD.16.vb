@@ -30,12 +30,13 @@ Partial Module ModulAPICAD
     End Sub
 
     ''' <summary>
-    ''' Returns Nothing only for error code -2147352567. Any other error restarts the selection, so
-    ''' this call blocks until a pick succeeds or that code is raised. Success returns 0, so callers
+    ''' Returns Nothing for error code -2147352567, or when the same error is raised on two
+    ''' attempts in a row. Any other error restarts the selection. Success returns 0, so callers
     ''' must test for Nothing rather than for a value.
     ''' </summary>
     Public Function GetSelectOnScreen(ByRef VibranieObiekti As Object, ByVal FilterType() As Short, ByVal FilterData() As Object) As Object
         On Error Resume Next
+        Dim PrevErrNumber As Integer = 0
 
 Start_NazotObjectPodCursorOrPick:
 
@@ -53,8 +54,15 @@ Start_NazotObjectPodCursorOrPick:
             Return Nothing
         End If
         ' A jump back to the label that calls Err.Clear first, so a stale error number cannot end
-        ' the loop.
-        If Err.Number <> 0 Then GoTo Start_NazotObjectPodCursorOrPick
+        ' the loop. The same error on two attempts in a row ends it with Nothing.
+        If Err.Number <> 0 Then
+            If Err.Number = PrevErrNumber Then
+                Err.Clear()
+                Return Nothing
+            End If
+            PrevErrNumber = Err.Number
+            GoTo Start_NazotObjectPodCursorOrPick
+        End If
         Err.Clear()
 
         Return 0
