@@ -126,9 +126,9 @@ Partial Module ModulAPICAD
             Case Else
                 ThisDrawing.SummaryInfo.GetCustomByIndex(index, propName, propValue)
         End Select
-        ' False is returned only when SummaryInfo is Nothing on the reflective path; every other
-        ' path returns True, even after a failed read.
-        Return True
+        ' False is returned when SummaryInfo is Nothing on the reflective path or when the read
+        ' raised an error; otherwise True is returned.
+        Return Err.Number = 0
     End Function
 #End Region 'End CustomPropGet
 
