@@ -77,13 +77,13 @@ Partial Module ModulAPICAD
                 arrNameTextStyles = ThisDrawing.TextStyles.add(NameTextStyles)
         End Select
 
-        ' An empty font name falls back to the style's current font file name without its
+        ' An empty font name falls back to the style's current font file name with its
         ' extension, so the style keeps its font.
-        If NameTextFont = "" Then NameTextFont = System.IO.Path.GetFileNameWithoutExtension(arrNameTextStyles.FontFile)
+        If NameTextFont = "" Then NameTextFont = System.IO.Path.GetFileName(arrNameTextStyles.FontFile)
 
-        ' This comparison is case-sensitive, so only a lowercase .shx extension is treated as a
+        ' This comparison ignores case, so a .shx extension in any case is treated as a
         ' shape file. Any other name loses its extension and goes to SetFont.
-        If IO.Path.GetExtension(NameTextFont) = ".shx" Then
+        If String.Equals(IO.Path.GetExtension(NameTextFont), ".shx", StringComparison.OrdinalIgnoreCase) Then
             arrNameTextStyles.Fontfile = NameTextFont
             Err.Clear()
         Else
@@ -138,8 +138,7 @@ Partial Module ModulAPICAD
         If InStr(1, NameTextFont, ".shx", vbTextCompare) <> 0 Then
             arrNameTextStyles.Fontfile = NameTextFont
             Err.Clear()
-        End If
-        If NameTextFont <> "" Then
+        ElseIf NameTextFont <> "" Then
             arrNameTextStyles.SetFont(NameTextFont, Bold, Italic, charSet, PitchandFamily)
             ' Product 2 gets Arial at any version. ISOCPEUR is set first and then overwritten, so
             ' the style ends up with Arial.
