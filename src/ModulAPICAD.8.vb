@@ -255,7 +255,7 @@ Partial Module ModulAPICAD
 
         ObjText.StyleName = TextStilName
         ObjText.Height = VisotaTeksta
-        ObjText.Rotation(RotationAngleRad)
+        ObjText.Rotation = RotationAngleRad
         If NameColor <> "" Then ObjText.Color = NameColor
         If Layer <> "" Then ObjText.Layer = Layer
 
