@@ -114,6 +114,7 @@ Partial Module ModulAPICAD
                     If BCVer = "27.0" Then AppCADVersia = 2048
                     If BCVer = "27.0" Then AppCADVersia = 2049
                     If BCVer = "27.0" Then AppCADVersia = 2050
+                    If BCVer = "27.0" Then AppCADVersia = 2030
                 Case 2 'ZW
                     Dim ZWVer As String = AppCAD.Version
                     ' Any version text containing "5.1" takes this shortcut. ZWVer is a String, so
