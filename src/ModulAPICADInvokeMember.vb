@@ -278,13 +278,13 @@ Module ModulAPICADInvokeMember
         objTextStyle.GetType.InvokeMember("SetFont", _
                                           BindingFlags.InvokeMethod, Nothing, _
                                           objTextStyle, _
-                                          {"blabla.ttf", Nothing, Nothing, 0, 32})
+                                          {NameFont, Nothing, Nothing, 0, 32})
 
         TextStylesSetFont = objTextStyle
     End Function
 
     Public Function SendCommand(ByRef Obj As Object, ByVal Str As String) As Object
-        Dim i(1) As Object
+        Dim i(0) As Object
         i(0) = Str
         Dim Vari As Object = Obj.GetType.InvokeMember("SendCommand", BindingFlags.InvokeMethod, Nothing, Obj, i)
         SendCommand = Vari
