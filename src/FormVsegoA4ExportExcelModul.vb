@@ -36,7 +36,7 @@ Module FormVsegoA4ExportExcelModul
         Dim Export As New SaveFileDialog With {
             .Filter = "xlsx files (*.xlsx)|*.xlsx|All files (*.*)|*.*",
             .Title = "Export To Excel",
-            .FileName = "A4 (" & Date.Now.ToString("yyyy-MM-dd hh-mm-ss") & ")"
+            .FileName = "A4 (" & Date.Now.ToString("yyyy-MM-dd HH-mm-ss") & ")"
         }
 
         If Export.ShowDialog <> DialogResult.OK Then

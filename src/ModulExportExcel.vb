@@ -55,9 +55,9 @@ Module ModulExportExcel
         Dim SFD As New SaveFileDialog
         SFD.Filter = "xlsx files (*.xlsx)|*.xlsx|All files (*.*)|*.*"
         SFD.Title = "Export To Excel"
-        ' "hh" is the 12-hour clock with no AM/PM mark, so 13:05:09 and 01:05:09 both give
-        ' "01-05-09". The dialog adds the extension from the selected filter.
-        SFD.FileName = "Revers (" + Date.Now.ToString("yyyy-MM-dd hh-mm-ss") + ")"
+        ' "HH" is the 24-hour clock, so 13:05:09 and 01:05:09 give different names.
+        ' The dialog adds the extension from the selected filter.
+        SFD.FileName = "Revers (" + Date.Now.ToString("yyyy-MM-dd HH-mm-ss") + ")"
         With SFD
             If .ShowDialog = DialogResult.OK Then
 
@@ -144,12 +144,20 @@ Module ModulExportExcel
                     .Border.SetInsideBorder(XLBorderStyleValues.Thin)
                 ProgressControl.NewText("Save...")
                 ProgressControl.Update()
+                Err.Clear()
                 workbook.SaveAs(TempNameFile)
+                Dim SaveFailed As Boolean = (Err.Number <> 0)
+                Dim SaveError As String = Err.Description
+                workbook.Dispose()
 
                 'delete progress bar
                 tempFormProgress.Close()
                 tempFormProgress.Dispose()
 
+                If SaveFailed Then
+                    MessageBox.Show(SaveError, "Export To Excel", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return ""
+                End If
                 Return TempNameFile
             End If
         End With
@@ -162,7 +170,7 @@ Module ModulExportExcel
         Dim SFD As New SaveFileDialog
         SFD.Filter = "xlsx files (*.xlsx)|*.xlsx|All files (*.*)|*.*"
         SFD.Title = "Export To Excel"
-        SFD.FileName = "Revers (" + Date.Now.ToString("yyyy-MM-dd hh-mm-ss") + ")"
+        SFD.FileName = "Revers (" + Date.Now.ToString("yyyy-MM-dd HH-mm-ss") + ")"
         With SFD
             If .ShowDialog = DialogResult.OK Then
 
@@ -246,12 +254,20 @@ Module ModulExportExcel
                 ' Integer Value. With 7 rows, 3.5 becomes 4. The bar drops from full to half to
                 ' mark the save phase.
                 ProgressControl.Update()
+                Err.Clear()
                 workbook.SaveAs(TempNameFile)
+                Dim SaveFailed As Boolean = (Err.Number <> 0)
+                Dim SaveError As String = Err.Description
+                workbook.Dispose()
 
                 'delete progress bar
                 tempFormProgress.Close()
                 tempFormProgress.Dispose()
 
+                If SaveFailed Then
+                    MessageBox.Show(SaveError, "Export To Excel", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return ""
+                End If
                 Return TempNameFile
             End If
         End With
@@ -297,7 +313,7 @@ Module ModulExportExcel
         Dim SFD As New SaveFileDialog
         SFD.Filter = "xlsx files (*.xlsx)|*.xlsx|All files (*.*)|*.*"
         SFD.Title = "Export To Excel"
-        SFD.FileName = "Revers (" + Date.Now.ToString("yyyy-MM-dd hh-mm-ss") + ")"
+        SFD.FileName = "Revers (" + Date.Now.ToString("yyyy-MM-dd HH-mm-ss") + ")"
         With SFD
             If .ShowDialog = DialogResult.OK Then
                 'progress bar
@@ -389,12 +405,20 @@ Module ModulExportExcel
                     .Border.SetOutsideBorder(XLBorderStyleValues.Medium)
                 ProgressControl.NewText("Save...")
                 ProgressControl.Update()
+                Err.Clear()
                 workbook.SaveAs(TempNameFile)
+                Dim SaveFailed As Boolean = (Err.Number <> 0)
+                Dim SaveError As String = Err.Description
+                workbook.Dispose()
 
                 'delete progress bar
                 tempFormProgress.Close()
                 tempFormProgress.Dispose()
 
+                If SaveFailed Then
+                    MessageBox.Show(SaveError, "Export To Excel", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return ""
+                End If
                 Return TempNameFile
             End If
         End With
@@ -408,7 +432,7 @@ Module ModulExportExcel
         Dim SFD As New SaveFileDialog
         SFD.Filter = "xlsx files (*.xlsx)|*.xlsx|All files (*.*)|*.*"
         SFD.Title = "Export To Excel"
-        SFD.FileName = "Revers (" + Date.Now.ToString("yyyy-MM-dd hh-mm-ss") + ")"
+        SFD.FileName = "Revers (" + Date.Now.ToString("yyyy-MM-dd HH-mm-ss") + ")"
         With SFD
             If .ShowDialog = DialogResult.OK Then
                 'progress bar
@@ -507,12 +531,20 @@ Module ModulExportExcel
                 ' Value was just set to half of Maximum and rounded to an Integer. This half-full
                 ' bar marks the save phase.
                 ProgressControl.Update()
+                Err.Clear()
                 workbook.SaveAs(TempNameFile)
+                Dim SaveFailed As Boolean = (Err.Number <> 0)
+                Dim SaveError As String = Err.Description
+                workbook.Dispose()
 
                 'delete progress bar
                 tempFormProgress.Close()
                 tempFormProgress.Dispose()
 
+                If SaveFailed Then
+                    MessageBox.Show(SaveError, "Export To Excel", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return ""
+                End If
                 Return TempNameFile
             End If
         End With

@@ -387,6 +387,17 @@ Public Class SheetTableTests
         End Using
     End Sub
 
+    ' Job 27: a file that can't be written (its folder is a file) is not offered for opening.
+    <Fact>
+    Public Sub SheetTableExportThatCannotBeWrittenIsNotOffered()
+        Fill()
+        Dim NotAFolder = TempFile(".txt")
+        File.WriteAllText(NotAFolder, "")
+        Dim Xlsx = Path.Combine(NotAFolder, "sheets.xlsx")
+        Dim Said = Dialogs(AddressOf FormPrint.Button_ExportExcel.PerformClick, FileDialog(Xlsx))
+        Assert.DoesNotContain(Said, Function(S) S.Contains(Lang_OpenFileVopros))
+    End Sub
+
     ' Job 28: count A4 sheets (A3 = 2, A4 = 1, total 5) and export the count to Excel.
     <Fact>
     Public Sub A4CountIsShownAndExported()
