@@ -8,7 +8,7 @@ Partial Public Module MessageLang
     ''' routines, or it falls through in each of them.
     ''' </summary>
     Public Sub GetMSGErrorPublishNotNanoCAD()
-        ' Codes are matched as whole strings in the spelling used here. "zh-tw" is the only one
+        ' Codes are matched as whole strings in the spelling used here. "zh-TW" is the only one
         ' with a region part and must be passed in that exact form.
         Select Case ActivLang
             Case "ru"
@@ -17,7 +17,7 @@ Partial Public Module MessageLang
                 MSGErrorPublishNotNanoCAD = "Ошибка ! " & vbCrLf & "Публикация не возможна в NanoCAD, по причине недоработок в NanoCAD."
             Case "en"
                 MSGErrorPublishNotNanoCAD = "Error ! " & vbCrLf & "Publishing is not possible in NanoCAD due to shortcomings in NanoCAD."
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGErrorPublishNotNanoCAD = "錯誤 ! " & vbCrLf & "由於 NanoCAD 的缺陷，無法在 NanoCAD 中發佈。"
             Case "cs"
                 MSGErrorPublishNotNanoCAD = "Chyba ! " & vbCrLf & "Publikování není v NanoCAD možné z důvodu nedostatků v NanoCAD."
@@ -52,7 +52,7 @@ Partial Public Module MessageLang
                 MSGErrorPublishNotBricsCAD = "Ошибка ! " & vbCrLf & "Публикация не возможна в BricsCAD, по причине недоработок в BricsCAD."
             Case "en"
                 MSGErrorPublishNotBricsCAD = "Error ! " & vbCrLf & "Publishing is not possible in BricsCAD due to shortcomings in BricsCAD."
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGErrorPublishNotBricsCAD = "錯誤 ! " & vbCrLf & "由於 BricsCAD 的缺陷，無法在 BricsCAD 中發佈。"
             Case "cs"
                 MSGErrorPublishNotBricsCAD = "Chyba ! " & vbCrLf & "Publikování není v BricsCAD možné z důvodu nedostatků v BricsCAD."
@@ -90,7 +90,7 @@ Partial Public Module MessageLang
                 ' Each vbCrLf here marks where one of the four single-line messages ends. Removing
                 ' one merges two of them onto a single line.
                 MSGOkSaveFile = "Ok - Save files" & vbCrLf & "Several files without publication settings are selected." & vbCrLf & "You need to either save the files or use background publishing" & vbCrLf & "After saving, the window will not appear."
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGOkSaveFile = "確定 - 儲存檔案" & vbCrLf & "選擇了多個沒有發佈設定的檔案。" & vbCrLf & "您需要儲存檔案或使用背景發佈" & vbCrLf & "儲存後，視窗將不會出現。"
             Case "cs"
                 MSGOkSaveFile = "Ok - Uložit soubory" & vbCrLf & "Je vybráno několik souborů bez nastavení publikování." & vbCrLf & "Musíte buď uložit soubory, nebo použít publikování na pozadí" & vbCrLf & "Po uložení se okno neobjeví."
@@ -125,7 +125,7 @@ Partial Public Module MessageLang
                 MSGSelectSaveFileOrFon = "Необходимо или сохранить файлы или использовать фоновую публикацию"
             Case "en"
                 MSGSelectSaveFileOrFon = "You need to either save the files or use background publishing"
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGSelectSaveFileOrFon = "您需要儲存檔案或使用背景發佈"
             Case "cs"
                 MSGSelectSaveFileOrFon = "Musíte buď uložit soubory, nebo použít publikování na pozadí"
@@ -159,7 +159,7 @@ Partial Public Module MessageLang
                 MSGNotShowAfterSave = "После сохранения окно не будет появлятся."
             Case "en"
                 MSGNotShowAfterSave = "After saving, the window will not appear."
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGNotShowAfterSave = "儲存後，視窗將不會出現。"
             Case "cs"
                 MSGNotShowAfterSave = "Po uložení se okno neobjeví."
@@ -185,7 +185,7 @@ Partial Public Module MessageLang
     End Sub
 
     ''' <summary>
-    ''' Same wording as the first line of MSGOkSaveFile. Only zh-tw, hi and tr translate the "Ok"
+    ''' Same wording as the first line of MSGOkSaveFile. Only zh-TW, hi and tr translate the "Ok"
     ''' word ("確定", "ठीक", "Tamam"); the others keep "Ok". Both copies must use the same form.
     ''' </summary>
     Public Sub GetMSGSelectOkSaveFile()
@@ -194,7 +194,7 @@ Partial Public Module MessageLang
                 MSGSelectOkSaveFile = "Ok - Сохранить файлы"
             Case "en"
                 MSGSelectOkSaveFile = "Ok - Save files"
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGSelectOkSaveFile = "確定 - 儲存檔案"
             Case "cs"
                 MSGSelectOkSaveFile = "Ok - Uložit soubory"
@@ -227,7 +227,7 @@ Partial Public Module MessageLang
                 MSGViborFileNotNastroiki = "Выбрано несколько файлов без настроек публикации."
             Case "en"
                 MSGViborFileNotNastroiki = "Several files without publication settings are selected."
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGViborFileNotNastroiki = "選擇了多個沒有發佈設定的檔案。"
             Case "cs"
                 MSGViborFileNotNastroiki = "Je vybráno několik souborů bez nastavení publikování."

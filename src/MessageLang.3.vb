@@ -12,7 +12,7 @@ Partial Public Module MessageLang
             ' same line after one space.
             Case "ru" : MSGErrorTemplateSelectFormat = "Ошибка !" & vbCrLf & "В окне " & chr(34) & "Шаблон" & chr(34) & " программы Реверс принято пользователем :" & vbCrLf & "- для формата "
             Case "en" : MSGErrorTemplateSelectFormat = "Error !" & vbCrLf & "In the " & chr(34) & "Template" & chr(34) & " window of the Revers program, the user has accepted :" & vbCrLf & "- for format "
-            Case "zh-tw" : MSGErrorTemplateSelectFormat = "錯誤 !" & vbCrLf & "在 Revers 程式的 " & chr(34) & "範本" & chr(34) & " 視窗中，使用者已接受 :" & vbCrLf & "- 對於格式 "
+            Case "zh-TW" : MSGErrorTemplateSelectFormat = "錯誤 !" & vbCrLf & "在 Revers 程式的 " & chr(34) & "範本" & chr(34) & " 視窗中，使用者已接受 :" & vbCrLf & "- 對於格式 "
             Case "cs" : MSGErrorTemplateSelectFormat = "Chyba !" & vbCrLf & "V okně " & chr(34) & "Šablona" & chr(34) & " programu Revers uživatel přijal :" & vbCrLf & "- pro formát "
             Case "de" : MSGErrorTemplateSelectFormat = "Fehler !" & vbCrLf & "Im Fenster " & chr(34) & "Vorlage" & chr(34) & " des Revers-Programms hat der Benutzer akzeptiert :" & vbCrLf & "- für Format "
             Case "fr" : MSGErrorTemplateSelectFormat = "Erreur !" & vbCrLf & "Dans la fenêtre " & chr(34) & "Modèle" & chr(34) & " du programme Revers, l'utilisateur a accepté :" & vbCrLf & "- pour le format "
@@ -35,7 +35,7 @@ Partial Public Module MessageLang
             ' together in the finished message.
             Case "ru" : MSGUkazanPrinter = " указан принтер "
             Case "en" : MSGUkazanPrinter = " printer specified "
-            Case "zh-tw" : MSGUkazanPrinter = " 已指定印表機 "
+            Case "zh-TW" : MSGUkazanPrinter = " 已指定印表機 "
             Case "cs" : MSGUkazanPrinter = " zadaná tiskárna "
             Case "de" : MSGUkazanPrinter = " Drucker angegeben "
             Case "fr" : MSGUkazanPrinter = " imprimante spécifiée "
@@ -53,7 +53,7 @@ Partial Public Module MessageLang
         Select Case ActivLang
             Case "ru" : MSGUkazanFormatVivoda = " и формат вывода "
             Case "en" : MSGUkazanFormatVivoda = " and output format "
-            Case "zh-tw" : MSGUkazanFormatVivoda = " 和輸出格式 "
+            Case "zh-TW" : MSGUkazanFormatVivoda = " 和輸出格式 "
             Case "cs" : MSGUkazanFormatVivoda = " a výstupní formát "
             Case "de" : MSGUkazanFormatVivoda = " und Ausgabeformat "
             Case "fr" : MSGUkazanFormatVivoda = " et format de sortie "
@@ -73,7 +73,7 @@ Partial Public Module MessageLang
             ' whichever ActivLang is active.
             Case "ru" : MSGVnutriCADNotFormat = "Внимание !!!" & vbCrLf & vbCrLf & "Внутри CAD не установлен формат" & vbCrLf & vbCrLf & "Необходимо установить формат вывода." & vbCrLf & vbCrLf & "Установите в CAD принтер по умолчанию, или принудительно через окно Шаблоны."
             Case "en" : MSGVnutriCADNotFormat = "Attention !!!" & vbCrLf & vbCrLf & "Format not set inside CAD" & vbCrLf & vbCrLf & "It is necessary to set the output format." & vbCrLf & vbCrLf & "Set the default printer in CAD, or force it through the Templates window."
-            Case "zh-tw" : MSGVnutriCADNotFormat = "注意 !!!" & vbCrLf & vbCrLf & "CAD 內未設定格式" & vbCrLf & vbCrLf & "必須設定輸出格式。" & vbCrLf & vbCrLf & "在 CAD 中設定預設印表機，或透過範本視窗強制設定。"
+            Case "zh-TW" : MSGVnutriCADNotFormat = "注意 !!!" & vbCrLf & vbCrLf & "CAD 內未設定格式" & vbCrLf & vbCrLf & "必須設定輸出格式。" & vbCrLf & vbCrLf & "在 CAD 中設定預設印表機，或透過範本視窗強制設定。"
             Case "cs" : MSGVnutriCADNotFormat = "Pozor !!!" & vbCrLf & vbCrLf & "Uvnitř CAD není nastaven formát" & vbCrLf & vbCrLf & "Je nutné nastavit výstupní formát." & vbCrLf & vbCrLf & "Nastavte výchozí tiskárnu v CAD, nebo vynutíte přes okno Šablony."
             Case "de" : MSGVnutriCADNotFormat = "Achtung !!!" & vbCrLf & vbCrLf & "In CAD ist kein Format eingestellt" & vbCrLf & vbCrLf & "Es ist notwendig, das Ausgabeformat einzustellen." & vbCrLf & vbCrLf & "Legen Sie den Standarddrucker in CAD fest oder erzwingen Sie ihn über das Vorlagenfenster."
             Case "fr" : MSGVnutriCADNotFormat = "Attention !!!" & vbCrLf & vbCrLf & "Aucun format n'est défini dans CAD" & vbCrLf & vbCrLf & "Il est nécessaire de définir le format de sortie." & vbCrLf & vbCrLf & "Définissez l'imprimante par défaut dans CAD ou forcez-la via la fenêtre Modèles."
@@ -91,7 +91,7 @@ Partial Public Module MessageLang
         Select Case ActivLang
             Case "ru" : MSGVibranoNeskolkoObrabotkaPervii = "Выбрано несколько объектов, обработка будет производится по параметрам первого !"
             Case "en" : MSGVibranoNeskolkoObrabotkaPervii = "Several objects selected, processing will be based on the first one's parameters !"
-            Case "zh-tw" : MSGVibranoNeskolkoObrabotkaPervii = "選擇了多個物件，將根據第一個物件的參數進行處理 !"
+            Case "zh-TW" : MSGVibranoNeskolkoObrabotkaPervii = "選擇了多個物件，將根據第一個物件的參數進行處理 !"
             Case "cs" : MSGVibranoNeskolkoObrabotkaPervii = "Vybráno několik objektů, zpracování bude probíhat podle parametrů prvního !"
             Case "de" : MSGVibranoNeskolkoObrabotkaPervii = "Mehrere Objekte ausgewählt, die Verarbeitung erfolgt nach den Parametern des ersten !"
             Case "fr" : MSGVibranoNeskolkoObrabotkaPervii = "Plusieurs objets sélectionnés, le traitement sera basé sur les paramètres du premier !"
@@ -109,7 +109,7 @@ Partial Public Module MessageLang
         Select Case ActivLang
             Case "ru" : MSGFormatiNotFound = "По данному фильтру форматы не обнаружены ! Поробуйте выбрать другой масштаб или образец линии или настроить фильтрацию."
             Case "en" : MSGFormatiNotFound = "No formats found for this filter ! Try selecting a different scale or line sample or adjust the filtering."
-            Case "zh-tw" : MSGFormatiNotFound = "在此過濾條件下未找到任何格式 ! 嘗試選擇不同的比例或線條樣本，或調整過濾條件。"
+            Case "zh-TW" : MSGFormatiNotFound = "在此過濾條件下未找到任何格式 ! 嘗試選擇不同的比例或線條樣本，或調整過濾條件。"
             Case "cs" : MSGFormatiNotFound = "Podle tohoto filtru nebyly nalezeny žádné formáty ! Zkuste vybrat jiné měřítko nebo vzorek čáry nebo upravit filtrování."
             Case "de" : MSGFormatiNotFound = "Für diesen Filter wurden keine Formate gefunden ! Versuchen Sie, einen anderen Maßstab oder Linienmuster auszuwählen oder die Filterung anzupassen."
             Case "fr" : MSGFormatiNotFound = "Aucun format trouvé pour ce filtre ! Essayez de sélectionner une autre échelle ou un autre échantillon de ligne ou ajustez le filtrage."
@@ -127,7 +127,7 @@ Partial Public Module MessageLang
         Select Case ActivLang
             Case "ru" : MSGVidelitSozdanFormati = "Подсветить созданные форматы ?"
             Case "en" : MSGVidelitSozdanFormati = "Highlight created formats ?"
-            Case "zh-tw" : MSGVidelitSozdanFormati = "突出顯示已建立的格式 ?"
+            Case "zh-TW" : MSGVidelitSozdanFormati = "突出顯示已建立的格式 ?"
             Case "cs" : MSGVidelitSozdanFormati = "Zvýraznit vytvořené formáty ?"
             Case "de" : MSGVidelitSozdanFormati = "Erstellte Formate hervorheben ?"
             Case "fr" : MSGVidelitSozdanFormati = "Surligner les formats créés ?"

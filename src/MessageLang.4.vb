@@ -14,8 +14,8 @@ Partial Public Module MessageLang
                 MSGNotPosibleSozdanFormati = "Невозможно создать форматы. Укажите другой масштаб или выберите другой образец !"
             Case "en"
                 MSGNotPosibleSozdanFormati = "Unable to create formats. Specify a different scale or select a different sample !"
-            Case "zh-tw"
-                ' The "zh-tw" entries keep a space before the closing "!" or "?" like the other
+            Case "zh-TW"
+                ' The "zh-TW" entries keep a space before the closing "!" or "?" like the other
                 ' languages, so any check on the text's ending sees the same characters for every
                 ' language.
                 MSGNotPosibleSozdanFormati = "無法建立格式。指定不同的比例或選擇不同的樣本 !"
@@ -54,7 +54,7 @@ Partial Public Module MessageLang
             Case "en"
                 MSGPoiskLineOnlyNano10 = "Search for formats from segments" & vbCrLf & " is only possible in NanoCAD version 10 and higher. "
 
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGPoiskLineOnlyNano10 = "從線段搜尋格式" & vbCrLf & " 僅能在 NanoCAD 10 及更高版本中進行。 "
 
             Case "cs"
@@ -102,7 +102,7 @@ Partial Public Module MessageLang
                 MSGPoiskComplete = "Поиск завершен." & vbCrLf & vbCrLf & "Всего найдено форматов - "
             Case "en"
                 MSGPoiskComplete = "Search completed." & vbCrLf & vbCrLf & "Total formats found - "
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGPoiskComplete = "搜尋完成。" & vbCrLf & vbCrLf & "總共找到的格式 - "
             Case "cs"
                 MSGPoiskComplete = "Vyhledávání dokončeno." & vbCrLf & vbCrLf & "Celkem nalezeno formátů - "
@@ -137,7 +137,7 @@ Partial Public Module MessageLang
                 MSGClosePrintDoc = "Закрыть распечатанные документы ?"
             Case "en"
                 MSGClosePrintDoc = "Close printed documents ?"
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGClosePrintDoc = "關閉已列印的文件 ?"
             Case "cs"
                 MSGClosePrintDoc = "Zavřít vytištěné dokumenty ?"
@@ -173,7 +173,7 @@ Partial Public Module MessageLang
                 MSGSPDSnePoklusen = "Внимание !" & vbCrLf & "СПДС GraphiCS - НЕ подключен." & vbCrLf & "Вы используете Object Enabler СПДС." & vbCrLf & "Поиск данных из штампа НЕ возможен."
             Case "en"
                 MSGSPDSnePoklusen = "Attention !" & vbCrLf & "SPDS GraphiCS - NOT connected." & vbCrLf & "You are using SPDS Object Enabler." & vbCrLf & "Search for data from stamp is NOT possible."
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGSPDSnePoklusen = "注意 !" & vbCrLf & "SPDS GraphiCS - 未連線。" & vbCrLf & "您正在使用 SPDS Object Enabler。" & vbCrLf & "無法從圖章搜尋資料。"
             Case "cs"
                 MSGSPDSnePoklusen = "Pozor !" & vbCrLf & "SPDS GraphiCS - NENÍ připojen." & vbCrLf & "Používáte SPDS Object Enabler." & vbCrLf & "Vyhledávání dat z razítka NENÍ možné."
@@ -211,7 +211,7 @@ Partial Public Module MessageLang
                 MSGNeUkazanPrinterOrStil = "Формат НЕ будет выведен на печать." & vbCrLf & "НЕ указан принтер или стиль печати, укажите их во вкладке Шаблоны." & vbCrLf
             Case "en"
                 MSGNeUkazanPrinterOrStil = "Format will NOT be printed." & vbCrLf & "Printer or print style is NOT specified, specify them in the Templates tab." & vbCrLf
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGNeUkazanPrinterOrStil = "格式將不會被列印。" & vbCrLf & "未指定印表機或列印樣式，請在範本頁籤中指定它們。" & vbCrLf
             Case "cs"
                 MSGNeUkazanPrinterOrStil = "Formát NEBUDE vytištěn." & vbCrLf & "NENÍ zadána tiskárna nebo styl tisku, zadejte je v záložce Šablony." & vbCrLf
@@ -246,7 +246,7 @@ Partial Public Module MessageLang
                 MSGNotFormanInOblast = "В указанной области форматы не обнаружены !"
             Case "en"
                 MSGNotFormanInOblast = "No formats found in the specified area !"
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGNotFormanInOblast = "在指定的區域中未找到任何格式 !"
             Case "cs"
                 MSGNotFormanInOblast = "V zadané oblasti nebyly nalezeny žádné formáty !"

@@ -15,7 +15,7 @@ Partial Public Module MessageLang
                 MSGNotOtmechenihFormatov = "Нет отмеченных форматов для печати, необходимо отметить галочкой в столбце "
             Case "en"
                 MSGNotOtmechenihFormatov = "No formats selected for printing, you need to check the box in the column "
-            Case "zh-tw" '繁体
+            Case "zh-TW" '繁体
                 MSGNotOtmechenihFormatov = "沒有選擇列印的格式，您需要在欄位中勾選方框 "
             Case "cs"
                 MSGNotOtmechenihFormatov = "Nejsou vybrány žádné formáty pro tisk, musíte zaškrtnout políčko ve sloupci "
@@ -75,7 +75,7 @@ Partial Public Module MessageLang
                 "It is recommended to select all format blocks with a quick selection and move them to one layer," & vbCrLf &
                 "intended for formats and check the box in the filter cell ""Only in layer""," & vbCrLf &
                 "and specify the name of the layer with formats, in this case the processing time will be minimal."
-            Case "zh-tw" '繁体
+            Case "zh-TW" '繁体
                 MSGVnimaniePoiskBlockov = "注意 !!!" & vbCrLf & vbCrLf &
                 "啟用此功能時，必須考慮搜尋的複雜性。" & vbCrLf & vbCrLf &
                 "搜尋在所有圖塊中執行。" & vbCrLf &
@@ -214,7 +214,7 @@ Partial Public Module MessageLang
                 "Search for data in the stamp only occurs if the full SPDS GraphiCS is installed." & vbCrLf & vbCrLf &
                 "SPDS Enabler does not process the stamp !" & vbCrLf & vbCrLf &
                 "If you do not use SPDS GraphiCS, do not check it !"
-            Case "zh-tw" '繁体
+            Case "zh-TW" '繁体
                 MSGVnimaniePoiskSPDSGraphicsCS = "注意 !!!" & vbCrLf & vbCrLf &
                 "僅當安裝了完整的 SPDS GraphiCS 時，才會在圖章中搜尋資料。" & vbCrLf & vbCrLf &
                 "SPDS Enabler 不會處理圖章 !" & vbCrLf & vbCrLf &

@@ -21,7 +21,7 @@ Partial Public Module MessageLang
                 MSGTemplateError = "Error !" & vbCrLf & _
                                     "In the ""Settings"" window of the Revers program, the user has accepted :" & vbCrLf & _
                                     "Template - "
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGTemplateError = "錯誤 !" & vbCrLf & _
                                     "在 Revers 程式的 ""設定"" 視窗中，使用者已接受 :" & vbCrLf & _
                                     "範本 - "
@@ -83,7 +83,7 @@ Partial Public Module MessageLang
                 MSGPrinterNotFormat = "For the format, the printer or paper size is NOT specified, or these settings do not exist in CAD." & vbCrLf & _
                                       "You need to create these settings in CAD or select a different template." & vbCrLf & _
                                       "Or run ""Update Printers"" from the ""Settings"" window."
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGPrinterNotFormat = "對於該格式，未指定印表機或紙張尺寸，或者這些設定在 CAD 中不存在。" & vbCrLf & _
                                       "您需要在 CAD 中建立這些設定或選擇不同的範本。" & vbCrLf & _
                                       "或從 ""設定"" 視窗執行 ""更新印表機""。"
@@ -138,7 +138,7 @@ Partial Public Module MessageLang
                 MSGOkSozdatSpisok = "Успешное создание списка используемых принтеров. Можете продолжить работу с программой."
             Case "en"
                 MSGOkSozdatSpisok = "Successfully created the list of used printers. You can continue working with the program."
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGOkSozdatSpisok = "成功建立使用的印表機清單。您可以繼續使用程式。"
             Case "cs"
                 MSGOkSozdatSpisok = "Úspěšné vytvoření seznamu používaných tiskáren. Můžete pokračovat v práci s programem."
@@ -171,7 +171,7 @@ Partial Public Module MessageLang
                 MSGNotSviazPrinter = "Неудачная попытка связаться с принтером - "
             Case "en"
                 MSGNotSviazPrinter = "Failed attempt to contact printer - "
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGNotSviazPrinter = "嘗試連線印表機失敗 - "
             Case "cs"
                 MSGNotSviazPrinter = "Neúspěšný pokus o kontakt s tiskárnou - "
@@ -204,7 +204,7 @@ Partial Public Module MessageLang
                 MSGProveritPrinter = "Проверьте корректность установки данного принтера и запустите обновление повторно !"
             Case "en"
                 MSGProveritPrinter = "Check the correctness of the installation of this printer and run the update again !"
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGProveritPrinter = "檢查此印表機的安裝是否正確，然後再次執行更新 !"
             Case "cs"
                 MSGProveritPrinter = "Zkontrolujte správnost instalace této tiskárny a spusťte aktualizaci znovu !"
@@ -241,7 +241,7 @@ Partial Public Module MessageLang
             Case "en"
                 MSGErrorMassivFormat = "Format array error #1!" & vbCrLf & _
                                        "If you do not use SPDS, uncheck the ""Scale by SPDS"" checkbox"
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGErrorMassivFormat = "格式陣列錯誤 #1!" & vbCrLf & _
                                        "如果您不使用 SPDS，請取消勾選 ""依 SPDS 比例"" 核取方塊"
             Case "cs"

@@ -172,9 +172,9 @@ Partial Public Module MessageLang
                 MSGPosleIsmenenieCAD = "Attention !!!" & vbCrLf & vbCrLf & "After changing the CAD version, you need to check the template settings." & vbCrLf & vbCrLf &
 "Different CAD versions use different printers and they are not interchangeable." & vbCrLf & vbCrLf &
 "When changing the CAD version, you need to update the printer list and re-set the print settings in the templates."
-            ' Chinese is keyed as "zh-tw" with its region, not a bare "zh". A bare "zh" matches no
+            ' Chinese is keyed as "zh-TW" with its region, not a bare "zh". A bare "zh" matches no
             ' Case and falls through to the current text.
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGPosleIsmenenieCAD = "注意 !!!" & vbCrLf & vbCrLf & "變更 CAD 版本後，需要檢查範本設定。" & vbCrLf & vbCrLf &
 "不同的 CAD 版本使用不同的印表機，它們不可互換。" & vbCrLf & vbCrLf &
 "變更 CAD 版本時，需要更新印表機清單並重新設定範本中的列印設定。"
@@ -231,7 +231,7 @@ Partial Public Module MessageLang
                 MSGSelectNameBlock = "Имя блока получено - "
             Case "en"
                 MSGSelectNameBlock = "Block name received - "
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGSelectNameBlock = "已取得圖塊名稱 - "
             Case "cs"
                 MSGSelectNameBlock = "Název bloku přijat - "
@@ -267,7 +267,7 @@ Partial Public Module MessageLang
                 MSGErrorFileNotSave = "Ошибка ! " & vbCrLf & "Файл не сохранён. Публикация не возможна. " & vbCrLf & "Сохраните файл и повторите публикацию."
             Case "en"
                 MSGErrorFileNotSave = "Error ! " & vbCrLf & "File not saved. Publishing is not possible. " & vbCrLf & "Save the file and repeat the publication."
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGErrorFileNotSave = "錯誤 ! " & vbCrLf & "檔案未儲存。無法發佈。 " & vbCrLf & "儲存檔案並重複發佈。"
             Case "cs"
                 MSGErrorFileNotSave = "Chyba ! " & vbCrLf & "Soubor není uložen. Publikování není možné. " & vbCrLf & "Uložte soubor a opakujte publikování."
@@ -298,7 +298,7 @@ Partial Public Module MessageLang
                 MSGErrorPDFOnlyAutoCAD2010 = "Ошибка ! " & vbCrLf & "Публикация в PDF возможна только в AutoCAD версии 2010 и более."
             Case "en"
                 MSGErrorPDFOnlyAutoCAD2010 = "Error ! " & vbCrLf & "Publishing to PDF is only possible in AutoCAD version 2010 and later."
-            Case "zh-tw"
+            Case "zh-TW"
                 MSGErrorPDFOnlyAutoCAD2010 = "錯誤 ! " & vbCrLf & "僅能在 AutoCAD 2010 及更高版本中發佈為 PDF。"
             Case "cs"
                 MSGErrorPDFOnlyAutoCAD2010 = "Chyba ! " & vbCrLf & "Publikování do PDF je možné pouze v AutoCADu verze 2010 a novější."

@@ -203,7 +203,7 @@ Module ModulLang
 	Public ReadOnly LangDict As New Dictionary(Of String, String) From {
 		{"ru", "Russian"}, 'Русский
 		{"en", "English"}, 'Английский
-		{"zh-tw", "Chinese"}, 'Китайский
+		{"zh-TW", "Chinese"}, 'Китайский
 		{"cs", "Czech"}, 'Чешский
 		{"de", "Deutsche"}, 'Немецкий
 		{"fr", "French"}, 'Французский
@@ -231,8 +231,8 @@ Module ModulLang
 	Public Function GetLangMinToFull(LangCode As String) As String
 		On Error Resume Next
 		If String.IsNullOrEmpty(LangCode) Then Return "English"
-		' Dictionary keys are compared case-sensitively, so only "zh-tw" maps to "Chinese", while
-		' "zh-TW" returns "English".
+		' Dictionary keys are compared case-sensitively, so only "zh-TW" maps to "Chinese", while
+		' "zh-tw" returns "English".
 		If LangDict.ContainsKey(LangCode) Then Return LangDict(LangCode)
 		Return "English"
 	End Function
@@ -249,6 +249,8 @@ Module ModulLang
 			' The value read here is used as it stands and is not checked against LangDict.
 			ActivLang = torvolio.INI.IniGetString(NameFileLangIni, NameSectionLangIni, NameSectionLangIni, "")
 		End If
+		' Chinese is stored as "zh-tw"; the selectors use "zh-TW".
+		If ActivLang = "zh-tw" Then ActivLang = "zh-TW"
 
 		If String.IsNullOrEmpty(ActivLang) Then
 			' Only Russian and Belarusian systems get "ru"; every other culture gets "en", even
@@ -274,7 +276,7 @@ Module ModulLang
 		If Not torvolio.Unicode.UnicodeNaitiFail(NameFileLangIni) Then torvolio.Unicode.UnicodeSozdatFile(NameFileLangIni)
 		' The parameter hides the module field ActivLang, so this writes only the file and leaves
 		' the active language in memory as it was.
-		torvolio.INI.IniSetString(NameFileLangIni, NameSectionLangIni, NameKeyLangIni, ActivLang, True)
+		torvolio.INI.IniSetString(NameFileLangIni, NameSectionLangIni, NameKeyLangIni, ActivLang.ToLower, True)
 	End Sub
 
 
