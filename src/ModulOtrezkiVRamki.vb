@@ -279,7 +279,7 @@ Module ModulOtrezkiVRamki
                 If selobjlayout Is Nothing Then Continue For
                 s_dlinaLine = selobjlayout.Length
                 s_dlinaLine = s_dlinaLine / MashtabRamki
-                If s_dlinaLine > MinRazmerRamki Then
+                If CInt(s_dlinaLine) >= MinRazmerRamki Then
                     ' The scaled length is rounded to an integer before it is matched against the
                     ' known sizes. For example, 29700 at scale 100 gives 297. CInt rounds halves
                     ' to even, so 296.5 becomes 296.
