@@ -24,7 +24,7 @@ Module ModulOtrezkiVRamkiGIBRID
 
         ZagruzkaNameProcess = Lang_PoiskOtrezkiCreatePolyline : ZagruzkaItemProgressBar = 0
         ZagruzkaDocName = "Get Massiv"
-        ZagruzkaMaximum = 3
+        ZagruzkaMaximum = 1 + 4 * ThisDrawing.Layouts.Count
         ZagruzkaFormShow = True
 
         Dim DopuskCD As Double
