@@ -90,9 +90,10 @@ BegInputProfilName:
         'https://qna.habr.com/q/6718#answer-14361
         For Each ToolStripItem As String In Mnu_ProfilCombo.Items
             ' Yes replaces the existing profile; No asks for the name again.
-            If ProfilName = ToolStripItem Then
+            If String.Equals(ProfilName, ToolStripItem, StringComparison.OrdinalIgnoreCase) Then
                 If torvolio.TopMostMessageBox.Show(ProfilName & " - " & Lang_ZamenitProfil, NamePrograma, MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
                     ReplaceProfil = True
+                    ProfilName = ToolStripItem
                     Exit For
                 Else
                     GoTo BegInputProfilName
@@ -229,6 +230,7 @@ BegInputProfilName:
             ' Each profile has its own folder, for example Profil\MyProfile under the settings
             ' folder.
             PathFolderProfil = Path.Combine(PutPapkaSaveOpenINI, NameFolderAllProfil, NameProfil)
+            If Not String.Equals(Path.GetDirectoryName(Path.GetFullPath(PathFolderProfil).TrimEnd(Path.DirectorySeparatorChar, Path.AltDirectorySeparatorChar)), Path.GetFullPath(Path.Combine(PutPapkaSaveOpenINI, NameFolderAllProfil)), StringComparison.OrdinalIgnoreCase) Then Exit Sub
 
             ' The old folder is deleted first so settings from an earlier save do not mix with the
             ' new ones.

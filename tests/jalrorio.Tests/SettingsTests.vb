@@ -137,6 +137,21 @@ Public Class SettingsTests
         ' SaveProfil stops at GetFile: no profile folder is written.
         Dim folder = Path.Combine(PutPapkaSaveOpenINI, NameFolderAllProfil, "TestProfil")
         Assert.False(Directory.Exists(folder))
+        ' The same name in other letter case names the same folder: it is offered for replacement, not added.
+        Dialogs(AddressOf FormPrint.Mnu_ProfilAdd.PerformClick,
+                Sub(f)
+                    For Each b In Boxes(f)
+                        b.Text = "testprofil"
+                    Next
+                    f.DialogResult = DialogResult.OK
+                    f.Close()
+                End Sub,
+                Sub(f)
+                    f.DialogResult = DialogResult.Yes
+                    f.Close()
+                End Sub)
+        Assert.Single(combo.Items.Cast(Of String), Function(n) n.ToUpper() = "TESTPROFIL")
+        Assert.Equal("TestProfil", ActivProfilName)
 
         Directory.CreateDirectory(folder)
         File.WriteAllText(Path.Combine(folder, "FormNastrObshii.ini"), "[FormNastrObshii]" & vbCrLf & "TextVidelitAddNomerList=9" & vbCrLf)
