@@ -95,6 +95,7 @@ Module ModulPropLayoutsGetLayouts
 
 
         Next
+        ThisDrawing.PlotConfigurations.Item("TempPlotConfiguration").Delete()
 
         Dim NomerDocument As Integer = 0
         Dim NomerRow As Integer = 0
@@ -200,10 +201,10 @@ Module ModulPropLayoutsGetLayouts
                                         End If
                                     End If
                                     FormatPlusHeigth = PerformanceHeight
+                                    FormatPlusWidth = PerformanceWidth
+                                    FormatsPlus = FormsP
                                 End If
-                                FormatPlusWidth = PerformanceWidth
                             End If
-                            FormatsPlus = FormsP
                         End If
                     Next
 
@@ -382,6 +383,7 @@ Module ModulPropLayoutsGetLayouts
                     NomerRow = NomerRow + 1
                 End If
             Next
+            ThisDrawing.PlotConfigurations.Item("TempPlotConfiguration").Delete()
         Next
         'Сортируем таблицу по имени документа и порядку вкладки
         FormPropLayouts.Tablica.Sort(New GridRowComparer2AsDouble(1, LColDocNomer, LColLayoutOrder))
