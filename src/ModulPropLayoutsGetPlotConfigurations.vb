@@ -144,10 +144,10 @@ Module ModulPropLayoutsGetPlotConfigurations
 										End If
 									End If
 									rPaperHeight = rPaperHeightLocal
+									rPaperWidth = rPaperWidthLocal
+									rFormatCanonLocal1 = rFormatCanonLocal
 								End If
-								rPaperWidth = rPaperWidthLocal
 							End If
-							rFormatCanonLocal1 = rFormatCanonLocal
 						End If
 					Next
 					Dim LOColError As String = ""
@@ -278,6 +278,7 @@ Module ModulPropLayoutsGetPlotConfigurations
 					counterGrid += 1
 				End If
 			Next
+			ThisDrawing.PlotConfigurations.Item("TempPlotConfiguration").Delete()
 		Next
 		' Sorts by document number and then by read order.
 		FormPropLayouts.Tablica.Sort(New GridRowComparer2AsDouble(1, LColDocNomer, LColLayoutOrder))
