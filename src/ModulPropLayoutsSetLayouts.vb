@@ -103,9 +103,8 @@ Module ModulPropLayoutsSetLayouts
             Dim LayoutName As String = CStr_IsNothingNullEmptyToStr(FormPropLayouts.Tablica.Item(LColLayoutName, row).Value)
             If LayoutName = "" Then Continue For
             Dim LayoutNewName As String = CStr_IsNothingNullEmptyToStr(FormPropLayouts.Tablica.Item(LColLayoutNewName, row).Value)
-            ' An empty new-name cell is numbered and written back as "0", not skipped, unlike in
-            ' RenameAll and RenameCheck.
-            If LayoutNewName = "" Then LayoutNewName = "0"
+            ' An empty new-name cell is skipped, as in RenameAll and RenameCheck.
+            If LayoutNewName = "" Then Continue For
             If LayoutName <> LayoutNewName Then
                 ' The suffix is added to the result of CpecSimvolZamenaCAD, not to the raw cell
                 ' text, and that result is what goes back into the grid.
@@ -206,9 +205,11 @@ Module ModulPropLayoutsSetLayouts
                     ' The paper is picked by position: the combo cell's item at index i must match
                     ' the key at index i of PrinterCanonicalToLocale(PrinterName). If the list
                     ' order changes on either side, a different paper is written.
-                    Dim valueNameMedia As String = PrinterCanonicalToLocale(PrinterName).Keys(i)
-                    PaperName = valueNameMedia
-                    l.CanonicalMediaName = PaperName 'CanonicalMediaName
+                    If i >= 0 Then
+                        Dim valueNameMedia As String = PrinterCanonicalToLocale(PrinterName).Keys(i)
+                        PaperName = valueNameMedia
+                        l.CanonicalMediaName = PaperName 'CanonicalMediaName
+                    End If
                     ' "None" in the grid means no plot style table, which is stored as an empty
                     ' StyleSheet.
                     If PrintStil = "None" Then PrintStil = ""
@@ -297,8 +298,9 @@ Module ModulPropLayoutsSetLayouts
                     ElseIf Orientation = "Portrait" And PlotRotat = 3 Then
                         l.PlotRotation = 2
                     End If
-                    ' Flipping swaps 0 and 2, or 1 and 3. The step works from PlotRotat as it was
-                    ' read before the orientation step above.
+                    ' Flipping swaps 0 and 2, or 1 and 3. The step works from PlotRotation as set
+                    ' by the orientation step above.
+                    PlotRotat = l.PlotRotation
                     If Perevorot = NewPerevorot Then
                         'Not Change
                     Else
@@ -409,9 +411,11 @@ Module ModulPropLayoutsSetLayouts
                     If l.ConfigName <> PrinterName Then l.ConfigName = PrinterName
                     ' The cell shows the paper under one name and the layout gets the key at the
                     ' same position, so both lists must have the same order for this printer.
-                    Dim valueNameMedia As String = PrinterCanonicalToLocale(PrinterName).Keys(i)
-                    PaperName = valueNameMedia
-                    l.CanonicalMediaName = PaperName 'CanonicalMediaName
+                    If i >= 0 Then
+                        Dim valueNameMedia As String = PrinterCanonicalToLocale(PrinterName).Keys(i)
+                        PaperName = valueNameMedia
+                        l.CanonicalMediaName = PaperName 'CanonicalMediaName
+                    End If
                 End If
             End If
         Next

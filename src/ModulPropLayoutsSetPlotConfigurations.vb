@@ -257,9 +257,11 @@ Module ModulPropLayoutsSetPlotConfigurations
                     Zxc.ConfigName = PrinterName
 
                     'новая бумага
-                    Dim ssss = PrinterCanonicalToLocale.Item(PrinterName).Keys(NewPapetIndex)
-                    PaperName = ssss
-                    Zxc.CanonicalMediaName = PaperName
+                    If NewPapetIndex >= 0 Then
+                        Dim ssss = PrinterCanonicalToLocale.Item(PrinterName).Keys(NewPapetIndex)
+                        PaperName = ssss
+                        Zxc.CanonicalMediaName = PaperName
+                    End If
 
                     'Новый стил печати
                     If PrintStil = "None" Then PrintStil = ""
@@ -467,9 +469,11 @@ Module ModulPropLayoutsSetPlotConfigurations
 
                     ' The same index rule as in NewPrinterName applies: the combo position selects
                     ' a key of PrinterCanonicalToLocale for this printer.
-                    Dim ssss = PrinterCanonicalToLocale.Item(PrinterName).Keys(NewPapetIndex)
-                    PaperName = ssss
-                    Zxc.CanonicalMediaName = PaperName
+                    If NewPapetIndex >= 0 Then
+                        Dim ssss = PrinterCanonicalToLocale.Item(PrinterName).Keys(NewPapetIndex)
+                        PaperName = ssss
+                        Zxc.CanonicalMediaName = PaperName
+                    End If
                 End If
             End If
         Next

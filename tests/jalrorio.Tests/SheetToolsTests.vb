@@ -463,6 +463,44 @@ udm{
         End Try
     End Sub
 
+    ' Job 49: a row whose new-name cell is empty keeps its layout's name.
+    <Fact>
+    Public Sub PageSetupTableKeepsALayoutWithoutNewName()
+        FindFrames()
+        ThisDrawing.Layouts.Add("Layout2")
+        Dim Frm = OpenTool(Of FormTempPropLayouts)("Button_EditPropLayouts")
+        Try
+            Click(Frm, "Button_GetActiveDrawing_Click")
+            Dim Row = Enumerable.Range(0, Frm.Tablica.RowCount).Single(Function(r) CStr(Frm.Tablica(LColLayoutName, r).Value) = "Layout2")
+            Frm.Tablica(LColLayoutNewName, Row).Value = ""
+            Click(Frm, "Button_NewNameAll_Click")
+            Assert.Equal({"Layout1", "Layout2"}, LayoutNames())
+        Finally
+            Frm.Close()
+        End Try
+    End Sub
+
+    ' Job 49: a row asking for the other orientation and the other flip state gets both.
+    <Fact>
+    Public Sub PageSetupTableChangesOrientationAndFlipTogether()
+        FindFrames()
+        Dim Frm = OpenTool(Of FormTempPropLayouts)("Button_EditPropLayouts")
+        Try
+            Click(Frm, "Button_GetActiveDrawing_Click")
+            Dim RowOf As Func(Of Integer) = Function() Enumerable.Range(0, Frm.Tablica.RowCount).Single(Function(r) CStr(Frm.Tablica(LColLayoutName, r).Value) = "Layout1")
+            Dim Orientation = If(CStr(Frm.Tablica(LColOrientation, RowOf()).Value) = "Album", "Portrait", "Album")
+            Dim Flip = Not CBool(Frm.Tablica(LColPerevorot, RowOf()).Value)
+            Frm.Tablica(LColOrientation, RowOf()).Value = Orientation
+            Frm.Tablica(LColPerevorot, RowOf()).Value = Flip
+            Click(Frm, "Button_PrinterNameAll_Click")
+            Click(Frm, "Button_GetActiveDrawing_Click")
+            Assert.Equal(Orientation, CStr(Frm.Tablica(LColOrientation, RowOf()).Value))
+            Assert.Equal(Flip, CBool(Frm.Tablica(LColPerevorot, RowOf()).Value))
+        Finally
+            Frm.Close()
+        End Try
+    End Sub
+
     ' Job 50: copy and paste in the drawing-property table move the selected rows.
     <Fact>
     Public Sub PropertyRowsAreCopiedAndPasted()
