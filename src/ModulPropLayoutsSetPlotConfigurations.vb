@@ -341,11 +341,12 @@ Module ModulPropLayoutsSetPlotConfigurations
                     ElseIf Orientation = "Portrait" And PlotPaperRotation = 1 Then
                         Zxc.PlotRotation = 0
                     ElseIf Orientation = "Portrait" And PlotPaperRotation = 2 Then
-                        Zxc.PlotRotation = 1
+                        Zxc.PlotRotation = 3
                     ElseIf Orientation = "Portrait" And PlotPaperRotation = 3 Then
                         Zxc.PlotRotation = 2
                     End If
 
+                    PlotPaperRotation = Zxc.PlotRotation
                     ' Flip is toggled by moving the rotation code two steps: 0 and 2 swap, 1 and 3
                     ' swap.
                     If Perevorot = NanoPaperObj2 Then
@@ -629,7 +630,7 @@ Module ModulPropLayoutsSetPlotConfigurations
                     ElseIf Obj = "Portrait" And PlotPaperRotation = 1 Then
                         Zxc.PlotRotation = 0
                     ElseIf Obj = "Portrait" And PlotPaperRotation = 2 Then
-                        Zxc.PlotRotation = 1
+                        Zxc.PlotRotation = 3
                     ElseIf Obj = "Portrait" And PlotPaperRotation = 3 Then
                         Zxc.PlotRotation = 2
                     End If
