@@ -36,7 +36,7 @@ Module ModulSPDSExtension
         ReDim Preserve Massive1ParamSelect(0 To UBound(Massive1ParamSelect) + 1)
         ReDim Preserve Massive2ParamSelect(0 To UBound(Massive2ParamSelect) + 1)
         Massive1ParamSelect(UBound(Massive1ParamSelect)) = 2
-        Massive2ParamSelect(UBound(Massive2ParamSelect)) = "POLYLINE"
+        Massive2ParamSelect(UBound(Massive2ParamSelect)) = "*Siberia.Format*"
         ' The layer condition sits inside the first AND group, so it narrows only this branch; the
         ' second group adds its own copy below.
         If SpisokDostupnihSloev <> "" Then
@@ -144,7 +144,7 @@ Module ModulSPDSExtension
 
     ''' <summary>
     ''' Deletes helper-layer objects only on the layouts the checkboxes pick. With both boxes
-    ''' unchecked, nothing is deleted.
+    ''' checked or both unchecked, every layout is cleaned.
     ''' </summary>
     Sub SubOchistitSloiSPDSExtension()
         On Error Resume Next
@@ -172,7 +172,7 @@ Module ModulSPDSExtension
             Next
         End If
 
-        If FormPrint.Check_VModeli.Checked = True And FormPrint.Check_VListe.Checked = True Then
+        If FormPrint.Check_VModeli.Checked = FormPrint.Check_VListe.Checked Then
             Dim adoLayout As Object
             Dim NameLayoutTek As String
 
@@ -252,7 +252,7 @@ Module ModulSPDSExtension
         MaxRam(1) = MaxUgolTochkaY
         MaxRam(2) = 0
         SpisokPechati.Select(ParamMode.Mode1Ramka, MinRam, MaxRam, Massive1ParamSelect, Massive2ParamSelect)
-        If SpisokPechati.Count = 0 Then Exit Function
+        If SpisokPechati.Count = 0 Then SpisokPechati.Delete() : Exit Function
         Dim obj
         For Each obj In SpisokPechati
             If obj Is Nothing Then Continue For
