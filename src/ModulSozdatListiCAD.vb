@@ -447,7 +447,7 @@ Module ModulSozdatListiCAD
 
                 If FormSozdatListi.Radio_MasshtabPoVieport.Checked = True Then
                     VportilklWidth = VportilklWidth * MashtabViewport
-                    VportilklHeight = VportilklHeight * MashtabViewport
+                    VportilklHeight = (YmaxTochno - YminTochno) * MashtabViewport
                 End If
 
                 ' RamkaPrirachenie is a margin added on every side, e.g. width 420 with margin 5
@@ -730,7 +730,7 @@ Module ModulSozdatListiCAD
         ElseIf OrientaciaLista = "Portrait" And CanonicalMediaName = 1 Then
             Layout.PlotRotation = 0
         ElseIf OrientaciaLista = "Portrait" And CanonicalMediaName = 2 Then
-            Layout.PlotRotation = 1
+            Layout.PlotRotation = 3
         ElseIf OrientaciaLista = "Portrait" And CanonicalMediaName = 3 Then
             Layout.PlotRotation = 2
         End If

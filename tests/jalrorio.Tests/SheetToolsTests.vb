@@ -281,6 +281,40 @@ Public Class SheetToolsTests
         End Try
     End Sub
 
+    ' Job 44: all frames on one layout, scaled by the viewport scale: each viewport keeps the
+    ' frame's proportions (420 x 297 at 1:2 gives 210 x 148.5).
+    <Fact>
+    Public Sub ViewportsOnOneLayoutKeepTheFrameProportions()
+        FindFrames()
+        Dim Listi = OpenTool(Of FormTempSozdatListi)("Button_SozdatListi")
+        Try
+            Click(Listi, "Button_Update_Click")
+            Listi.Radio_ViewportAll.Checked = True
+            Listi.Radio_MasshtabPoVieport.Checked = True
+            Listi.Text_MashtabModel.Text = "2"
+            Listi.Text_RamkaPrirachenie.Text = "0"
+            Click(Listi, "Button_Start_Click")
+        Finally
+            Listi.Radio_ViewportOne.Checked = True
+            Listi.Text_MashtabModel.Text = "1"
+            Listi.Close()
+        End Try
+        Dim Sizes As New List(Of Double())
+        For Each Name In LayoutNames()
+            For Each e In ThisDrawing.Layouts.Item(Name).Block
+                If TypeOf e Is AcadPViewport Then
+                    Dim MinP As Object = Nothing, MaxP As Object = Nothing
+                    e.GetBoundingBox(MinP, MaxP)
+                    Sizes.Add({MaxP(0) - MinP(0), MaxP(1) - MinP(1)})
+                End If
+            Next
+        Next
+        Assert.Equal(2, Sizes.Count)
+        For Each Size In Sizes
+            Assert.Equal({210.0, 148.5}, Size)
+        Next
+    End Sub
+
     ' Jobs 44, 42 and 45: layouts are created for the frames, renamed, then each written to its
     ' own drawing file.
     <Fact>
