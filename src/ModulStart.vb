@@ -34,9 +34,11 @@ Module ModulStart
         If TypeProgStart = "CAD" Then
             CADPodklusen = True
             GetActivRunCommandMessageBox()
+            ThisDrawing = Nothing
             ThisDrawing = AppCAD.ActiveDocument
             AppMarkaCAD = 1
             GetVersionCAD()
+            If ProverkaOpenDoc = True AndAlso ThisDrawing Is Nothing Then CADPodklusen = False
             Exit Sub
         End If
 

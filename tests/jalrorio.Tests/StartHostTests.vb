@@ -37,6 +37,9 @@ Public Class StartHostTests
             Assert.True(GetCADPodklusen(True))
             Assert.Same(App, AppCAD)
             Assert.Same(App.ActiveDocument, ThisDrawing)
+            ' With no drawing open, a connection that needs one fails
+            App.Documents.Close()
+            Assert.False(GetCADPodklusen(True))
         Finally
             TypeProgStart = "EXE"
             FormPrint.Show()
