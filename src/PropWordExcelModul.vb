@@ -20,7 +20,13 @@ Module PropWordExcelModul
             Case ".docx"
                 dictProp = GetWordCustomProperties(sFileProp)
             Case ".xlsx"
-                dictProp = GetExelCustomProperties(sFileProp)
+                Try
+                    dictProp = GetExelCustomProperties(sFileProp)
+                Catch ex As Exception
+                    torvolio.TopMostMessageBox.Show("Ошибка чтения свойств: " & ex.Message, NamePrograma,
+                            MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return
+                End Try
             Case Else
                 torvolio.TopMostMessageBox.Show("Неподдерживаемый формат файла!" & vbCrLf &
                         "Поддерживаются только .docx и .xlsx", NamePrograma,
@@ -59,6 +65,7 @@ Module PropWordExcelModul
             Next
         End With
 
+        Err.Clear()
         If dictProp.Count > 0 Then
             Dim sExtension = Path.GetExtension(sFileProp).ToLower()
             If sExtension.Contains(".docx") Then
@@ -75,6 +82,12 @@ Module PropWordExcelModul
         Else
             torvolio.TopMostMessageBox.Show("Нет свойств для записи!", NamePrograma,
                                           MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return
+        End If
+
+        If Err.Number <> 0 Then
+            torvolio.TopMostMessageBox.Show("Ошибка записи свойств: " & Err.Description, NamePrograma,
+                                          MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End If
 
@@ -130,8 +143,6 @@ Module PropWordExcelModul
 
         Dim customDict As New Dictionary(Of String, String)
 
-        On Error Resume Next
-
         Using excelDoc As SpreadsheetDocument = SpreadsheetDocument.Open(DocPath, False)
 
             If excelDoc Is Nothing Then
@@ -172,7 +183,6 @@ Module PropWordExcelModul
     End Function
     Public Sub AddWordCustomProperties(DocPath As String, DictProperties As Dictionary(Of String, String))
 
-        On Error Resume Next
         Using wordDoc As WordprocessingDocument = WordprocessingDocument.Open(DocPath, True)
 
             Dim mainPart = wordDoc.MainDocumentPart
@@ -230,7 +240,6 @@ Module PropWordExcelModul
 
     Public Sub AddExelCustomProperties(DocPath As String, DictProperties As Dictionary(Of String, String))
 
-        On Error Resume Next
         Using excelDoc As SpreadsheetDocument = SpreadsheetDocument.Open(DocPath, True)
 
             Dim workbookPart = excelDoc.WorkbookPart
