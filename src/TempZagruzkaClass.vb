@@ -65,6 +65,8 @@ Public Class TempZagruzkaClass : Implements IDisposable
                 End If
             End If
             If PoiskZagruzkaModule.ZagruzkaStop Then
+                Zagruzka.Dispose()
+                MeShow = False
                 StopThread()
                 Exit Do
             Else
