@@ -49,6 +49,7 @@ Public Class TempZagruzkaUpdatePrinterClass
                 End If
             End If
             If ZagruzkaUpdatePrinterStop Then
+                Zagruzka.Dispose()
                 StopThread()
                 Exit Do
             Else
