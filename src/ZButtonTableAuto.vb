@@ -165,17 +165,19 @@ Public Class ZButtonTableAuto
         ' An empty grid ends here, before any event is raised.
         If Tablica.Rows.Count = 0 Then Exit Sub
 
-        ' Raised before the question and the deletion, so it also fires when the user answers No.
-        RaiseEvent ZAfterDelete(Me, New AfterDeleteEventArgs() With {
-                    .DelOdinStr = True
-                    })
-
+        ' ZAfterDelete is raised only after the rows have been deleted.
         If ZaprosDeleteRow = True Then
             If TopMostMessageBox.Show(Lang_DeleteRowsTabl, NamePrograma, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 Grid.SubDeleteRows(Tablica, True)
+                RaiseEvent ZAfterDelete(Me, New AfterDeleteEventArgs() With {
+                    .DelOdinStr = True
+                    })
             End If
         Else
             Grid.SubDeleteRows(Tablica, True)
+            RaiseEvent ZAfterDelete(Me, New AfterDeleteEventArgs() With {
+                    .DelOdinStr = True
+                    })
         End If
 
         ' Also raised when the user declined the deletion.
