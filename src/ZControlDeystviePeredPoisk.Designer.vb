@@ -34,6 +34,7 @@ Partial Class ZControlDeystviePeredPoisk
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
         Me.PictureBox3 = New System.Windows.Forms.PictureBox()
         Me.Panel_PeredPrintVipolnit = New System.Windows.Forms.Panel()
+        Me.Panel_PeredPoiskViewportsGroup = New System.Windows.Forms.Panel()
         Me.Radio_PeredPoiskViewportsOFF = New System.Windows.Forms.RadioButton()
         Me.Radio_PeredPoiskViewportsON = New System.Windows.Forms.RadioButton()
         Me.Check_PeredPoiskViewports = New System.Windows.Forms.CheckBox()
@@ -222,8 +223,7 @@ Partial Class ZControlDeystviePeredPoisk
         '
         'Panel_PeredPrintVipolnit
         '
-        Me.Panel_PeredPrintVipolnit.Controls.Add(Me.Radio_PeredPoiskViewportsOFF)
-        Me.Panel_PeredPrintVipolnit.Controls.Add(Me.Radio_PeredPoiskViewportsON)
+        Me.Panel_PeredPrintVipolnit.Controls.Add(Me.Panel_PeredPoiskViewportsGroup)
         Me.Panel_PeredPrintVipolnit.Controls.Add(Me.Check_PeredPoiskViewports)
         Me.Panel_PeredPrintVipolnit.Controls.Add(Me.Radio_PeredPoiskNEVidelitRamki)
         Me.Panel_PeredPrintVipolnit.Controls.Add(Me.Radio_PeredPoiskVidelitRamki)
@@ -235,11 +235,21 @@ Partial Class ZControlDeystviePeredPoisk
         Me.Panel_PeredPrintVipolnit.Size = New System.Drawing.Size(275, 130)
         Me.Panel_PeredPrintVipolnit.TabIndex = 99
         '
+        'Panel_PeredPoiskViewportsGroup
+        '
+        Me.Panel_PeredPoiskViewportsGroup.Controls.Add(Me.Radio_PeredPoiskViewportsOFF)
+        Me.Panel_PeredPoiskViewportsGroup.Controls.Add(Me.Radio_PeredPoiskViewportsON)
+        Me.Panel_PeredPoiskViewportsGroup.Location = New System.Drawing.Point(92, 50)
+        Me.Panel_PeredPoiskViewportsGroup.Margin = New System.Windows.Forms.Padding(0)
+        Me.Panel_PeredPoiskViewportsGroup.Name = "Panel_PeredPoiskViewportsGroup"
+        Me.Panel_PeredPoiskViewportsGroup.Size = New System.Drawing.Size(180, 17)
+        Me.Panel_PeredPoiskViewportsGroup.TabIndex = 58
+        '
         'Radio_PeredPoiskViewportsOFF
         '
         Me.Radio_PeredPoiskViewportsOFF.AutoSize = True
         Me.Radio_PeredPoiskViewportsOFF.Enabled = False
-        Me.Radio_PeredPoiskViewportsOFF.Location = New System.Drawing.Point(182, 50)
+        Me.Radio_PeredPoiskViewportsOFF.Location = New System.Drawing.Point(90, 0)
         Me.Radio_PeredPoiskViewportsOFF.Margin = New System.Windows.Forms.Padding(1)
         Me.Radio_PeredPoiskViewportsOFF.Name = "Radio_PeredPoiskViewportsOFF"
         Me.Radio_PeredPoiskViewportsOFF.Size = New System.Drawing.Size(84, 17)
@@ -252,7 +262,7 @@ Partial Class ZControlDeystviePeredPoisk
         Me.Radio_PeredPoiskViewportsON.AutoSize = True
         Me.Radio_PeredPoiskViewportsON.Checked = True
         Me.Radio_PeredPoiskViewportsON.Enabled = False
-        Me.Radio_PeredPoiskViewportsON.Location = New System.Drawing.Point(92, 50)
+        Me.Radio_PeredPoiskViewportsON.Location = New System.Drawing.Point(0, 0)
         Me.Radio_PeredPoiskViewportsON.Margin = New System.Windows.Forms.Padding(1)
         Me.Radio_PeredPoiskViewportsON.Name = "Radio_PeredPoiskViewportsON"
         Me.Radio_PeredPoiskViewportsON.Size = New System.Drawing.Size(76, 17)
@@ -645,6 +655,7 @@ Partial Class ZControlDeystviePeredPoisk
     Friend WithEvents Radio_PeredPoiskViewportsON As System.Windows.Forms.RadioButton
     Friend WithEvents Radio_PeredPoiskViewportsOFF As System.Windows.Forms.RadioButton
     Friend WithEvents Panel_PeredPrintVipolnit As System.Windows.Forms.Panel
+    Friend WithEvents Panel_PeredPoiskViewportsGroup As System.Windows.Forms.Panel
     Friend WithEvents Panel_PeredPoiskLisp As Panel
     Friend WithEvents Panel_PeredPoiskScript As Panel
     Friend WithEvents Panel_PeredPoiskComStr As Panel
