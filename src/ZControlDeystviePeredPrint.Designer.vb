@@ -35,6 +35,7 @@ Partial Class ZControlDeystviePeredPrint
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
         Me.PictureBox3 = New System.Windows.Forms.PictureBox()
         Me.Panel_PeredPrintVipolnit = New System.Windows.Forms.Panel()
+        Me.Panel_PeredPrintViewportsGroup = New System.Windows.Forms.Panel()
         Me.Radio_PeredPrintViewportsOFF = New System.Windows.Forms.RadioButton()
         Me.Radio_PeredPrintViewportsON = New System.Windows.Forms.RadioButton()
         Me.Check_PeredPrintCreateNewString = New System.Windows.Forms.CheckBox()
@@ -234,8 +235,7 @@ Partial Class ZControlDeystviePeredPrint
         '
         'Panel_PeredPrintVipolnit
         '
-        Me.Panel_PeredPrintVipolnit.Controls.Add(Me.Radio_PeredPrintViewportsOFF)
-        Me.Panel_PeredPrintVipolnit.Controls.Add(Me.Radio_PeredPrintViewportsON)
+        Me.Panel_PeredPrintVipolnit.Controls.Add(Me.Panel_PeredPrintViewportsGroup)
         Me.Panel_PeredPrintVipolnit.Controls.Add(Me.Check_PeredPrintCreateNewString)
         Me.Panel_PeredPrintVipolnit.Controls.Add(Me.Check_PeredPrintViewports)
         Me.Panel_PeredPrintVipolnit.Controls.Add(Me.Radio_PeredPrintNEVidelitRamki)
@@ -248,11 +248,21 @@ Partial Class ZControlDeystviePeredPrint
         Me.Panel_PeredPrintVipolnit.Size = New System.Drawing.Size(275, 130)
         Me.Panel_PeredPrintVipolnit.TabIndex = 99
         '
+        'Panel_PeredPrintViewportsGroup
+        '
+        Me.Panel_PeredPrintViewportsGroup.Controls.Add(Me.Radio_PeredPrintViewportsOFF)
+        Me.Panel_PeredPrintViewportsGroup.Controls.Add(Me.Radio_PeredPrintViewportsON)
+        Me.Panel_PeredPrintViewportsGroup.Location = New System.Drawing.Point(92, 49)
+        Me.Panel_PeredPrintViewportsGroup.Margin = New System.Windows.Forms.Padding(0)
+        Me.Panel_PeredPrintViewportsGroup.Name = "Panel_PeredPrintViewportsGroup"
+        Me.Panel_PeredPrintViewportsGroup.Size = New System.Drawing.Size(174, 17)
+        Me.Panel_PeredPrintViewportsGroup.TabIndex = 58
+        '
         'Radio_PeredPrintViewportsOFF
         '
         Me.Radio_PeredPrintViewportsOFF.AutoSize = True
         Me.Radio_PeredPrintViewportsOFF.Enabled = False
-        Me.Radio_PeredPrintViewportsOFF.Location = New System.Drawing.Point(182, 49)
+        Me.Radio_PeredPrintViewportsOFF.Location = New System.Drawing.Point(90, 0)
         Me.Radio_PeredPrintViewportsOFF.Margin = New System.Windows.Forms.Padding(1)
         Me.Radio_PeredPrintViewportsOFF.Name = "Radio_PeredPrintViewportsOFF"
         Me.Radio_PeredPrintViewportsOFF.Size = New System.Drawing.Size(84, 17)
@@ -265,7 +275,7 @@ Partial Class ZControlDeystviePeredPrint
         Me.Radio_PeredPrintViewportsON.AutoSize = True
         Me.Radio_PeredPrintViewportsON.Checked = True
         Me.Radio_PeredPrintViewportsON.Enabled = False
-        Me.Radio_PeredPrintViewportsON.Location = New System.Drawing.Point(92, 49)
+        Me.Radio_PeredPrintViewportsON.Location = New System.Drawing.Point(0, 0)
         Me.Radio_PeredPrintViewportsON.Margin = New System.Windows.Forms.Padding(1)
         Me.Radio_PeredPrintViewportsON.Name = "Radio_PeredPrintViewportsON"
         Me.Radio_PeredPrintViewportsON.Size = New System.Drawing.Size(76, 17)
@@ -656,6 +666,7 @@ Partial Class ZControlDeystviePeredPrint
     Friend WithEvents Check_PeredPrintViewports As CheckBox
     Friend WithEvents Radio_PeredPrintViewportsON As RadioButton
     Friend WithEvents Radio_PeredPrintViewportsOFF As RadioButton
+    Friend WithEvents Panel_PeredPrintViewportsGroup As Panel
     Friend WithEvents Button_PeredPrintLisp As Button
     Friend WithEvents Button_PeredPrintScript As Button
     Friend WithEvents Button_PeredPrintComStr As Button
