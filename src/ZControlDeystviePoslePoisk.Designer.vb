@@ -35,6 +35,7 @@ Partial Class ZControlDeystviePoslePoisk
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
         Me.PictureBox3 = New System.Windows.Forms.PictureBox()
         Me.Panel_PoslePoiskVipolnit = New System.Windows.Forms.Panel()
+        Me.Panel_PoslePoiskViewports = New System.Windows.Forms.Panel()
         Me.Radio_PoslePoiskViewportsOFF = New System.Windows.Forms.RadioButton()
         Me.Radio_PoslePoiskViewportsON = New System.Windows.Forms.RadioButton()
         Me.Check_PoslePoiskCreateNewString = New System.Windows.Forms.CheckBox()
@@ -243,8 +244,7 @@ Partial Class ZControlDeystviePoslePoisk
         '
         'Panel_PoslePoiskVipolnit
         '
-        Me.Panel_PoslePoiskVipolnit.Controls.Add(Me.Radio_PoslePoiskViewportsOFF)
-        Me.Panel_PoslePoiskVipolnit.Controls.Add(Me.Radio_PoslePoiskViewportsON)
+        Me.Panel_PoslePoiskVipolnit.Controls.Add(Me.Panel_PoslePoiskViewports)
         Me.Panel_PoslePoiskVipolnit.Controls.Add(Me.Check_PoslePoiskCreateNewString)
         Me.Panel_PoslePoiskVipolnit.Controls.Add(Me.Check_PoslePoiskViewports)
         Me.Panel_PoslePoiskVipolnit.Controls.Add(Me.Radio_PoslePoiskNEVidelitRamki)
@@ -257,11 +257,21 @@ Partial Class ZControlDeystviePoslePoisk
         Me.Panel_PoslePoiskVipolnit.Size = New System.Drawing.Size(279, 130)
         Me.Panel_PoslePoiskVipolnit.TabIndex = 101
         '
+        'Panel_PoslePoiskViewports
+        '
+        Me.Panel_PoslePoiskViewports.Controls.Add(Me.Radio_PoslePoiskViewportsOFF)
+        Me.Panel_PoslePoiskViewports.Controls.Add(Me.Radio_PoslePoiskViewportsON)
+        Me.Panel_PoslePoiskViewports.Location = New System.Drawing.Point(93, 48)
+        Me.Panel_PoslePoiskViewports.Margin = New System.Windows.Forms.Padding(0)
+        Me.Panel_PoslePoiskViewports.Name = "Panel_PoslePoiskViewports"
+        Me.Panel_PoslePoiskViewports.Size = New System.Drawing.Size(180, 19)
+        Me.Panel_PoslePoiskViewports.TabIndex = 58
+        '
         'Radio_PoslePoiskViewportsOFF
         '
         Me.Radio_PoslePoiskViewportsOFF.AutoSize = True
         Me.Radio_PoslePoiskViewportsOFF.Enabled = False
-        Me.Radio_PoslePoiskViewportsOFF.Location = New System.Drawing.Point(184, 49)
+        Me.Radio_PoslePoiskViewportsOFF.Location = New System.Drawing.Point(91, 1)
         Me.Radio_PoslePoiskViewportsOFF.Margin = New System.Windows.Forms.Padding(1)
         Me.Radio_PoslePoiskViewportsOFF.Name = "Radio_PoslePoiskViewportsOFF"
         Me.Radio_PoslePoiskViewportsOFF.Size = New System.Drawing.Size(84, 17)
@@ -274,7 +284,7 @@ Partial Class ZControlDeystviePoslePoisk
         Me.Radio_PoslePoiskViewportsON.AutoSize = True
         Me.Radio_PoslePoiskViewportsON.Checked = True
         Me.Radio_PoslePoiskViewportsON.Enabled = False
-        Me.Radio_PoslePoiskViewportsON.Location = New System.Drawing.Point(94, 49)
+        Me.Radio_PoslePoiskViewportsON.Location = New System.Drawing.Point(1, 1)
         Me.Radio_PoslePoiskViewportsON.Margin = New System.Windows.Forms.Padding(1)
         Me.Radio_PoslePoiskViewportsON.Name = "Radio_PoslePoiskViewportsON"
         Me.Radio_PoslePoiskViewportsON.Size = New System.Drawing.Size(76, 17)
@@ -742,4 +752,5 @@ Partial Class ZControlDeystviePoslePoisk
     Friend WithEvents Panel_PoslePoiskScript As Panel
     Friend WithEvents Panel_PoslePoiskComStr As Panel
     Friend WithEvents Panel_PoslePoiskStart As Panel
+    Friend WithEvents Panel_PoslePoiskViewports As Panel
 End Class
