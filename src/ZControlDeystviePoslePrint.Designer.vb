@@ -57,6 +57,7 @@ Partial Class ZControlDeystviePoslePrint
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
         Me.PictureBox3 = New System.Windows.Forms.PictureBox()
         Me.Panel_PoslePrintVipolnit = New System.Windows.Forms.Panel()
+        Me.Panel_PoslePrintViewports = New System.Windows.Forms.Panel()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.Panel_PoslePrintLisp = New System.Windows.Forms.Panel()
         Me.Panel_PoslePrintScript = New System.Windows.Forms.Panel()
@@ -93,7 +94,7 @@ Partial Class ZControlDeystviePoslePrint
         Me.Radio_PoslePrintViewportsON.AutoSize = True
         Me.Radio_PoslePrintViewportsON.Checked = True
         Me.Radio_PoslePrintViewportsON.Enabled = False
-        Me.Radio_PoslePrintViewportsON.Location = New System.Drawing.Point(92, 49)
+        Me.Radio_PoslePrintViewportsON.Location = New System.Drawing.Point(4, 1)
         Me.Radio_PoslePrintViewportsON.Margin = New System.Windows.Forms.Padding(1)
         Me.Radio_PoslePrintViewportsON.Name = "Radio_PoslePrintViewportsON"
         Me.Radio_PoslePrintViewportsON.Size = New System.Drawing.Size(76, 17)
@@ -106,7 +107,7 @@ Partial Class ZControlDeystviePoslePrint
         '
         Me.Radio_PoslePrintViewportsOFF.AutoSize = True
         Me.Radio_PoslePrintViewportsOFF.Enabled = False
-        Me.Radio_PoslePrintViewportsOFF.Location = New System.Drawing.Point(182, 49)
+        Me.Radio_PoslePrintViewportsOFF.Location = New System.Drawing.Point(94, 1)
         Me.Radio_PoslePrintViewportsOFF.Margin = New System.Windows.Forms.Padding(1)
         Me.Radio_PoslePrintViewportsOFF.Name = "Radio_PoslePrintViewportsOFF"
         Me.Radio_PoslePrintViewportsOFF.Size = New System.Drawing.Size(84, 17)
@@ -477,8 +478,7 @@ Partial Class ZControlDeystviePoslePrint
         '
         'Panel_PoslePrintVipolnit
         '
-        Me.Panel_PoslePrintVipolnit.Controls.Add(Me.Radio_PoslePrintViewportsOFF)
-        Me.Panel_PoslePrintVipolnit.Controls.Add(Me.Radio_PoslePrintViewportsON)
+        Me.Panel_PoslePrintVipolnit.Controls.Add(Me.Panel_PoslePrintViewports)
         Me.Panel_PoslePrintVipolnit.Controls.Add(Me.Check_PoslePrintCreateNewString)
         Me.Panel_PoslePrintVipolnit.Controls.Add(Me.Check_PoslePrintViewports)
         Me.Panel_PoslePrintVipolnit.Controls.Add(Me.Radio_PoslePrintNEVidelitRamki)
@@ -490,6 +490,15 @@ Partial Class ZControlDeystviePoslePrint
         Me.Panel_PoslePrintVipolnit.Name = "Panel_PoslePrintVipolnit"
         Me.Panel_PoslePrintVipolnit.Size = New System.Drawing.Size(275, 124)
         Me.Panel_PoslePrintVipolnit.TabIndex = 99
+        '
+        'Panel_PoslePrintViewports
+        '
+        Me.Panel_PoslePrintViewports.Controls.Add(Me.Radio_PoslePrintViewportsOFF)
+        Me.Panel_PoslePrintViewports.Controls.Add(Me.Radio_PoslePrintViewportsON)
+        Me.Panel_PoslePrintViewports.Location = New System.Drawing.Point(88, 48)
+        Me.Panel_PoslePrintViewports.Name = "Panel_PoslePrintViewports"
+        Me.Panel_PoslePrintViewports.Size = New System.Drawing.Size(185, 20)
+        Me.Panel_PoslePrintViewports.TabIndex = 103
         '
         'PictureBox1
         '
@@ -659,6 +668,7 @@ Partial Class ZControlDeystviePoslePrint
     Friend WithEvents Button_PoslePrintScript As Button
     Friend WithEvents Button_PoslePrintComStr As Button
     Friend WithEvents Panel_PoslePrintVipolnit As Panel
+    Friend WithEvents Panel_PoslePrintViewports As Panel
     Friend WithEvents Panel_PoslePrintLisp As Panel
     Friend WithEvents Panel_PoslePrintScript As Panel
     Friend WithEvents Panel_PoslePrintComStr As Panel

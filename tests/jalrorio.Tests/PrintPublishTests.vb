@@ -335,4 +335,37 @@ Public Class PrintPublishTests
             RestoreTemplates()
         End Try
     End Sub
+
+    ' Job 37: in every stage the viewport choice and the frame choice are two groups: picking one keeps the other.
+    <Fact>
+    Public Sub ActionViewportAndFrameChoicesAreSeparateGroups()
+        StartProgram()
+        Dim Frm As New FormTempDeystvie
+        Try
+            Frm.Show(FormPrint)
+            With Frm.Control_DeystviePeredPoisk
+                .Radio_PeredPoiskNEVidelitRamki.Checked = True
+                .Radio_PeredPoiskViewportsOFF.Checked = True
+                Assert.True(.Radio_PeredPoiskNEVidelitRamki.Checked)
+            End With
+            With Frm.Control_DeystviePoslePoisk
+                .Radio_PoslePoiskNEVidelitRamki.Checked = True
+                .Radio_PoslePoiskViewportsOFF.Checked = True
+                Assert.True(.Radio_PoslePoiskNEVidelitRamki.Checked)
+            End With
+            With Frm.Control_DeystviePeredPrint
+                .Radio_PeredPrintNEVidelitRamki.Checked = True
+                .Radio_PeredPrintViewportsOFF.Checked = True
+                Assert.True(.Radio_PeredPrintNEVidelitRamki.Checked)
+            End With
+            With Frm.Control_DeystviePoslePrint
+                .Radio_PoslePrintNEVidelitRamki.Checked = True
+                .Radio_PoslePrintViewportsOFF.Checked = True
+                Assert.True(.Radio_PoslePrintNEVidelitRamki.Checked)
+            End With
+        Finally
+            Frm.Button_Default.PerformClick()
+            Frm.Dispose()
+        End Try
+    End Sub
 End Class
