@@ -32,6 +32,7 @@ Public Class ZControlVedomostAddText
             ' Setting True only stores the flag; the panel is opened only by Menu_Activ_Click.
             If Not value Then
                 Panel_All.Visible = False
+                Menu_Activ.Image = Button_Image.Image
                 Menu_Collaps.Visible = False
                 Menu_VerhSeparator1.Visible = False
                 Menu_VerhSeparator2.Visible = False

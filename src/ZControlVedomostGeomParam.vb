@@ -28,6 +28,7 @@ Public Class ZControlVedomostGeomParam
             VisiblePanel = Value
             If Value = False Then
                 Panel_All.Visible = False
+                Menu_Activ.Image = Button_Image.Image
                 Menu_Collaps.Visible = False
                 Menu_VerhSeparator1.Visible = False
                 Menu_VerhSeparator2.Visible = False
