@@ -207,8 +207,8 @@ Public Class ZNomerName
                 ' separator.
                 If Text_UchetPusto = False And Element = "" Then Continue For
 
-                ' The separator goes before every template position except the first.
-                If i > 0 Then Element = Razdelitel & Element
+                ' The separator goes before every kept element except the first.
+                If i > 0 AndAlso (Text_UchetPusto OrElse Result <> "") Then Element = Razdelitel & Element
                 Result = Result & Element
             Next
         End If
