@@ -73,8 +73,8 @@ Module ZNumerationListModul
 
                             ' Counts the unbroken run of rows with the same group number, starting
                             ' at iGruppa. Example: groups 2, 2, 2, 5 from row 0 give 3. The count
-                            ' runs to the end of the table, not to TekEta.
-                            For j = iGruppa + 1 To .Tablica.Rows.Count - 1
+                            ' stops at TekEta, the end of the current range.
+                            For j = iGruppa + 1 To TekEta
                                 Dim nn As Integer = torvolio.API.CStr_IsNothingNullEmptyTo0(.Tablica.Item(NCGruppa, j).Value)
                                 If nn = TekNomerGruppa Then
                                     HTekCountGruppa += 1
@@ -83,10 +83,10 @@ Module ZNumerationListModul
                                 End If
                             Next
 
-                            ' A new group range opens only when the group number differs from the
-                            ' last one seen. NomerGruppi starts at 0, so a first group numbered 0
-                            ' keeps the initial range of the whole table.
-                            If NomerGruppi <> TekNomerGruppa Then
+                            ' A new group range opens when the group number differs from the
+                            ' last one seen, or when a later line starts. NomerGruppi starts at 0,
+                            ' so a first group numbered 0 keeps the initial range of the whole table.
+                            If NomerGruppi <> TekNomerGruppa OrElse (.Check_SplitByLine.Checked = True AndAlso iGruppa = TekTMA AndAlso iGruppa > 0) Then
                                 ObshiiTMAGruppa = iGruppa
                                 ObshiiEtaGruppa = ObshiiTMAGruppa + HTekCountGruppa - 1
                                 If ObshiiEtaGruppa >= .Tablica.Rows.Count Then
@@ -475,12 +475,12 @@ Module ZNumerationListModul
 MY1:
                 If .Control_ListNumeration.Radio_ListPoPoriadku.Checked = True Then
                     If .Check_SplitByLine.Checked = True Then
+                        .Tablica.Item(NCHelpList, i).Value = .Check_SplitByLine.Text
                         If ListLinia1Kol = False Then
                             If CountLine = 1 Or (TypOldFormat = 0 And CountLine <= 2) Then
                                 .Tablica.Item(NCHelpList, i).Value = .Control_ListNumeration.Check_ListLinia1Kol.Text
                             End If
                         End If
-                        .Tablica.Item(NCHelpList, i).Value = .Check_SplitByLine.Text
                     End If
                 End If
 

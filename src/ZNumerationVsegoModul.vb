@@ -66,9 +66,9 @@ Module ZNumerationVsegoModul
                     If form.Check_SplitByGruppa.Checked = True Or form.Control_VsegoNumeration.Radio_VsegoNaKajdiPervi.Checked = True Or form.Control_VsegoNumeration.Radio_VsegoNaVsehKajdiPervi.Checked = True Then
                         Dim StartRowLineGruppa As Integer = 1
 
-                        ' The run is counted up to the first differing value and may reach past
-                        ' the end of the current line.
-                        For i = direction + 1 To form.Tablica.Rows.Count - 1
+                        ' The run is counted up to the first differing value or the end of the
+                        ' current line.
+                        For i = direction + 1 To EndRowLineBreak
                             Dim rowgruppa As Integer = CStr_IsNothingNullEmptyTo0(form.Tablica.Item(NCGruppa, i).Value)
                             If rowgruppa = Stolbec_NC_NCGruppa Then
                                 StartRowLineGruppa = StartRowLineGruppa + 1
@@ -77,9 +77,9 @@ Module ZNumerationVsegoModul
                             End If
                         Next
 
-                        ' The range is recomputed only when the group number differs from the
-                        ' previous one.
-                        If lastgruppa <> Stolbec_NC_NCGruppa Then
+                        ' The range is recomputed when the group number differs from the
+                        ' previous one, or when a line starts.
+                        If lastgruppa <> Stolbec_NC_NCGruppa OrElse direction = StartRowLineBreak Then
                             ostait = direction
                             ostaitglo = ostait + StartRowLineGruppa - 1
                             If ostaitglo >= form.Tablica.Rows.Count Then
