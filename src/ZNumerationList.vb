@@ -16,6 +16,7 @@ Public Class ZNumerationList
         ' Items are added in InitializeComponent, so this must follow it; index 0 is the unpadded
         ' "#" entry.
         Combo_ListFormat000.SelectedIndex = 0
+        Check_ListPropuskTitulUchetNomer.Enabled = Check_ListPropuskTitul.Checked
     End Sub
     Private Sub Form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 

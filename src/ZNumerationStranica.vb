@@ -16,6 +16,7 @@ Public Class ZNumerationStranica
         ' Items are added in InitializeComponent, so this must follow it; index 0 is the unpadded
         ' "#" entry.
         Combo_StranicaFormat000.SelectedIndex = 0
+        Check_StranicaPropuskTitulUchetNomer.Enabled = Check_StranicaPropuskTitul.Checked
     End Sub
     Private Sub Form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
