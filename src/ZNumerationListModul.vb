@@ -29,7 +29,7 @@ Module ZNumerationListModul
             Dim ObshiiTMAGruppa As Integer = 0
             Dim ObshiiEtaGruppa As Integer = .Tablica.Rows.Count - 1
 
-            Dim NomerGruppi As Integer = 0
+            Dim NomerGruppi As Integer = Integer.MinValue
 
             For i As Integer = 0 To .Tablica.Rows.Count - 1
 
@@ -84,8 +84,8 @@ Module ZNumerationListModul
                             Next
 
                             ' A new group range opens when the group number differs from the
-                            ' last one seen, or when a later line starts. NomerGruppi starts at 0,
-                            ' so a first group numbered 0 keeps the initial range of the whole table.
+                            ' last one seen, or when a later line starts. NomerGruppi starts below
+                            ' any group number, so the first group always opens its own range.
                             If NomerGruppi <> TekNomerGruppa OrElse (.Check_SplitByLine.Checked = True AndAlso iGruppa = TekTMA AndAlso iGruppa > 0) Then
                                 ObshiiTMAGruppa = iGruppa
                                 ObshiiEtaGruppa = ObshiiTMAGruppa + HTekCountGruppa - 1
