@@ -135,7 +135,7 @@ Public Class API
     Public Shared Function CStr_SravnitIgnoreCase(ByVal Text1 As String, ByVal Text2 As String) As Boolean
         On Error Resume Next
 
-        If Text1.ToUpper = Text2.ToUpper Then
+        If String.Equals(Text1?.ToUpper, Text2?.ToUpper) Then
             CStr_SravnitIgnoreCase = True
         Else
             CStr_SravnitIgnoreCase = False
@@ -775,7 +775,7 @@ Public Class API
             If Char.IsNumber(c) = False Then
                 If c.Equals("."c) AndAlso sb.Count(Function(x As Char) x.Equals("."c)) = 0 Then
                 ElseIf Not c.Equals(" "c) Then
-                    NewVal = If(String.IsNullOrEmpty(sb), 0, Convert.ToDouble(sb))
+                    NewVal = If(String.IsNullOrEmpty(sb), 0, Convert.ToDouble(sb, CultureInfo.InvariantCulture))
                     Exit Function
                 Else
                     Continue For
@@ -783,7 +783,7 @@ Public Class API
             End If
             sb += c
         Next c
-        NewVal = If(String.IsNullOrEmpty(sb), 0, Convert.ToDouble(sb))
+        NewVal = If(String.IsNullOrEmpty(sb), 0, Convert.ToDouble(sb, CultureInfo.InvariantCulture))
     End Function
 
 #End Region
