@@ -9,9 +9,9 @@ Public Class GridRowComparer1AsString
     Implements System.Collections.IComparer
 
     ''' <summary>
-    ''' These fields are Shared, so all GridRowComparer1AsString instances read the same values.
-    ''' Each constructor call overwrites them for every instance, including one a grid is still
-    ''' sorting with. Each class has its own set of fields, so the classes do not affect one
+    ''' These fields are Shared, so all GridRowComparer1AsString instances see the same values.
+    ''' Each constructor call overwrites them, but every instance sorts with its own copy of the
+    ''' values its constructor was given. Each class has its own set of fields, so the classes do not affect one
     ''' another.
     ''' </summary>
     Public Shared SortStolbec1 As Int32
@@ -20,6 +20,9 @@ Public Class GridRowComparer1AsString
     ''' value from the last constructor call.
     ''' </summary>
     Public Shared SortOrderModifier As Int32 = 1
+
+    Private mSortStolbec1 As Int32
+    Private mSortOrderModifier As Int32 = 1
 
     ''' <summary>
     ''' SortNaprav is the factor the result is multiplied by. SortCol1 is a zero-based index into
@@ -34,6 +37,8 @@ Public Class GridRowComparer1AsString
 
         SortOrderModifier = SortNaprav
         SortStolbec1 = SortCol1
+        mSortOrderModifier = SortNaprav
+        mSortStolbec1 = SortCol1
     End Sub
 
     Function Compare(ByVal x As Object,
@@ -65,8 +70,8 @@ Public Class GridRowComparer1AsString
         DateiInfoRechts = CType(y, System.Windows.Forms.DataGridViewRow)
 
         ' links sortieren
-        StrLeft = CStr(DateiInfoLinks.Cells(SortStolbec1).Value)
-        StrRight = CStr(DateiInfoRechts.Cells(SortStolbec1).Value)
+        StrLeft = CStr(DateiInfoLinks.Cells(mSortStolbec1).Value)
+        StrRight = CStr(DateiInfoRechts.Cells(mSortStolbec1).Value)
         ' CStr returns Nothing for a Nothing cell value. A value CStr cannot convert also leaves
         ' the string Nothing, because the failing assignment is skipped. This line maps Nothing
         ' and empty alike to "", so missing and empty cells compare as equal and StrCmpLogicalW is
@@ -81,7 +86,7 @@ Public Class GridRowComparer1AsString
         ' Only the sign of the factor matters. SortNaprav 1 keeps ascending order. With -1 the
         ' order is reversed: a -1 from the compare becomes 1. With 0 every pair compares equal, so
         ' the rows get no defined order.
-        Return RetVal * SortOrderModifier
+        Return RetVal * mSortOrderModifier
 
     End Function
 End Class
@@ -92,8 +97,8 @@ End Class
 Public Class GridRowComparer1AsDouble
     Implements System.Collections.IComparer
 
-    Public Shared SortStolbec1 As Int32
-    Public Shared SortOrderModifier As Int32 = 1
+    Public SortStolbec1 As Int32
+    Public SortOrderModifier As Int32 = 1
 
     Public Sub New(
             ByVal SortNaprav As Int32,
@@ -152,10 +157,10 @@ Public Class GridRowComparer2AsString
 
     Implements System.Collections.IComparer
 
-    Public Shared SortStolbec1 As Int32
-    Public Shared SortStolbec2 As Int32
+    Public SortStolbec1 As Int32
+    Public SortStolbec2 As Int32
 
-    Public Shared SortOrderModifier As Int32 = 1
+    Public SortOrderModifier As Int32 = 1
 
     Public Sub New(
             ByVal SortNaprav As Int32,
@@ -224,15 +229,14 @@ Public Class GridRowComparer2SortOtdelnoAsString
 
     Implements System.Collections.IComparer
 
-    Public Shared SortStolbec1 As Int32
-    Public Shared SortStolbec2 As Int32
+    Public SortStolbec1 As Int32
+    Public SortStolbec2 As Int32
 
     ''' <summary>
-    ''' Both factors default to 1, meaning ascending. Like the column indexes, they are Shared and
-    ''' keep whatever the last constructor set.
+    ''' Both factors default to 1, meaning ascending.
     ''' </summary>
-    Public Shared Order1 As Int32 = 1
-    Public Shared Order2 As Int32 = 1
+    Public Order1 As Int32 = 1
+    Public Order2 As Int32 = 1
 
     ''' <summary>
     ''' Both directions come first, then both columns. The other comparers instead take a single
@@ -303,9 +307,9 @@ End Class
 Public Class GridRowComparer2AsDouble
     Implements System.Collections.IComparer
 
-    Public Shared SortStolbec1 As Int32
-    Public Shared SortStolbec2 As Int32
-    Public Shared SortOrderModifier As Int32 = 1
+    Public SortStolbec1 As Int32
+    Public SortStolbec2 As Int32
+    Public SortOrderModifier As Int32 = 1
 
     Public Sub New(
             ByVal SortNaprav As Int32,
@@ -369,10 +373,10 @@ Public Class GridRowComparer2YXXY
 
     Implements System.Collections.IComparer
 
-    Public Shared SortStolbec1 As Int32
-    Public Shared SortStolbec2 As Int32
+    Public SortStolbec1 As Int32
+    Public SortStolbec2 As Int32
 
-    Public Shared SortOrderModifier As Int32 = 1
+    Public SortOrderModifier As Int32 = 1
 
     Public Sub New(
             ByVal SortNaprav As Int32,
@@ -435,10 +439,10 @@ End Class
 Public Class GridRowComparer3
     Implements System.Collections.IComparer
 
-    Public Shared SortStolbec1 As Int32
-    Public Shared SortStolbec2 As Int32
-    Public Shared SortStolbec3 As Int32
-    Public Shared SortOrderModifier As Int32 = 1
+    Public SortStolbec1 As Int32
+    Public SortStolbec2 As Int32
+    Public SortStolbec3 As Int32
+    Public SortOrderModifier As Int32 = 1
 
     Public Sub New(
             ByVal SortNaprav As Int32,
@@ -511,10 +515,10 @@ End Class
 Public Class GridRowComparer3AsString
     Implements System.Collections.IComparer
 
-    Public Shared SortStolbec1 As Int32
-    Public Shared SortStolbec2 As Int32
-    Public Shared SortStolbec3 As Int32
-    Public Shared SortOrderModifier As Int32 = 1
+    Public SortStolbec1 As Int32
+    Public SortStolbec2 As Int32
+    Public SortStolbec3 As Int32
+    Public SortOrderModifier As Int32 = 1
 
     Public Sub New(
             ByVal SortNaprav As Int32,
@@ -588,10 +592,10 @@ End Class
 Public Class GridRowComparer3AsDouble
     Implements System.Collections.IComparer
 
-    Public Shared SortStolbec1 As Int32
-    Public Shared SortStolbec2 As Int32
-    Public Shared SortStolbec3 As Int32
-    Public Shared SortOrderModifier As Int32 = 1
+    Public SortStolbec1 As Int32
+    Public SortStolbec2 As Int32
+    Public SortStolbec3 As Int32
+    Public SortOrderModifier As Int32 = 1
 
     Public Sub New(
             ByVal SortNaprav As Int32,
@@ -667,11 +671,11 @@ Public Class GridRowComparer4
 
     Implements System.Collections.IComparer
 
-    Public Shared SortStolbec1 As Int32
-    Public Shared SortStolbec2 As Int32
-    Public Shared SortStolbec3 As Int32
-    Public Shared SortStolbec4 As Int32
-    Public Shared SortOrderModifier As Int32 = 1
+    Public SortStolbec1 As Int32
+    Public SortStolbec2 As Int32
+    Public SortStolbec3 As Int32
+    Public SortStolbec4 As Int32
+    Public SortOrderModifier As Int32 = 1
 
     Public Sub New(
             ByVal SortNaprav As Int32,
@@ -756,11 +760,11 @@ Public Class GridRowComparer4YXXY
 
     Implements System.Collections.IComparer
 
-    Public Shared SortStolbec1 As Int32
-    Public Shared SortStolbec2 As Int32
-    Public Shared SortStolbec3 As Int32
-    Public Shared SortStolbec4 As Int32
-    Public Shared SortOrderModifier As Int32 = 1
+    Public SortStolbec1 As Int32
+    Public SortStolbec2 As Int32
+    Public SortStolbec3 As Int32
+    Public SortStolbec4 As Int32
+    Public SortOrderModifier As Int32 = 1
 
     Public Sub New(
             ByVal SortNaprav As Int32,
@@ -848,12 +852,12 @@ End Class
 Public Class GridRowComparer5
     Implements System.Collections.IComparer
 
-    Public Shared SortStolbec1 As Int32
-    Public Shared SortStolbec2 As Int32
-    Public Shared SortStolbec3 As Int32
-    Public Shared SortStolbec4 As Int32
-    Public Shared SortStolbec5 As Int32
-    Public Shared SortOrderModifier As Int32 = 1
+    Public SortStolbec1 As Int32
+    Public SortStolbec2 As Int32
+    Public SortStolbec3 As Int32
+    Public SortStolbec4 As Int32
+    Public SortStolbec5 As Int32
+    Public SortOrderModifier As Int32 = 1
 
     Public Sub New(
             ByVal SortNaprav As Int32,

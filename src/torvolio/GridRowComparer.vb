@@ -9,15 +9,11 @@ Namespace torvolio
 Public Class GridRowComparer5YXXY
     Implements IComparer
 
-    ''' <summary>
-    ''' These settings are Shared, so constructing any new comparer changes the columns and
-    ''' direction used by every instance of this class.
-    ''' </summary>
-    Public Shared SortStolbec1 As Integer
-    Public Shared SortStolbec2 As Integer
-    Public Shared SortStolbec3 As Integer
-    Public Shared SortStolbec4 As Integer
-    Public Shared SortStolbec5 As Integer
+    Public SortStolbec1 As Integer
+    Public SortStolbec2 As Integer
+    Public SortStolbec3 As Integer
+    Public SortStolbec4 As Integer
+    Public SortStolbec5 As Integer
     Public Sub New(SortNaprav As Integer, SortCol1 As Integer, SortCol2 As Integer, SortCol3 As Integer, SortCol4 As Integer,
                    SortCol5 As Integer)
         On Error Resume Next
@@ -33,7 +29,7 @@ Public Class GridRowComparer5YXXY
     ''' Multiplies every result: 1 keeps ascending order and -1 reverses it. It stays 1 until a
     ''' constructor sets it.
     ''' </summary>
-    Public Shared _
+    Public _
         SortOrderModifier As _
         Integer = 1
 
@@ -121,16 +117,12 @@ End Class
 Public Class GridRowComparer6
     Implements IComparer
 
-    ''' <summary>
-    ''' Shared like the five-column class: a new instance changes the settings for all instances of
-    ''' this class.
-    ''' </summary>
-    Public Shared SortStolbec1 As Integer
-    Public Shared SortStolbec2 As Integer
-    Public Shared SortStolbec3 As Integer
-    Public Shared SortStolbec4 As Integer
-    Public Shared SortStolbec5 As Integer
-    Public Shared SortStolbec6 As Integer
+    Public SortStolbec1 As Integer
+    Public SortStolbec2 As Integer
+    Public SortStolbec3 As Integer
+    Public SortStolbec4 As Integer
+    Public SortStolbec5 As Integer
+    Public SortStolbec6 As Integer
     Public Sub New(SortNaprav As Integer, SortCol1 As Integer, SortCol2 As Integer, SortCol3 As Integer, SortCol4 As Integer,
                    SortCol5 As Integer,
                    SortCol6 As Integer)
@@ -144,7 +136,7 @@ Public Class GridRowComparer6
         SortStolbec6 = SortCol6
     End Sub
 
-    Public Shared _
+    Public _
         SortOrderModifier As _
         Integer = 1
 
