@@ -115,7 +115,7 @@ Namespace torvolio
 			On Error Resume Next
 			'если файла нет, то создать
 			If Not File.Exists(IniFileName) Then File.WriteAllText(IniFileName, String.Empty, System.Text.Encoding.Unicode)
-			Return True
+			Return File.Exists(IniFileName)
 		End Function
 
 		Public Shared Function IniCreateFolderAPPDATAIniProgramm(ByVal NamePapkaINISaveOpen As String) As String
