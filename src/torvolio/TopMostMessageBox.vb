@@ -143,7 +143,7 @@ Public Class TopMostMessageBox
         ' The URL is read from Tag at click time, and an empty URL makes the button do nothing.
         ' The button has no DialogResult, so the dialog stays open.
         AddHandler ButtonRutube.Click, Sub(sender As Object, e As EventArgs)
-                                           Dim url As String = CType(sender, Button).Tag.ToString()
+                                           Dim url As String = Convert.ToString(CType(sender, Button).Tag)
                                            If Not String.IsNullOrEmpty(url) Then
                                                FileParam.ProcessStartOpenFile(url)
                                            End If
@@ -156,7 +156,7 @@ Public Class TopMostMessageBox
         ButtonYoutube.UseVisualStyleBackColor = True
         ButtonYoutube.Tag = UrlYoutube 'сохраняем ссылку URL в Tag
         AddHandler ButtonYoutube.Click, Sub(sender As Object, e As EventArgs)
-                                            Dim url As String = CType(sender, Button).Tag.ToString()
+                                            Dim url As String = Convert.ToString(CType(sender, Button).Tag)
                                             If Not String.IsNullOrEmpty(url) Then
                                                 FileParam.ProcessStartOpenFile(url)
                                             End If
@@ -259,7 +259,7 @@ Public Class TopMostMessageBox
         ' An empty URL in Tag makes the button do nothing. The button has no DialogResult, so the
         ' dialog stays open.
         AddHandler ButtonRutube.Click, Sub(sender As Object, e As EventArgs)
-                                           Dim url As String = CType(sender, Button).Tag.ToString()
+                                           Dim url As String = Convert.ToString(CType(sender, Button).Tag)
                                            If Not String.IsNullOrEmpty(url) Then
                                                FileParam.ProcessStartOpenFile(url)
                                            End If
@@ -272,7 +272,7 @@ Public Class TopMostMessageBox
         ButtonYoutube.UseVisualStyleBackColor = True
         ButtonYoutube.Tag = UrlYoutube 'сохраняем ссылку URL в Tag
         AddHandler ButtonYoutube.Click, Sub(sender As Object, e As EventArgs)
-                                            Dim url As String = CType(sender, Button).Tag.ToString()
+                                            Dim url As String = Convert.ToString(CType(sender, Button).Tag)
                                             If Not String.IsNullOrEmpty(url) Then
                                                 FileParam.ProcessStartOpenFile(url)
                                             End If
@@ -361,7 +361,7 @@ Public Class TopMostMessageBox
         ButtonRutube.UseVisualStyleBackColor = True
         ButtonRutube.Tag = UrlRutube 'сохраняем ссылку URL в Tag
         AddHandler ButtonRutube.Click, Sub(sender As Object, e As EventArgs)
-                                           Dim url As String = CType(sender, Button).Tag.ToString()
+                                           Dim url As String = Convert.ToString(CType(sender, Button).Tag)
                                            If Not String.IsNullOrEmpty(url) Then
                                                FileParam.ProcessStartOpenFile(url)
                                            End If
@@ -374,7 +374,7 @@ Public Class TopMostMessageBox
         ButtonYoutube.UseVisualStyleBackColor = True
         ButtonYoutube.Tag = UrlYoutube 'сохраняем ссылку URL в Tag
         AddHandler ButtonYoutube.Click, Sub(sender As Object, e As EventArgs)
-                                            Dim url As String = CType(sender, Button).Tag.ToString()
+                                            Dim url As String = Convert.ToString(CType(sender, Button).Tag)
                                             If Not String.IsNullOrEmpty(url) Then
                                                 FileParam.ProcessStartOpenFile(url)
                                             End If
