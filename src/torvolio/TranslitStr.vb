@@ -46,6 +46,7 @@ Public Class TranslitStr
         temp = temp.Replace("Ч", "CH")
 
         temp = temp.Replace("Ш", "SH")
+        temp = temp.Replace("Щ", "SHCH")
         temp = temp.Replace("Ъ", "")
         temp = temp.Replace("Ы", "Y")
         temp = temp.Replace("Ь", "")
@@ -85,6 +86,7 @@ Public Class TranslitStr
         temp = temp.Replace("ч", "ch")
 
         temp = temp.Replace("ш", "sh")
+        temp = temp.Replace("щ", "shch")
         temp = temp.Replace("ъ", "")
         temp = temp.Replace("ы", "y")
         temp = temp.Replace("ь", "")
@@ -97,7 +99,7 @@ Public Class TranslitStr
     End Function
 
     ''' <summary>
-    ''' Variant for file names: it transliterates and also turns ? " / \ &lt; &gt; * | . into "_".
+    ''' Variant for file names: it transliterates and also turns ? " / \ &lt; &gt; * | : . into "_".
     ''' The dot is replaced too, so pass the name without its extension: "Деталь.txt" gives
     ''' "Detal_txt".
     ''' </summary>
@@ -155,6 +157,7 @@ Public Class TranslitStr
         temp = temp.Replace(">", "_") '>
         temp = temp.Replace("*", "_") '*
         temp = temp.Replace("|", "_") '|
+        temp = temp.Replace(":", "_") ':
         temp = temp.Replace(".", "_") '.
 
         temp = temp.Replace("а", "a")
