@@ -30,13 +30,13 @@ Public Class Unicode
     Public Shared Function UnicodeCopyFile(PutFailOriginal As String, PutFailNew As String) As Boolean
         On Error Resume Next
         IO.File.Copy(PutFailOriginal, PutFailNew, True)
-        UnicodeCopyFile = True
+        UnicodeCopyFile = (Err.Number = 0)
     End Function
 
     Public Shared Function UnicodeCopyFile(PutFailOriginal As String, PutFailNew As String, Perezapis As Boolean) As Boolean
         On Error Resume Next
         IO.File.Copy(PutFailOriginal, PutFailNew, Perezapis)
-        UnicodeCopyFile = True
+        UnicodeCopyFile = (Err.Number = 0)
     End Function
 
     Public Shared Function UnicodeMoveFile(PutFailOriginal As String, PutFailNew As String) As Boolean
@@ -59,7 +59,7 @@ Public Class Unicode
     Public Shared Function UnicodeSozdatFolder(PutFolder As String) As Boolean
         On Error Resume Next
         IO.Directory.CreateDirectory(PutFolder)
-        UnicodeSozdatFolder = True
+        UnicodeSozdatFolder = (Err.Number = 0)
     End Function
 
     Public Shared Function UnicodeDeleteFolder(PutFolder As String) As Boolean
@@ -75,10 +75,9 @@ Public Class Unicode
 
     Public Shared Function UnicodeCopyFolder(PutFailOriginal As String, PutFailNew As String) As Boolean
         On Error Resume Next
-        ' CopyDirectory does not overwrite existing files here, and any failure still returns
-        ' True.
+        ' CopyDirectory does not overwrite existing files here.
         My.Computer.FileSystem.CopyDirectory(PutFailOriginal, PutFailNew)
-        UnicodeCopyFolder = True
+        UnicodeCopyFolder = (Err.Number = 0)
     End Function
 
     Public Shared Function UnicodeCountFileAllFolder(strPathName As String, type As String) As Integer
@@ -99,7 +98,7 @@ Public Class Unicode
         Using w As IO.StreamWriter = IO.File.AppendText(PutFail)
             w.WriteLine(NewString)
         End Using
-        UnicodeAddStringToFileUTF8 = True
+        UnicodeAddStringToFileUTF8 = (Err.Number = 0)
     End Function
 
     Public Shared Function UnicodeSizeFile(PutFail As String) As Integer
