@@ -326,7 +326,6 @@ Module EditFilePMPV2
                 ' data.
                 NewFileStream.Write(System.Text.Encoding.Default.GetBytes(Header), 0, System.Text.Encoding.Default.GetBytes(Header).Length)
 
-                Dim Codec As New ZlibCodec(CompressionMode.Compress)
                 ' The checksum field is the Adler-32 of the compressed data that follows the header.
                 NewFileStream.Write(BitConverter.GetBytes(Adler.Adler32(1UI, Compressed, 0, Compressed.Length)), 0, 4)
 
