@@ -74,8 +74,7 @@ Public Class FormTempNastrObshii
         On Error Resume Next
 
         ' Nothing is changed unless GetCADPodklusen reports a connection.
-        Dim podklusen As Boolean = False
-        podklusen = GetCADPodklusen(True)
+        Dim podklusen As Boolean = GetCADPodklusen(True)
         If Not podklusen Then Exit Sub
 
         Call TARGETSetNul()
@@ -95,8 +94,7 @@ Public Class FormTempNastrObshii
         On Error Resume Next
 
         ' The confirmation message appears only when SaveFormProfil returns True.
-        Dim sohraneno As Boolean = False
-        sohraneno = ModulProfilINI.SaveFormProfil(ParamFormNastrObshii, Me)
+        Dim sohraneno As Boolean = ModulProfilINI.SaveFormProfil(ParamFormNastrObshii, Me)
         If sohraneno Then
             MessageModul.MessageSetingsSave()
         End If
