@@ -388,8 +388,8 @@ Module FormPrintModulPrintPUBLISHPrinter
         Next
 
 
-        ' Output folder and PDF name come from row 1, the first row the loop reads.
-        Call SubPublishPrinterSozdatNizFailDSD(FormPrint.Print1Tablica.Item(FormPrintModul.StolbecDrawingFolder, 1).Value)
+        ' Output folder and PDF name come from row 0, the first row the loop reads.
+        Call SubPublishPrinterSozdatNizFailDSD(FormPrint.Print1Tablica.Item(FormPrintModul.StolbecDrawingFolder, 0).Value)
 
 
         Dim DWF6FilePublish As String = Path.Combine(PutPapkaSaveOpenINI, "PrintPUBLISH.dsd")
