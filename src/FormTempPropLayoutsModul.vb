@@ -132,7 +132,6 @@ Module FormTempPropLayoutsModul
                 VisotaCanon = PaperHeight
                 Dim List As New List(Of String) From {DlinaCanon, VisotaCanon}
                 CanonicalToWidthHeight.Add(Papername, List)
-                PrinterCanonicalWidthHeight(PrinterName) = CanonicalToWidthHeight
             Else
                 DlinaCanon = PrinterCanonicalWidthHeight.Item(PrinterName).Item(Papername).Item(0)
                 VisotaCanon = PrinterCanonicalWidthHeight.Item(PrinterName).Item(Papername).Item(1)
