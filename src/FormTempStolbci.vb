@@ -1,6 +1,5 @@
 Public Class FormTempStolbci
     Private UserFormInitialize As Boolean = False
-    Private TableToStructFailed As Boolean = False
 
     Public Sub New()
         On Error Resume Next
@@ -80,10 +79,10 @@ Public Class FormTempStolbci
 
     Private Sub Button_Primenit_Click(sender As Object, e As EventArgs) Handles Button_Primenit.Click
         ' The grid must be copied into StructStolbci before it is applied and saved. If the copy
-        ' fails nothing is applied, and the message is shown only when every step succeeded.
+        ' fails nothing is applied, and the message is shown only when the copy and save succeeded.
         On Error Resume Next
         SetTableToStruct()
-        If TableToStructFailed Then Exit Sub
+        If Err.Number <> 0 Then Exit Sub
         FormStolbciModul.SetStolbciToPrintTablica()
         FormStolbciModul.SaveTableStolbci()
         If Err.Number <> 0 Then Exit Sub
@@ -106,6 +105,5 @@ Public Class FormTempStolbci
             FormStolbciModul.StructStolbci(i).Sirina = Tablica.Item(FormStolbciModul.StolbciColumnSirina, i).Value
             FormStolbciModul.StructStolbci(i).ColIndex = Tablica.Item(FormStolbciModul.StolbciColumnIndex, i).Value
         Next i
-        TableToStructFailed = (Err.Number <> 0)
     End Sub
 End Class
