@@ -30,13 +30,7 @@ Public Class ZControlVedomostAddText
             VisiblePanel = value
 
             ' Setting True only stores the flag; the panel is opened only by Menu_Activ_Click.
-            If Not value Then
-                Panel_All.Visible = False
-                Menu_Activ.Image = Button_Image.Image
-                Menu_Collaps.Visible = False
-                Menu_VerhSeparator1.Visible = False
-                Menu_VerhSeparator2.Visible = False
-            End If
+            If Not value Then Menu_Collaps_Click(Me, EventArgs.Empty)
 
         End Set
     End Property
