@@ -121,17 +121,10 @@ Partial Public Class FormTempNastrPrintPDF
         If fff2 = "" Then Exit Sub
 
         If Unicode.UnicodeNaitiPapku(fff2) Then
-            fff = fff2
             Text_PutSaveKuda.Text = fff2
-            Exit Sub
         Else
             TopMostMessageBox.Show(Lang_FolderNotFound, NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
         End If
-        If IO.Directory.Exists(fff) = False Then fff = ""
-
-        fff2 = FolderSelectDialog.ShowOne(Me.Handle, fff, "Select a folder").FileName
-        If fff2 <> "" Then Text_PutSaveKuda.Text = fff2
 
     End Sub
 
