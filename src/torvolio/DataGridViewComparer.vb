@@ -8,21 +8,11 @@ Namespace torvolio
 Public Class GridRowComparer1AsString
     Implements System.Collections.IComparer
 
+    Public SortStolbec1 As Int32
     ''' <summary>
-    ''' These fields are Shared, so all GridRowComparer1AsString instances see the same values.
-    ''' Each constructor call overwrites them, but every instance sorts with its own copy of the
-    ''' values its constructor was given. Each class has its own set of fields, so the classes do not affect one
-    ''' another.
+    ''' Defaults to 1, meaning ascending, until a constructor sets it.
     ''' </summary>
-    Public Shared SortStolbec1 As Int32
-    ''' <summary>
-    ''' Defaults to 1, meaning ascending, until a constructor sets it. Being Shared, it keeps the
-    ''' value from the last constructor call.
-    ''' </summary>
-    Public Shared SortOrderModifier As Int32 = 1
-
-    Private mSortStolbec1 As Int32
-    Private mSortOrderModifier As Int32 = 1
+    Public SortOrderModifier As Int32 = 1
 
     ''' <summary>
     ''' SortNaprav is the factor the result is multiplied by. SortCol1 is a zero-based index into
@@ -37,8 +27,6 @@ Public Class GridRowComparer1AsString
 
         SortOrderModifier = SortNaprav
         SortStolbec1 = SortCol1
-        mSortOrderModifier = SortNaprav
-        mSortStolbec1 = SortCol1
     End Sub
 
     Function Compare(ByVal x As Object,
@@ -70,8 +58,8 @@ Public Class GridRowComparer1AsString
         DateiInfoRechts = CType(y, System.Windows.Forms.DataGridViewRow)
 
         ' links sortieren
-        StrLeft = CStr(DateiInfoLinks.Cells(mSortStolbec1).Value)
-        StrRight = CStr(DateiInfoRechts.Cells(mSortStolbec1).Value)
+        StrLeft = CStr(DateiInfoLinks.Cells(SortStolbec1).Value)
+        StrRight = CStr(DateiInfoRechts.Cells(SortStolbec1).Value)
         ' CStr returns Nothing for a Nothing cell value. A value CStr cannot convert also leaves
         ' the string Nothing, because the failing assignment is skipped. This line maps Nothing
         ' and empty alike to "", so missing and empty cells compare as equal and StrCmpLogicalW is
@@ -86,7 +74,7 @@ Public Class GridRowComparer1AsString
         ' Only the sign of the factor matters. SortNaprav 1 keeps ascending order. With -1 the
         ' order is reversed: a -1 from the compare becomes 1. With 0 every pair compares equal, so
         ' the rows get no defined order.
-        Return RetVal * mSortOrderModifier
+        Return RetVal * SortOrderModifier
 
     End Function
 End Class
