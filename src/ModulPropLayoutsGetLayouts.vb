@@ -81,8 +81,6 @@ Module ModulPropLayoutsGetLayouts
                 'заполняем словарь размеров форматов доступных на текущем принетере
                 Dim listParam As New List(Of String)() From {PerformanceWidth, PerformanceHeight}
                 PrinterSizeFormat.Add(CanonicalMediaName, listParam)
-
-                PrinterCanonicalWidthHeight(NoNamePrinter) = PrinterSizeFormat
             Else
                 'заполняем переменные значениями из словаря
                 PerformanceWidth = PrinterCanonicalWidthHeight(NoNamePrinter)(CanonicalMediaName).Item(0)

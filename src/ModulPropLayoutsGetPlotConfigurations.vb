@@ -63,7 +63,6 @@ Module ModulPropLayoutsGetPlotConfigurations
 				FormatHeight = CInt(FormatHeightD)
 				Dim FormatCanonLocal = New List(Of String) From {FormatWidth, FormatHeight}
 				FormatCanonLocalDict1.Add(CanonicalMediaName, FormatCanonLocal)
-				PrinterCanonicalWidthHeight(ConfigName) = FormatCanonLocalDict1
 			Else
 				FormatWidth = PrinterCanonicalWidthHeight(ConfigName).Item(CanonicalMediaName)(0)
 				FormatHeight = PrinterCanonicalWidthHeight(ConfigName).Item(CanonicalMediaName)(1)
