@@ -388,9 +388,6 @@ Module ModulPropLayoutsGetLayouts
 
         FormPropLayouts.Progress_Table.NewValue(0)
 
-        'удаляем временный Print Config
-        ThisDrawing.PlotConfigurations.Item("TempPlotConfiguration").Delete()
-
         TopMostMessageBox.ShowOk(NamePrograma)
     End Sub
 
