@@ -16,23 +16,23 @@ Module PropWordExcelModul
         End If
         FormPropDocs.TablicaDrawing.Rows.Clear()
         Dim dictProp As New Dictionary(Of String, String)
-        Select Case Path.GetExtension(sFileProp).ToLower()
-            Case ".docx"
-                dictProp = GetWordCustomProperties(sFileProp)
-            Case ".xlsx"
-                Try
+        Try
+            Select Case Path.GetExtension(sFileProp).ToLower()
+                Case ".docx"
+                    dictProp = GetWordCustomProperties(sFileProp)
+                Case ".xlsx"
                     dictProp = GetExelCustomProperties(sFileProp)
-                Catch ex As Exception
-                    torvolio.TopMostMessageBox.Show("Ошибка чтения свойств: " & ex.Message, NamePrograma,
-                            MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Case Else
+                    torvolio.TopMostMessageBox.Show("Неподдерживаемый формат файла!" & vbCrLf &
+                            "Поддерживаются только .docx и .xlsx", NamePrograma,
+                            MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Return
-                End Try
-            Case Else
-                torvolio.TopMostMessageBox.Show("Неподдерживаемый формат файла!" & vbCrLf &
-                        "Поддерживаются только .docx и .xlsx", NamePrograma,
-                        MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Return
-        End Select
+            End Select
+        Catch ex As Exception
+            torvolio.TopMostMessageBox.Show("Ошибка чтения свойств: " & ex.Message, NamePrograma,
+                    MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return
+        End Try
 
         Dim count = dictProp.Count
         For Each itemdict In dictProp
