@@ -24,7 +24,7 @@ Module FormExportFormatovModul
         On Error Resume Next
 
         Dim StrokaCount As Integer = 0
-        Dim StrokiPrint As New System.Collections.Generic.List(Of Integer)
+        Dim StrokiPrint As New List(Of Integer)
 
 
         Dim gridPrint = FormPrint.Print1Tablica ' Ссылка на внешний DataGridView
