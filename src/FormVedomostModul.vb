@@ -339,8 +339,8 @@ Friend Module FormVedomostModul
             SubActivateCAD()
             Dim TmpPoint1_X As Double = 0.0, TmpPoint1_Y As Double = 0.0, TmpPoint1_N As Boolean = False
             Dim TmpPoint1 = GetPoint(TmpPoint1_X, TmpPoint1_Y, TmpPoint1_N)
-            ' The pick was cancelled. The progress form has not been shown yet, so nothing needs
-            ' to be hidden.
+            ' The pick was cancelled or failed. The progress form has not been shown yet, so
+            ' nothing needs to be hidden.
             If TmpPoint1_N = True OrElse TmpPoint1 Is Nothing Then Exit Sub
 
             PoiskZagruzkaModule.ZagruzkaNameProcess = Lang_Process
