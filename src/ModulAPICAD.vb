@@ -69,9 +69,7 @@ Partial Module ModulAPICAD
                     ' and gives 2014. A string shorter than four characters makes Substring fail.
                     ' The error is skipped, and the full string is compared instead.
                     BCVer = BCVer.Substring(0, 4)
-                    ' These are separate If statements, not ElseIf. Every line is tested, and when
-                    ' several lines test the same string, the last matching line decides the
-                    ' value.
+                    ' These are separate If statements, not ElseIf, so every line is tested.
                     If BCVer = "17.2" Then AppCADVersia = 2009
                     If BCVer = "18.0" Then AppCADVersia = 2010
                     If BCVer = "18.1" Then AppCADVersia = 2011
@@ -93,27 +91,6 @@ Partial Module ModulAPICAD
                     If BCVer = "26.0" Then AppCADVersia = 2027
                     If BCVer = "26.1" Then AppCADVersia = 2028
                     If BCVer = "26.2" Then AppCADVersia = 2029
-                    If BCVer = "27.0" Then AppCADVersia = 2030
-                    If BCVer = "27.0" Then AppCADVersia = 2031
-                    If BCVer = "27.0" Then AppCADVersia = 2032
-                    If BCVer = "27.0" Then AppCADVersia = 2033
-                    If BCVer = "27.0" Then AppCADVersia = 2034
-                    If BCVer = "27.0" Then AppCADVersia = 2035
-                    If BCVer = "27.0" Then AppCADVersia = 2036
-                    If BCVer = "27.0" Then AppCADVersia = 2037
-                    If BCVer = "27.0" Then AppCADVersia = 2038
-                    If BCVer = "27.0" Then AppCADVersia = 2039
-                    If BCVer = "27.0" Then AppCADVersia = 2040
-                    If BCVer = "27.0" Then AppCADVersia = 2041
-                    If BCVer = "27.0" Then AppCADVersia = 2042
-                    If BCVer = "27.0" Then AppCADVersia = 2043
-                    If BCVer = "27.0" Then AppCADVersia = 2044
-                    If BCVer = "27.0" Then AppCADVersia = 2045
-                    If BCVer = "27.0" Then AppCADVersia = 2046
-                    If BCVer = "27.0" Then AppCADVersia = 2047
-                    If BCVer = "27.0" Then AppCADVersia = 2048
-                    If BCVer = "27.0" Then AppCADVersia = 2049
-                    If BCVer = "27.0" Then AppCADVersia = 2050
                     If BCVer = "27.0" Then AppCADVersia = 2030
                 Case 2 'ZW
                     Dim ZWVer As String = AppCAD.Version
