@@ -230,12 +230,11 @@ Module FormAtributIzmenitModul
                 ' and then the attribute is written to the block by handle.
                 Dim Zapisano As Boolean = DocActivate(DrawingFullPut)
                 LayoutActivateByName(NameVkladka)
-                AtributIzmenitByHWND(Blok, NameAtribut, NewName)
+                Zapisano = AtributIzmenitByHWND(Blok, NameAtribut, NewName) AndAlso Zapisano
                 ' The write-back uses the same row index i, so the print table must keep its row
                 ' order between filling this table and running the change. The print table is
-                ' updated only if the drawing was activated and the block found by its handle,
-                ' as the steps above report no failure of their own.
-                If Zapisano AndAlso GetObjectHWNDToObject(Blok) IsNot Nothing Then
+                ' updated only if the drawing was activated and the block found by its handle.
+                If Zapisano Then
                     FormPrint.Print1Tablica.Item(name_Str, i).Value = NewName
                 Else
                     OshibkiCount = OshibkiCount + 1

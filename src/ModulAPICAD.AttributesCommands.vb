@@ -5,12 +5,12 @@ Partial Module ModulAPICAD
     ''' <summary>
     ''' Every attribute whose tag matches, ignoring case, is changed, not only the first. Constant
     ''' attributes are changed too. Because of Resume Next, an attribute that fails is skipped and
-    ''' the loop goes on.
+    ''' the loop goes on. False when no block has this handle.
     ''' </summary>
-    Public Sub AtributIzmenitByHWND(BlockObjectHWND As String, NameAtribut As String, NoviiText As String)
+    Public Function AtributIzmenitByHWND(BlockObjectHWND As String, NameAtribut As String, NoviiText As String) As Boolean
         On Error Resume Next
         Dim obj = GetObjectHWNDToObject(BlockObjectHWND)
-        If obj Is Nothing Then Return
+        If obj Is Nothing Then Return False
         If obj.HasAttributes = True Then
             Dim collAttribut() : collAttribut = obj.GetAttributes
             For i2 = 0 To collAttribut.Count - 1
@@ -27,7 +27,8 @@ Partial Module ModulAPICAD
                 End If
             Next
         End If
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>
     ''' Same as AtributIzmenitByHWND, but the block is looked up by object ID instead of handle.
