@@ -357,10 +357,10 @@ Module FormPrintModulPoiskDobavitBlock
         Dim Object_XScaleFactor As Double = ObiektBlock.XScaleFactor
         Dim Object_Rotation As Double = ObiektBlock.Rotation
         ' Skips blocks too small to hold the smallest template in either direction, allowing 2
-        ' units of slack. Example: with MinRazmerVsehShablonov 210 and both scales 1, an extent
+        ' units of slack. Example: with MinRazmerVsehShablonov 210 and X scale 1, an extent
         ' under 208 is skipped.
-        If BlokinBlockBoundingBox.Width * MashtabBlokInBlock < (MinRazmerVsehShablonov - 2) * Object_XScaleFactor * MashtabBlokInBlock Then Exit Sub
-        If BlokinBlockBoundingBox.Height * MashtabBlokInBlock < (MinRazmerVsehShablonov - 2) * Object_XScaleFactor * MashtabBlokInBlock Then Exit Sub
+        If BlokinBlockBoundingBox.Width < (MinRazmerVsehShablonov - 2) * Object_XScaleFactor Then Exit Sub
+        If BlokinBlockBoundingBox.Height < (MinRazmerVsehShablonov - 2) * Object_XScaleFactor Then Exit Sub
 
         Dim BlocNameU As String = ObiektBlock.Name
         If TolkoByNameBlock = False Then BlocName = ObiektBlock.EffectiveName
