@@ -214,22 +214,16 @@ Partial Module ModulAPICAD
         Dim TochkaVstavki(2) As Double
         Dim Tochka As Object
         Dim StrZapros As String : StrZapros = Environment.NewLine & "Select point: "
-GetTochkaVsatvki:
         Err.Clear()
         Otmena = False
         Tochka = ThisDrawing.Utility.GetPoint(, StrZapros)
         ' Lets the host finish processing the prompt before the error code is checked.
         System.Windows.Forms.Application.DoEvents()
         System.Windows.Forms.Application.DoEvents()
-        If Err.Number = -2147352567 Then
-            '-2147352567 (80020009) Операция прервана пользователем.
-            Err.Clear()
-            Otmena = True
-            GetPoint = Nothing
-            Exit Function
-        End If
-        ' Any other error returns Nothing with Otmena left False.
+        ' Any error returns Nothing; only the cancel code sets Otmena.
         If Err.Number Then
+            '-2147352567 (80020009) Операция прервана пользователем.
+            Otmena = (Err.Number = -2147352567)
             Err.Clear()
             GetPoint = Nothing
             Exit Function
