@@ -192,9 +192,7 @@ Public Class TableGridClass
         If Not TableObj.Enabled Then Exit Sub
         If e.KeyData = Keys.Delete Then
             If Not TableObj.CurrentRow Is Nothing Then
-                For Each SelCell As DataGridViewCell In TableObj.SelectedCells
-                    SelCell.Value = ""
-                Next
+                torvolio.Grid.ClearSelectedCells(TableObj)
             End If
         End If
     End Sub
