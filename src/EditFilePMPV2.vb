@@ -312,31 +312,20 @@ Module EditFilePMPV2
         Dim Compressed As Byte() = CompressBytes(System.Text.Encoding.Default.GetBytes(NewStrContent))
         File_Length_After = Compressed.Length
 
-        Dim NewStrContent2 As String = NewStrContent
-
         Dim Header As String = "PIAFILEVERSION_2.0,PC3VER1,compress" & Chr(13) & Chr(10) & "pmzlibcodec"
 
         Using NewFileStream As Stream = File.Open(FullPathFile, FileMode.Create, FileAccess.ReadWrite)
-            ' With leaveOpen False, disposing the zlib stream also closes the file stream. The
-            ' inner Using flushes the compressed data before the outer one closes the file.
-            Using NewFilePMP As New ZlibStream(NewFileStream, CompressionMode.Compress, CompressionLevel.BestCompression, False)
+            NewFileStream.Write(System.Text.Encoding.Default.GetBytes(Header), 0, System.Text.Encoding.Default.GetBytes(Header).Length)
 
-                ' The header and the fields after it go straight to the file stream before
-                ' anything is written through the zlib stream, so they precede the compressed
-                ' data.
-                NewFileStream.Write(System.Text.Encoding.Default.GetBytes(Header), 0, System.Text.Encoding.Default.GetBytes(Header).Length)
+            ' The checksum field is the Adler-32 of the compressed data that follows the header.
+            NewFileStream.Write(BitConverter.GetBytes(Adler.Adler32(1UI, Compressed, 0, Compressed.Length)), 0, 4)
 
-                ' The checksum field is the Adler-32 of the compressed data that follows the header.
-                NewFileStream.Write(BitConverter.GetBytes(Adler.Adler32(1UI, Compressed, 0, Compressed.Length)), 0, 4)
+            ' BitConverter gives 8 bytes for a Long. Only the first 4 are written, which is
+            ' the low 32 bits on little-endian machines.
+            NewFileStream.Write(BitConverter.GetBytes(File_Length_Before), 0, 4)
+            NewFileStream.Write(BitConverter.GetBytes(File_Length_After), 0, 4)
 
-                ' BitConverter gives 8 bytes for a Long. Only the first 4 are written, which is
-                ' the low 32 bits on little-endian machines.
-                NewFileStream.Write(BitConverter.GetBytes(File_Length_Before), 0, 4)
-                NewFileStream.Write(BitConverter.GetBytes(File_Length_After), 0, 4)
-
-                NewFilePMP.Write(System.Text.Encoding.Default.GetBytes(NewStrContent2), 0, System.Text.Encoding.Default.GetBytes(NewStrContent2).Length)
-
-            End Using
+            NewFileStream.Write(Compressed, 0, Compressed.Length)
         End Using
 
     End Sub
