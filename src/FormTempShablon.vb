@@ -140,11 +140,7 @@ Public Class FormTempShablon
 
 	Private Sub Button_SozdatStroku_Click(sender As Object, e As EventArgs) Handles Button_SozdatStroku.Click
 		On Error Resume Next
-		' On an empty grid CurrentRow is Nothing, so the new row goes in at index 0.
-		Dim I As Integer = -1
-		If Me.Tablica.RowCount > 0 Then I = Me.Tablica.CurrentRow.Index
-		Me.Tablica.Rows.Insert(I + 1, 1)
-		torvolio.Grid.SubPereNumerovatStolbec(Me.Tablica, ShabColumnNomer)
+		Menu_ButtonAddRowNiz_Click(sender, e)
 	End Sub
 	Private Sub Button_UdalitStroku_Click(sender As Object, e As EventArgs) Handles Button_UdalitStroku.Click
 		On Error Resume Next
