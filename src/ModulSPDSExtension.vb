@@ -252,7 +252,6 @@ Module ModulSPDSExtension
         MaxRam(1) = MaxUgolTochkaY
         MaxRam(2) = 0
         SpisokPechati.Select(ParamMode.Mode1Ramka, MinRam, MaxRam, Massive1ParamSelect, Massive2ParamSelect)
-        If SpisokPechati.Count = 0 Then SpisokPechati.Delete() : Exit Function
         Dim obj
         For Each obj In SpisokPechati
             If obj Is Nothing Then Continue For
