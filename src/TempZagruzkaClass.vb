@@ -66,7 +66,6 @@ Public Class TempZagruzkaClass : Implements IDisposable
             End If
             If PoiskZagruzkaModule.ZagruzkaStop Then
                 Zagruzka.Dispose()
-                MeShow = False
                 StopThread()
                 Exit Do
             Else
