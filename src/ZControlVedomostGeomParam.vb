@@ -26,13 +26,7 @@ Public Class ZControlVedomostGeomParam
         End Get
         Set(ByVal Value As Boolean)
             VisiblePanel = Value
-            If Value = False Then
-                Panel_All.Visible = False
-                Menu_Activ.Image = Button_Image.Image
-                Menu_Collaps.Visible = False
-                Menu_VerhSeparator1.Visible = False
-                Menu_VerhSeparator2.Visible = False
-            End If
+            If Value = False Then Menu_Collaps_Click(Nothing, EventArgs.Empty)
         End Set
     End Property
 
