@@ -26,7 +26,7 @@ Module ZNumerationVsegoModul
         Dim ostait, lastgruppa, ostaitglo As Integer
         ostait = 0
         ostaitglo = form.Tablica.Rows.Count - 1
-        lastgruppa = Integer.MinValue
+        lastgruppa = 0
 
         For row As Integer = 0 To form.Tablica.Rows.Count - 1
             Dim StolbecLine As Integer = CStr_IsNothingNullEmptyTo0(form.Tablica.Item(NCLine, row).Value)
