@@ -881,20 +881,12 @@ Module FormPrintModulPrintPUBLISHCAD
         Else
             SozdatNizFailDSD(FullPathFileDSD, CStr(FormPrint.Print1Tablica.Item(StolbecDrawingFolder, 0).Value), StartRows, NomerPoPoradkuFile, NomerZadLineByLine, NomerZadachi)
         End If
-        ' A cancel during the loop or the footer leaves before the publish command is sent.
-        If Prervat = True Then
-            SetVariableFILEDIA(1)
-            If FormPrint.Check_UshotProzrachnost.Checked = True Then
-                SetVariableProzrachnostTemp(TempProzrachnost)
-            End If
-            ZagruzkaFormShow = False
-            Exit Sub
-        End If
         ZagruzkaFormShow = False
 
-        ' The publish command is sent before FILEDIA and transparency are restored; a cancel at its
-        ' save question restores them too.
-        SubStartPUBLISH(ProverkaDoc, ProverkaEstNetNPL)
+        ' A cancel during the loop or the footer skips the publish command. The publish command is
+        ' sent before FILEDIA and transparency are restored; a cancel at its save question restores
+        ' them too.
+        If Prervat = False Then SubStartPUBLISH(ProverkaDoc, ProverkaEstNetNPL)
         If Prervat = False Then SubSohranitLogPUBLISH(IsRowInventor)
 
         SetVariableFILEDIA(1)
