@@ -107,9 +107,8 @@ Module ModulPropLayoutsSetPlotConfigurations
 
             Dim NewLayoutName As String =
                     torvolio.API.CStr_IsNothingNullEmptyToStr(FormPropLayouts.Tablica.Item(LColLayoutNewName, ii).Value)
-            ' An empty target is replaced by "0" here, so such a row is given a target name rather
-            ' than skipped.
-            If NewLayoutName = "" Then NewLayoutName = "0"
+            ' An empty target is skipped, as in the rename loop.
+            If NewLayoutName = "" Then Continue For
 
             If LayoutName <> NewLayoutName Then
                 ' The comparison above uses the raw grid entry, while the uniqueness check and the
