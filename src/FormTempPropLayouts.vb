@@ -311,10 +311,10 @@ Public Class FormTempPropLayouts
         If Tablica.GetCellCount(DataGridViewElementStates.Selected) > 0 Then
             If Clipboard.ContainsText() Then
                 Dim data As String = Clipboard.GetText()
-                ' Leading and trailing line breaks are stripped, so the final CRLF in text copied
+                ' Trailing line breaks are stripped, so the final CRLF in text copied
                 ' from a spreadsheet does not become an empty last row.
-                data = data.Trim(Environment.NewLine.ToCharArray())
-                data = data.Trim(vbCrLfChr.ToCharArray)
+                data = data.TrimEnd(Environment.NewLine.ToCharArray())
+                data = data.TrimEnd(vbCrLfChr.ToCharArray)
                 ' Pasting starts at the current cell. Rows are split on CRLF and cells on tab.
                 Dim firstColumn As Integer = Tablica.CurrentCell.ColumnIndex
                 Dim firstRow As Integer = Tablica.CurrentCell.RowIndex

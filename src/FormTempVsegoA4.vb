@@ -91,8 +91,8 @@ Public Class FormTempVsegoA4
         If MyDataGrid.GetCellCount(DataGridViewElementStates.Selected) > 0 Then
             If Clipboard.ContainsText() Then
                 Dim InputStr As String = Clipboard.GetText()
-                InputStr = InputStr.Trim(Environment.NewLine.ToCharArray)
-                InputStr = InputStr.Trim(vbCrLfChr.ToCharArray)
+                InputStr = InputStr.TrimEnd(Environment.NewLine.ToCharArray)
+                InputStr = InputStr.TrimEnd(vbCrLfChr.ToCharArray)
                 ' Paste starts at the current cell. Columns past the last are dropped and a row
                 ' past the last ends the paste.
                 Dim NCol As Integer = MyDataGrid.CurrentCell.ColumnIndex
