@@ -48,13 +48,13 @@ Public Class FormTempPropDocs
         TablicaShablon.Columns(PropFileColumnFormula).Visible = False
         TablicaShablon.Columns(PropFileColumnHWND).Visible = False
 
-        ' The handler below reloads only while this flag is True. The explicit load at the end is
-        ' still needed because selecting index 0 raises no event if it is already 0.
-        MoznoIzmenitPropFileShablon = True
+        ' The handler below reloads only while this flag is True, so it is off while the list is
+        ' filled and on afterwards, for the user's choice. The first template is loaded explicitly.
+        MoznoIzmenitPropFileShablon = False
         GetSpisokShablon(Me)
 
         Combo_UserPropShablon.SelectedIndex = 0
-        MoznoIzmenitPropFileShablon = False
+        MoznoIzmenitPropFileShablon = True
         GetPropFileTablShablon(Me, Combo_UserPropShablon.Text)
 
     End Sub
