@@ -136,17 +136,18 @@ Module FormAutoPrintModulSpisok
 
 
                 ModulAPIPublic.Prervat = False
+                Dim Zapisano As Boolean = True
                 For rw As Integer = 0 To rws
                     System.Windows.Forms.Application.DoEvents()
                     If ModulAPIPublic.Prervat Then Exit For
 
                     ' Rewritten every pass, so it ends as the last index, e.g. 3 rows store "2",
                     ' which the load loop reads back as rows 0 to 2.
-                    torvolio.INI.IniSetString(path, "Count", "Item", CStr(rw), True)
+                    Zapisano = torvolio.INI.IniSetString(path, "Count", "Item", CStr(rw), True) And Zapisano
                     ' rw never exceeds rws, which is the bar's Maximum, so Value stays in range.
                     ProgressBar.Value = rw
                     For clmInt As Integer = 0 To .Tablica.ColumnCount - 1
-                        torvolio.INI.IniSetString(path, "Rows" & rw, .Tablica.Columns(clmInt).HeaderText, CStr(.Tablica.Item(clmInt, rw).Value), True)
+                        Zapisano = torvolio.INI.IniSetString(path, "Rows" & rw, .Tablica.Columns(clmInt).HeaderText, CStr(.Tablica.Item(clmInt, rw).Value), True) And Zapisano
                     Next
 
                 Next
@@ -154,7 +155,11 @@ Module FormAutoPrintModulSpisok
                 NewForm.Close()
                 NewForm.Dispose()
 
-                torvolio.TopMostMessageBox.Show(LangAllModul.Lang_SpisokSave, ModulAPIPublic.NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If Zapisano Then
+                    torvolio.TopMostMessageBox.Show(LangAllModul.Lang_SpisokSave, ModulAPIPublic.NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Else
+                    torvolio.TopMostMessageBox.Show(LangAllModul.Lang_ErrorText & ": " & path, ModulAPIPublic.NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
 
             End If
 

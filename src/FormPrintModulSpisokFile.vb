@@ -9,8 +9,8 @@ Imports jalrorio.FormPrintModul
 
 Module FormPrintModulSpisokFile
     Sub SubSaveSpisok()
-        ' Any failing statement is skipped and the next one runs. A non-writable file therefore
-        ' still reaches the success message.
+        ' Any failing statement is skipped and the next one runs. A failed write of the list is
+        ' reported at the end instead of the success message.
         On Error Resume Next
         Dim FPrint As FormTempPrint = FormPrint
         If FPrint.Print1Tablica.RowCount = 0 Then Exit Sub
@@ -30,11 +30,11 @@ Module FormPrintModulSpisokFile
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
             Dim FileNameToSave As String = OpenFileDialog1.FileNames(0)
             'Этот формат версия 9
-            INI.IniSetString(FileNameToSave, "Version", "Format", "9", True)
+            Dim Zapisano As Boolean = INI.IniSetString(FileNameToSave, "Version", "Format", "9", True)
             ' CountRows holds the last row index, not the number of rows: 5 rows are saved as
             ' CountRows=4 with sections Rows0..Rows4. The loaders run 0 To that value inclusive.
             Dim RowCount As Integer = FPrint.Print1Tablica.RowCount - 1
-            INI.IniSetString(FileNameToSave, "Count", "CountRows", RowCount, True)
+            Zapisano = INI.IniSetString(FileNameToSave, "Count", "CountRows", RowCount, True) And Zapisano
             Dim FormProgress As New Form With {
                     .ControlBox = False,
                     .TopMost = True,
@@ -71,14 +71,18 @@ Module FormPrintModulSpisokFile
             For A = 0 To RowCount
                 ProgressBar1.Value = A
                 For B = 0 To FPrint.Print1Tablica.ColumnCount - 1
-                    INI.IniSetString(FileNameToSave, "Rows" & A, FPrint.Print1Tablica.Columns(B).Name, API.CStr_IsNothingNullEmptyToStr(FPrint.Print1Tablica.Item(B, A).Value), True)
+                    Zapisano = INI.IniSetString(FileNameToSave, "Rows" & A, FPrint.Print1Tablica.Columns(B).Name, API.CStr_IsNothingNullEmptyToStr(FPrint.Print1Tablica.Item(B, A).Value), True) And Zapisano
                 Next
             Next
             ' The progress window is closed before the message box so that it does not cover the
             ' box.
             FormProgress.Close()
             FormProgress.Dispose()
-            TopMostMessageBox.Show(Lang_SpisokSave, NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If Zapisano Then
+                TopMostMessageBox.Show(Lang_SpisokSave, NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                TopMostMessageBox.Show(Lang_ErrorText & ": " & FileNameToSave, NamePrograma, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
         End If
         FPrint = Nothing
     End Sub

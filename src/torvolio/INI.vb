@@ -47,12 +47,12 @@ Namespace torvolio
 			End Try
 		End Function
 
-		Public Shared Sub IniSetString(ByVal IniFileName As String, ByVal Section As String, ByVal Key As String, ByVal Stroka As String, Optional ByVal ZamenaProbelKonec As Boolean = True)
-			' Errors are ignored, and callers never learn that a write failed.
+		Public Shared Function IniSetString(ByVal IniFileName As String, ByVal Section As String, ByVal Key As String, ByVal Stroka As String, Optional ByVal ZamenaProbelKonec As Boolean = True) As Boolean
+			' Errors are not raised; the result is False when the write failed.
 			On Error Resume Next
 			If String.IsNullOrEmpty(Stroka) Then
-				WritePrivateProfileString(Section, Key, String.Empty, IniFileName)
-				Exit Sub
+				IniSetString = WritePrivateProfileString(Section, Key, String.Empty, IniFileName) <> 0
+				Exit Function
 			End If
 			If Stroka.Contains(vbNewLine) Then
 				' INI values must stay on one line, so each line break is stored as the marker
@@ -66,8 +66,8 @@ Namespace torvolio
 				' ". Leading spaces are still lost.
 				Stroka = Stroka.Substring(0, Stroka.Length - 1) & "ETOPROBEL"
 			End If
-			WritePrivateProfileString(Section, Key, Stroka, IniFileName)
-		End Sub
+			IniSetString = WritePrivateProfileString(Section, Key, Stroka, IniFileName) <> 0
+		End Function
 
 		Public Shared Function IniGetString(ByVal IniFileName As String,
 																				ByVal Section As String,

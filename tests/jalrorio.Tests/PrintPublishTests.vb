@@ -277,6 +277,23 @@ Public Class PrintPublishTests
         End Try
     End Sub
 
+    ' Job 34: a batch list that can't be written (its folder is a file) is reported as an error, not as saved.
+    <Fact>
+    Public Sub BatchListThatCannotBeWrittenIsNotReportedSaved()
+        StartProgram()
+        Dim Frm As New FormTempAutoPrint
+        Try
+            Frm.Show(FormPrint)
+            Frm.Tablica.Rows.Add("batch1.dwg", MakeDrawing(Folder, "batch1.dwg"))
+            Dim NotAFolder = MakeDrawing(Folder, "list.txt")
+            Dim Said = Dialogs(AddressOf Frm.Button_SaveSpisokFile.PerformClick, FileDialog(Path.Combine(NotAFolder, "list.aprevs")))
+            Assert.DoesNotContain(Said, Function(S) S.Contains(Lang_SpisokSave))
+            Assert.Contains(Said, Function(S) S.Contains(Lang_ErrorText))
+        Finally
+            Frm.Dispose()
+        End Try
+    End Sub
+
     ' Job 35 (issue 7): a drawing put in the watched folder is printed on the timer and moved aside.
     <Fact>
     Public Sub WatchedFolderPrintsANewDrawingOnTheTimer()

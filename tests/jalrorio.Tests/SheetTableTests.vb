@@ -86,6 +86,17 @@ Public Class SheetTableTests
         Assert.Equal("Sheet1", T(StolbecNameVkladka, RowOf("3A")).Value)
     End Sub
 
+    ' Job 18: a list that can't be written (its folder is a file) is reported as an error, not as saved.
+    <Fact>
+    Public Sub SheetListThatCannotBeWrittenIsNotReportedSaved()
+        Fill()
+        Dim NotAFolder = TempFile(".txt")
+        File.WriteAllText(NotAFolder, "")
+        Dim Said = Dialogs(AddressOf FormPrint.Button_SaveSpisokFile.PerformClick, FileDialog(Path.Combine(NotAFolder, "list.revs")))
+        Assert.DoesNotContain(Said, Function(S) S.Contains(Lang_SpisokSave))
+        Assert.Contains(Said, Function(S) S.Contains(Lang_ErrorText))
+    End Sub
+
     ' Job 18: a list of the old format (no version, keys are the column headings) still opens.
     <Fact>
     Public Sub OldRevsKeyedByHeadingsOpens()
