@@ -87,9 +87,9 @@ Module FormExportFormatovModulExport
                 System.Windows.Forms.Application.DoEvents()
 
                 ' Only the first row of a drawing activates it and, if the checkbox is on, reads
-                ' its custom properties. Every later row with the same display name reuses that
+                ' its custom properties. Every later row of the same drawing file reuses that
                 ' state, so rows from one drawing should stay together.
-                If Not DrawingFileNameStarOst = DrawingFileNameOtobrajenie Then
+                If Not DrawingFileNameStarOst = DrawingFullPut Then
                     'DOC
                     DocActivate(DrawingFullPut)
                     'LAYOUT
@@ -115,7 +115,7 @@ Module FormExportFormatovModulExport
                 ExportFormatMaxArray(2) = 0
                 ZoomWindow(ExportFormatMinArray, ExportFormatMaxArray)
 
-                If Not DrawingFileNameStarOst = DrawingFileNameOtobrajenie Then
+                If Not DrawingFileNameStarOst = DrawingFullPut Then
 
                     '--Текст на план
                     If Not AppMarkaCAD = 2 Then
@@ -190,7 +190,7 @@ Module FormExportFormatovModulExport
                 If Prervat Then Exit For
                 ' If the run is interrupted just above, the current row is neither recorded nor
                 ' counted.
-                DrawingFileNameStarOst = DrawingFileNameOtobrajenie
+                DrawingFileNameStarOst = DrawingFullPut
                 NumExportDWG += 1
             Next
 

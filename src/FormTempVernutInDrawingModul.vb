@@ -78,12 +78,11 @@ Module FormTempVernutInDrawingModul
             '***************
 
             '*******************************************
-            If DocNameOld = DocName And LayoutNameOld = LayoutName Then
+            If DocNameOld = ShtampFullPath And LayoutNameOld = LayoutName Then
             Else
-                ' The document and layout are switched only when the document name or layout name
+                ' The document and layout are switched only when the drawing file or layout name
                 ' differs from the previous row. Rows for one layout should therefore sit next to
-                ' each other, or the drawing is reactivated on every change. The match is made on
-                ' the name, but the document is opened by its full path. On the first row the
+                ' each other, or the drawing is reactivated on every change. On the first row the
                 ' stored names are empty, so activation happens unless both cells are blank.
                 If DocActivate(ShtampFullPath) = False OrElse LayoutActivateByName(LayoutName) = False Then
                     DocNameOld = ""
@@ -91,10 +90,10 @@ Module FormTempVernutInDrawingModul
                     Continue For
                 End If
             End If
-            DocNameOld = DocName
+            DocNameOld = ShtampFullPath
             LayoutNameOld = LayoutName
             '*******************************************
-            DocNameOld = DocName
+            DocNameOld = ShtampFullPath
             LayoutNameOld = LayoutName
             '*******************************************
             Dim MinPoint(2), MaxPoint(2) As Double

@@ -108,11 +108,10 @@ Module NumerationIzmenitCAD
 
                 'Опредяляем листы
 
-                If LayoutFirst = NamePrintDoc And LayoutSecond = NamePrintVkladka Then
+                If LayoutFirst = DrawingFullPut And LayoutSecond = NamePrintVkladka Then
                 Else
-                    ' Consecutive rows with the same document name and layout reuse what is
-                    ' already active. The comparison uses NamePrintDoc, while activation opens
-                    ' DrawingFullPut.
+                    ' Consecutive rows with the same drawing file and layout reuse what is
+                    ' already active.
                     If DocActivate(DrawingFullPut) = False OrElse LayoutActivateByName(NamePrintVkladka) = False Then
                         LayoutFirst = ""
                         LayoutSecond = ""
@@ -120,7 +119,7 @@ Module NumerationIzmenitCAD
                     End If
                 End If
 
-                LayoutFirst = NamePrintDoc
+                LayoutFirst = DrawingFullPut
                 LayoutSecond = NamePrintVkladka
 
                 ' XY1(2) declares indexes 0 to 2, so each corner is x, y and z with z = 0. The

@@ -70,7 +70,7 @@ Module NumerationUdalit
             TochnoMinUgolTochkaXToDouble = API.CDbl_Text(TabDataTable.Item(FormPrintModul.StolbecTochnoMinUgolTochkaX, i).Value)
             TochnoMinUgolTochkaYToDouble = API.CDbl_Text(TabDataTable.Item(FormPrintModul.StolbecTochnoMinUgolTochkaY, i).Value)
             ''6
-            If NameDocumentPerem = NameDocument And NameVkladkaPerem = NameVkladka Then
+            If NameDocumentPerem = NameDocumentAPI_FileName And NameVkladkaPerem = NameVkladka Then
             Else
                 If ModulAPICAD.DocActivate(NameDocumentAPI_FileName) = False OrElse ModulAPICAD.LayoutActivateByName(NameVkladka) = False Then
                     NameDocumentPerem = ""
@@ -79,7 +79,7 @@ Module NumerationUdalit
                 End If
                 Call ModulAPICAD.ZoomExtents()
             End If
-            NameDocumentPerem = NameDocument
+            NameDocumentPerem = NameDocumentAPI_FileName
             NameVkladkaPerem = NameVkladka
             ''9
             If UdalitNomerLista = True Then
