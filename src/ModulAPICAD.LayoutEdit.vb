@@ -185,6 +185,7 @@ Partial Module ModulAPICAD
                 Dim Lay = ThisDrawing.Layouts(OldLayoutName)
                 If Lay Is Nothing = False Then
                     Lay.Name = NewName
+                    If Lay.Name <> NewName Then Return False
                     NewLayoutName = NewName
                     Return True
                 End If
