@@ -189,14 +189,14 @@ Module ModulAPICADInvokeMember
         AcBlocks = AcBlock
     End Function
 
-    Public Function Blocks(ByRef AcBlocks As Object) As Object 'объект (блок) с именем
+    Public Function Blocks(ByRef AcBlocks As Object, ByVal BlockName As String) As Object 'объект (блок) с именем
         Dim Block As Object = Nothing
         ' Any exception is swallowed, including one from AcBlocks being Nothing. Callers get
         ' Nothing and must test for it.
         Try
             Block = AcBlocks.GetType.InvokeMember("Item", _
                                                   BindingFlags.InvokeMethod, Nothing, _
-                                                  AcBlocks, {"myblock"})
+                                                  AcBlocks, {BlockName})
         Catch ex As Exception
 
         End Try
