@@ -42,6 +42,32 @@ Public Class SheetToolsTests
         Return Dir
     End Function
 
+    ''' <summary>As FindFrames, with a second drawing of the same file name open from a subfolder
+    ''' (its titles read "Copy of floor"), and the frames of both found; returns the first's folder.</summary>
+    Private Shared Function FindFramesOfTwoSameNamedDrawings() As String
+        Dim Dir = FindFrames()
+        Dim Copy = Path.Combine(Dir, "copy", "plan.dwg")
+        Directory.CreateDirectory(Path.GetDirectoryName(Copy))
+        File.WriteAllText(Copy, Drawing.Replace("Plan of", "Copy of"))
+        AppCAD.Documents.Open(Copy)
+        FormPrint.Radio_DokumentAll.Checked = True
+        FormPrint.Button_NaitiFormati.PerformClick()
+        FormPrint.Radio_DokumentActiv.Checked = True
+        Assert.Equal(4, FormPrint.Print1Tablica.RowCount)
+        Return Dir
+    End Function
+
+    ''' <summary>The sheet numbers in the title blocks (texts 1D and 2D) of all open drawings, sorted.</summary>
+    Private Shared Function NumbersOfAllDrawings() As String()
+        Dim Res As New List(Of String)
+        For Each Doc In AppCAD.Documents
+            For Each e In Doc.ModelSpace
+                If e.Handle = "1D" OrElse e.Handle = "2D" Then Res.Add(e.TextString)
+            Next
+        Next
+        Return Res.OrderBy(Function(t) t).ToArray()
+    End Function
+
     ''' <summary>Opens a tool window as the main window's button does.</summary>
     Private Shared Function OpenTool(Of T As Form)(buttonName As String) As T
         GetType(FormTempPrint).GetMethod("SelectButton", Flags).Invoke(FormPrint, New Object() {buttonName})
@@ -176,6 +202,42 @@ Public Class SheetToolsTests
         Finally
             Frm.Close()
         End Try
+    End Sub
+
+    ' Jobs 39 and 41: numbering and deleting the numbers reach each of two drawings of the same file
+    ' name, opened from different folders.
+    <Fact>
+    Public Sub NumbersGoIntoEachOfTwoSameNamedDrawings()
+        FindFramesOfTwoSameNamedDrawings()
+        Dim Frm = OpenTool(Of FormTempNumeration)("Button_Numeration")
+        Try
+            Frm.Control_ListNumeration.Check_ListIzmenit.Checked = True
+            Frm.Control_ListNumeration.Text_ListNachalo.Text = "5"
+            Click(Frm, "Button_Update_Click")
+            Click(Frm, "Button_Start_Click")
+            Assert.Equal({"5", "6", "7", "8"}, NumbersOfAllDrawings())
+            Frm.Check_UdalitNomerLista.Checked = True
+            Click(Frm, "Button_UdalitNomera_Click")
+            Assert.Empty(NumbersOfAllDrawings())
+        Finally
+            Frm.Close()
+        End Try
+    End Sub
+
+    ' Job 23: sheet numbers edited in the table go back into each of two drawings of the same file name.
+    <Fact>
+    Public Sub EditedNumbersGoBackIntoEachOfTwoSameNamedDrawings()
+        FindFramesOfTwoSameNamedDrawings()
+        For R = 0 To 3
+            FormPrint.Print1Tablica(StolbecNomerLista, R).Value = CStr(11 + R)
+        Next
+        Dialogs(AddressOf FormPrint.Button_VernutInDrawing.PerformClick,
+            Sub(F)
+                CType(F, FormTempVernutInDrawing).Check_NomerLista.Checked = True
+                CType(F, FormTempVernutInDrawing).Button_VernutInDrawing.PerformClick()
+            End Sub)
+        ParamFormVernutInDrawing.Settings.Check_NomerLista.Value = False
+        Assert.Equal({"11", "12", "13", "14"}, NumbersOfAllDrawings())
     End Sub
 
     ' Job 40: the first user attribute of the frame block gets the value built from the template.
@@ -380,6 +442,22 @@ Public Class SheetToolsTests
         Assert.Contains("handle=2A", File.ReadAllText(Files(2)))
     End Sub
 
+    ' Job 46: the frames of two drawings of the same file name are each exported from their own drawing.
+    <Fact>
+    Public Sub FramesOfTwoSameNamedDrawingsAreExportedEachFromItsOwn()
+        Dim Dir = FindFramesOfTwoSameNamedDrawings()
+        Dim Frm = OpenTool(Of FormTempExportFormatov)("Button_ExportFormatov")
+        Try
+            Click(Frm, "Button_Update_Click")
+            Click(Frm, "Button_Start_Click")
+        Finally
+            Frm.Close()
+        End Try
+        Dim Files = Directory.GetFiles(Dir, "*.dwg", SearchOption.AllDirectories).Where(Function(f) Path.GetFileName(f) <> "plan.dwg").ToList()
+        Assert.Equal(4, Files.Count)
+        Assert.Equal(2, Files.Where(Function(f) File.ReadAllText(f).Contains("Copy of floor")).Count())
+    End Sub
+
     ' Job 45: exporting layouts by the sheet table names each layout row from its own row of the
     ' sheet table (template "10-11-...": the tab name), also after a model row.
     <Fact>
@@ -559,6 +637,24 @@ udm{
             Click(Frm, "Menu_CopyPastePaste_Click")
             Assert.Equal({"Developer", "Ivanov", "Checker", "Petrov"}, {T(0, 2).Value, T(1, 2).Value, T(0, 3).Value, T(1, 3).Value})
         Finally
+            Frm.Close()
+        End Try
+    End Sub
+
+    ' Job 50: a template chosen in the combo after the window opened fills the template table.
+    <Fact>
+    Public Sub ChosenPropertyTemplateIsLoaded()
+        StartProgram()
+        Dim Frm = OpenTool(Of FormTempPropDocs)("Button_EditPropDocs")
+        Dim List = Path.Combine(PutPapkaSaveOpenINI, NameIniFilePropFileShablonListIni)
+        Try
+            torvolio.INI.IniSetString(List, NameSectionPropFileShablonListIni, "1", "Other")
+            torvolio.INI.IniSetString(Path.Combine(PutPapkaSaveOpenINI, NameIniFilePropFileShablonTablIni), "Other", "0", "Other stage;:;P;:;;:;(a11a)")
+            Frm.SubStartForm()
+            Frm.Combo_UserPropShablon.SelectedIndex = 1
+            Assert.Equal("Other stage", Frm.TablicaShablon(0, 0).Value)
+        Finally
+            File.Delete(List)
             Frm.Close()
         End Try
     End Sub
